@@ -1,0 +1,4 @@
+Partial Class custForm
+    Inherits System.Windows.Forms.Form
+
+End Class

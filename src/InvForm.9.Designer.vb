@@ -1,0 +1,53 @@
+Partial Class invform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents JobOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents CodeOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents SpareOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents FindBox As System.Windows.Forms.TextBox
+    Friend WithEvents jobCk As System.Windows.Forms.CheckBox
+    Friend WithEvents datesetPanel As System.Windows.Forms.Panel
+    Friend WithEvents LoadingLabel As System.Windows.Forms.Label
+    Friend WithEvents toNumBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents bOrdCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents creditorsbut As System.Windows.Forms.Button
+    Friend WithEvents conNotepanel As System.Windows.Forms.Panel
+    Friend WithEvents spellnoteBut As System.Windows.Forms.Button
+    Friend WithEvents conditNoteBox As System.Windows.Forms.TextBox
+    Friend WithEvents condexitBut As System.Windows.Forms.Button
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents condBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents BackPrnBut As System.Windows.Forms.Button
+    Friend WithEvents prnCondCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents taxpriceCk As System.Windows.Forms.CheckBox
+    Friend WithEvents labourCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents DockPrintCk As System.Windows.Forms.CheckBox
+    Friend WithEvents posBut As System.Windows.Forms.Button
+    Friend WithEvents PayonQuoteCk As System.Windows.Forms.CheckBox
+    Friend WithEvents noqutCk As System.Windows.Forms.CheckBox
+    Friend WithEvents listTotBut As System.Windows.Forms.Button
+    Friend WithEvents statementTaxInvCk As System.Windows.Forms.CheckBox
+    Friend WithEvents UnitWithTaxCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents DnCheckA4Ck As System.Windows.Forms.CheckBox
+    Friend WithEvents xml2Ck As System.Windows.Forms.CheckBox
+    Friend WithEvents buildAskCk As System.Windows.Forms.CheckBox
+    Friend WithEvents wagesBut As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents memoBut As System.Windows.Forms.Button
+    Friend WithEvents menuBut As System.Windows.Forms.Button
+    Friend WithEvents jobBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class InvTopForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents invnumLabel As System.Windows.Forms.Label
+    Friend WithEvents YesEmailedCk As System.Windows.Forms.CheckBox
+    Friend WithEvents YesPrintedCk As System.Windows.Forms.CheckBox
+    Friend WithEvents TotalsPanel As System.Windows.Forms.Panel
+    Friend WithEvents EditButPanel As System.Windows.Forms.Panel
+    Friend WithEvents ViewButPanel As System.Windows.Forms.Panel
+    Friend WithEvents InvTotLabel As System.Windows.Forms.Label
+    Friend WithEvents PartPaidLabel As System.Windows.Forms.Label
+    Friend WithEvents TotMarkLabel As System.Windows.Forms.Label
+    Friend WithEvents labCostLabel As System.Windows.Forms.Label
+    Friend WithEvents ExTaxTotLabel As System.Windows.Forms.Label
+    Friend WithEvents partmarkLabel As System.Windows.Forms.Label
+    Friend WithEvents LabMarkLabel As System.Windows.Forms.Label
+    Friend WithEvents LabSellLabel As System.Windows.Forms.Label
+    Friend WithEvents partsellLabel As System.Windows.Forms.Label
+    Friend WithEvents pointsLabel As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents InvDnBut As System.Windows.Forms.Button
+    Friend WithEvents InvUpBut As System.Windows.Forms.Button
+    Friend WithEvents NewBut As System.Windows.Forms.Button
+    Friend WithEvents copyBut As System.Windows.Forms.Button
+    Friend WithEvents invDocVBut As System.Windows.Forms.Button
+    Friend WithEvents loadoldBut As System.Windows.Forms.Button
+    Friend WithEvents EmailBut As System.Windows.Forms.Button
+    Friend WithEvents PayInvBut As System.Windows.Forms.Button
+    Friend WithEvents viewTotBut As System.Windows.Forms.Button
+    Friend WithEvents PrnAllBut As System.Windows.Forms.Button
+    Friend WithEvents PrnBut As System.Windows.Forms.Button
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents ReturnBut As System.Windows.Forms.Button
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents AccDocBut As System.Windows.Forms.Button
+    Friend WithEvents ServiceBut As System.Windows.Forms.Button
+    Friend WithEvents stock2But As System.Windows.Forms.Button
+    Friend WithEvents wrapBut As System.Windows.Forms.Button
+    Friend WithEvents updateBut As System.Windows.Forms.Button
+    Friend WithEvents replaceBut As System.Windows.Forms.Button
+    Friend WithEvents emailsaveBut As System.Windows.Forms.Button
+    Friend WithEvents VTotBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class InvTopForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InvDocBut As Button
+    Friend WithEvents Label136 As Label
+    Friend WithEvents FindOPTPanel As Panel
+    Friend WithEvents AskPriceCk As CheckBox
+    Friend WithEvents askQutCk As CheckBox
+    Friend WithEvents AskDisCk As CheckBox
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents TradeCk As RadioButton
+    Friend WithEvents BulkCk As RadioButton
+    Friend WithEvents WholeCk As RadioButton
+    Friend WithEvents RetailCk As RadioButton
+    Friend WithEvents rateLabel As Label
+    Friend WithEvents Label137 As Label
+    Friend WithEvents Label139 As Label
+    Friend WithEvents ScanFindLabel As Label
+    Friend WithEvents SaveBut As Button
+    Friend WithEvents prnSavBut As Button
+    Friend WithEvents SavefindsetBut As Button
+    Friend WithEvents Label82 As Label
+    Friend WithEvents stocklabel As Label
+    Friend WithEvents Label115 As Label
+    Friend WithEvents DateLabel As Label
+    Friend WithEvents Label113 As Label
+    Friend WithEvents PointListLabel As Label
+    Friend WithEvents Label119 As Label
+    Friend WithEvents GroupLabel As Label
+    Friend WithEvents Label117 As Label
+    Friend WithEvents binLabel As Label
+    Friend WithEvents Label141 As Label
+    Friend WithEvents retailLabel As Label
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents loadStockbookBut As Button
+    Friend WithEvents ExitStockBut As Button
+    Friend WithEvents Label109 As Label
+    Friend WithEvents Label114 As Label
+    Friend WithEvents Label116 As Label
+    Friend WithEvents Label118 As Label
+    Friend WithEvents Label120 As Label
+    Friend WithEvents Label138 As Label
+    Friend WithEvents reloadBut As Button
+    Friend WithEvents TypeLabel As Label
+    Friend WithEvents Notepanel As Panel
+    Friend WithEvents Label142 As Label
+    Friend WithEvents Label146 As Label
+    Friend WithEvents Label145 As Label
+    Friend WithEvents Label144 As Label
+    Friend WithEvents Label147 As Label
+    Friend WithEvents noteexitBut As Button
+    Friend WithEvents NotesBox As TextBox
+    Friend WithEvents showPictBut As Button
+    Friend WithEvents picturePanel As Panel
+    Friend WithEvents PictureBox1 As PictureBox
+End Class

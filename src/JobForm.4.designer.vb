@@ -1,0 +1,52 @@
+Partial Class jobForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents completBut As System.Windows.Forms.Button
+    Friend WithEvents pendingBut As System.Windows.Forms.Button
+    Friend WithEvents tomwBut As System.Windows.Forms.Button
+    Friend WithEvents todaysetBut As System.Windows.Forms.Button
+    Friend WithEvents odueBut As System.Windows.Forms.Button
+    Friend WithEvents negBut As System.Windows.Forms.Button
+    Friend WithEvents posBut As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Labeldatetoday As System.Windows.Forms.Label
+    Friend WithEvents readybut As System.Windows.Forms.Button
+    Friend WithEvents FindPanel As System.Windows.Forms.Panel
+    Friend WithEvents allCk As System.Windows.Forms.RadioButton
+    Friend WithEvents classfindCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents ServiceFindCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents exitfindBut As System.Windows.Forms.Button
+    Friend WithEvents allfindBut As System.Windows.Forms.Button
+    Friend WithEvents tomorrFindBut As System.Windows.Forms.Button
+    Friend WithEvents odueFindBut As System.Windows.Forms.Button
+    Friend WithEvents todayFindBut As System.Windows.Forms.Button
+    Friend WithEvents CompleteCk As System.Windows.Forms.RadioButton
+    Friend WithEvents ReadyCk As System.Windows.Forms.RadioButton
+    Friend WithEvents PendingCk As System.Windows.Forms.RadioButton
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents FindTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents QuoteCk As System.Windows.Forms.CheckBox
+    Friend WithEvents pdaBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents indaysLabel As System.Windows.Forms.Label
+    Friend WithEvents readymustdoBut As System.Windows.Forms.Button
+    Friend WithEvents howToLabel As System.Windows.Forms.Label
+    Friend WithEvents openSBarBut As System.Windows.Forms.Button
+    Friend WithEvents scrollPanel As System.Windows.Forms.Panel
+    Friend WithEvents openBut As System.Windows.Forms.Button
+    Friend WithEvents LeftBut As System.Windows.Forms.Button
+    Friend WithEvents PDnBut As System.Windows.Forms.Button
+    Friend WithEvents DnBut As System.Windows.Forms.Button
+    Friend WithEvents RighBut As System.Windows.Forms.Button
+    Friend WithEvents PUpBut As System.Windows.Forms.Button
+    Friend WithEvents upBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class ageForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class ageForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents optAll As System.Windows.Forms.RadioButton
+    Friend WithEvents Optdue As System.Windows.Forms.RadioButton
+    Friend WithEvents OptDueOverdue As System.Windows.Forms.RadioButton
+    Friend WithEvents OptOverdue As System.Windows.Forms.RadioButton
+    Friend WithEvents listBut As System.Windows.Forms.Button
+    Friend WithEvents printBut As System.Windows.Forms.Button
+    Friend WithEvents printStatementsBut As System.Windows.Forms.Button
+    Friend WithEvents SelAllBut As System.Windows.Forms.Button
+    Friend WithEvents ExitAgeBut As System.Windows.Forms.Button
+    Friend WithEvents GTotLabel As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents ODueTotLabel As System.Windows.Forms.Label
+    Friend WithEvents dueTotLabel As System.Windows.Forms.Label
+    Friend WithEvents currTotLabel As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents agelist As System.Windows.Forms.ListView
+    Friend WithEvents actcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents namecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents dayscol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents termscol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents currcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents duecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Oduecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents totcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents phcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents toppanel As System.Windows.Forms.Panel
+    Friend WithEvents findLabel As System.Windows.Forms.Label
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents tmaxbut As System.Windows.Forms.Button
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents toplabel As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents botPanel As System.Windows.Forms.Panel
+    Friend WithEvents Helpbox As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class custForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ExitNewBut As System.Windows.Forms.Button
+    Friend WithEvents EstNewBut As System.Windows.Forms.Button
+    Friend WithEvents laybuyNewBut As System.Windows.Forms.Button
+    Friend WithEvents HirenewBut As System.Windows.Forms.Button
+    Friend WithEvents BackordNewBut As System.Windows.Forms.Button
+    Friend WithEvents Spare1Box As System.Windows.Forms.TextBox
+    Friend WithEvents Spare1Label As System.Windows.Forms.Label
+    Friend WithEvents code1Box As System.Windows.Forms.TextBox
+    Friend WithEvents Code1Label As System.Windows.Forms.Label
+    Friend WithEvents OrderBox As System.Windows.Forms.TextBox
+    Friend WithEvents orderLabel As System.Windows.Forms.Label
+    Friend WithEvents LastServiceCk As System.Windows.Forms.CheckBox
+    Friend WithEvents TotalsCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TotBox As System.Windows.Forms.TextBox
+    Friend WithEvents odueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lastContactCk As System.Windows.Forms.CheckBox
+    Friend WithEvents UserLabel As System.Windows.Forms.Label
+    Friend WithEvents UserChangeBut As System.Windows.Forms.Button
+    Friend WithEvents salesCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents DatePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents hrBox As System.Windows.Forms.ComboBox
+    Friend WithEvents minBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents PDACk As System.Windows.Forms.CheckBox
+    Friend WithEvents saveuserBut As System.Windows.Forms.Button
+    Friend WithEvents lockSalesManCk As System.Windows.Forms.CheckBox
+    Friend WithEvents serviceCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents changBut As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents JobStatCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents jobclassCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents classEditBut As System.Windows.Forms.Button
+    Friend WithEvents JobLenBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bookbox As System.Windows.Forms.TextBox
+    Friend WithEvents finduntickBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class invform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents listallbut As System.Windows.Forms.Button
+    Friend WithEvents addbut As System.Windows.Forms.Button
+    Friend WithEvents botpanel As System.Windows.Forms.Panel
+    Friend WithEvents botdatepan As System.Windows.Forms.Label
+    Friend WithEvents helpbox As System.Windows.Forms.Label
+    Friend WithEvents mainpanel As System.Windows.Forms.Panel
+    Friend WithEvents setupPanel As System.Windows.Forms.Panel
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents tmaxbut As System.Windows.Forms.Button
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents topbarPanel As System.Windows.Forms.Panel
+    Friend WithEvents biznamelabel As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents menupanel As System.Windows.Forms.Panel
+    Friend WithEvents abkbut As System.Windows.Forms.Button
+    Friend WithEvents calcubut As System.Windows.Forms.Button
+    Friend WithEvents lettbut As System.Windows.Forms.Button
+    Friend WithEvents pointbut As System.Windows.Forms.Button
+    Friend WithEvents ordbut As System.Windows.Forms.Button
+    Friend WithEvents pricebut As System.Windows.Forms.Button
+    Friend WithEvents phonebut As System.Windows.Forms.Button
+    Friend WithEvents diraybut As System.Windows.Forms.Button
+    Friend WithEvents mainExitbut As System.Windows.Forms.Button
+    Friend WithEvents agepayBut As System.Windows.Forms.Button
+    Friend WithEvents setupBut As System.Windows.Forms.Button
+    Friend WithEvents TotalPanel As System.Windows.Forms.Panel
+    Friend WithEvents totalBut As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TabbutPanel As System.Windows.Forms.Panel
+    Friend WithEvents mainbut As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents ExittotBut As System.Windows.Forms.Button
+    Friend WithEvents printBut As System.Windows.Forms.Button
+    Friend WithEvents listBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class invform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents invSetupBut As System.Windows.Forms.Button
+    Friend WithEvents invsetupPanel As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents loadoldBut As System.Windows.Forms.Button
+    Friend WithEvents emailCk As System.Windows.Forms.CheckBox
+    Friend WithEvents alineleftbox As System.Windows.Forms.TextBox
+    Friend WithEvents alinetopbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LheadBut As System.Windows.Forms.Button
+    Friend WithEvents BlueChk As System.Windows.Forms.CheckBox
+    Friend WithEvents boxsChk As System.Windows.Forms.CheckBox
+    Friend WithEvents LHeadChk As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents InvFormBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents StateFormBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents QuoteFormBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents JobFormBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents DevFormBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents RetailCk As System.Windows.Forms.CheckBox
+    Friend WithEvents ItemStateCk As System.Windows.Forms.CheckBox
+    Friend WithEvents D2xCk As System.Windows.Forms.CheckBox
+    Friend WithEvents s2xCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Q2xCk As System.Windows.Forms.CheckBox
+    Friend WithEvents j2xCk As System.Windows.Forms.CheckBox
+    Friend WithEvents I2xCk As System.Windows.Forms.CheckBox
+    Friend WithEvents HireBox As System.Windows.Forms.TextBox
+    Friend WithEvents LaybuyBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents EstBox As System.Windows.Forms.TextBox
+    Friend WithEvents QuoteBox As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class invform
+    Inherits System.Windows.Forms.Form
+
+End Class

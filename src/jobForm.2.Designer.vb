@@ -1,0 +1,51 @@
+Partial Class jobForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents listPanel As System.Windows.Forms.Panel
+    Friend WithEvents Listall As System.Windows.Forms.ListView
+    Friend WithEvents compBut As System.Windows.Forms.Button
+    Friend WithEvents EditJobBut As System.Windows.Forms.Button
+    Friend WithEvents OverDuebut As System.Windows.Forms.Button
+    Friend WithEvents printBut As System.Windows.Forms.Button
+    Friend WithEvents TodayBut As System.Windows.Forms.Button
+    Friend WithEvents showbut As System.Windows.Forms.Button
+    Friend WithEvents exitbut As System.Windows.Forms.Button
+    Friend WithEvents chokbut As System.Windows.Forms.Button
+    Friend WithEvents exitchbut As System.Windows.Forms.Button
+    Friend WithEvents totalPanel As System.Windows.Forms.Panel
+    Friend WithEvents nottagbut As System.Windows.Forms.Button
+    Friend WithEvents StaffLabel As System.Windows.Forms.Label
+    Friend WithEvents TotalLabel As System.Windows.Forms.Label
+    Friend WithEvents ContactLabel As System.Windows.Forms.Label
+    Friend WithEvents toppanel As System.Windows.Forms.Panel
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents tmaxbut As System.Windows.Forms.Button
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents toplabel As System.Windows.Forms.Label
+    Friend WithEvents botpanel As System.Windows.Forms.Panel
+    Friend WithEvents helpbox As System.Windows.Forms.Label
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents RareGraphicsExport As RareFind.DigitalDocumentCreation.Graphics
+    Friend WithEvents TomorrowBut As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents araynumcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents InvNumcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents actcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents crDateCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DateCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NameCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents hoursCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JobClassCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents OrderCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PHBox As System.Windows.Forms.Label
+    Friend WithEvents Mobbox As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents CityCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents LoadingLabel As System.Windows.Forms.Label
+    Friend WithEvents alljobsBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,63 @@
+Partial Class jobForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents newIvBut As System.Windows.Forms.Button
+    Friend WithEvents delInvBut As System.Windows.Forms.Button
+    Friend WithEvents countLabel As System.Windows.Forms.Label
+    Friend WithEvents invtypecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents timeCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JobStatusPanel As System.Windows.Forms.Panel
+    Friend WithEvents servicemanCOL As System.Windows.Forms.ColumnHeader
+    Friend WithEvents classEditBut As System.Windows.Forms.Button
+    Friend WithEvents jobclassCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents serviceCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents minBox As System.Windows.Forms.ComboBox
+    Friend WithEvents hrBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CrDatePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents jobStatCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents JobLenBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents DaysBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents DaysBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents DaysBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents pdaRemoteLabel As System.Windows.Forms.Label
+    Friend WithEvents bookbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents DaysBox2 As System.Windows.Forms.TextBox
+
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents JobStatusCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents exitSaveStatBut As System.Windows.Forms.Button
+    Friend WithEvents leftDaysCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents AddressLabel As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PrStatLabel As System.Windows.Forms.Label
+    Friend WithEvents listQuotesCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents FindjobTextBut As Windows.Forms.Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class listForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents bookBox As System.Windows.Forms.TextBox
+    Friend WithEvents AllActBut As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents PayAllCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FormAllCk As System.Windows.Forms.CheckBox
+    Friend WithEvents PaidCk As System.Windows.Forms.CheckBox
+    Friend WithEvents NotPaidCk As System.Windows.Forms.CheckBox
+    Friend WithEvents EstCk As System.Windows.Forms.CheckBox
+    Friend WithEvents QuoteCk As System.Windows.Forms.CheckBox
+    Friend WithEvents BorderCk As System.Windows.Forms.CheckBox
+    Friend WithEvents JobCk As System.Windows.Forms.CheckBox
+    Friend WithEvents HireCk As System.Windows.Forms.CheckBox
+    Friend WithEvents LaybuyCk As System.Windows.Forms.CheckBox
+    Friend WithEvents BookAllCk As System.Windows.Forms.CheckBox
+    Friend WithEvents StaffAllCk As System.Windows.Forms.CheckBox
+    Friend WithEvents bookTrigerLabel As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents EnteredBkCk As CheckBox
+    Friend WithEvents CurrentBkCk As CheckBox
+    Friend WithEvents OkAllBut As Button
+    Friend WithEvents Ok20But As Button
+    Friend WithEvents OkTopBut As Button
+    Friend WithEvents Label15 As Label
+    Friend WithEvents araynumcol As ColumnHeader
+    Friend WithEvents InvNumcol As ColumnHeader
+    Friend WithEvents actcol As ColumnHeader
+    Friend WithEvents Statcol As ColumnHeader
+    Friend WithEvents TermCol As ColumnHeader
+    Friend WithEvents crDateCol As ColumnHeader
+    Friend WithEvents DateCol As ColumnHeader
+    Friend WithEvents NameCol As ColumnHeader
+    Friend WithEvents TotalCol As ColumnHeader
+    Friend WithEvents JobCol As ColumnHeader
+    Friend WithEvents OrderCol As ColumnHeader
+    Friend WithEvents printcol As ColumnHeader
+    Friend WithEvents PHBox As Label
+    Friend WithEvents Mobbox As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents contactCol As ColumnHeader
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents LoadingLabel As Label
+    Friend WithEvents copyIvBut As Button
+    Friend WithEvents newIvBut As Button
+    Friend WithEvents delInvBut As Button
+    Friend WithEvents countLabel As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class listForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents paycol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents AllBut As System.Windows.Forms.Button
+    Friend WithEvents paidBut As System.Windows.Forms.Button
+    Friend WithEvents npaidBut As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents savebookBut As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents salescol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents serviceCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents ServiceCk As System.Windows.Forms.CheckBox
+    Friend WithEvents salesCk As System.Windows.Forms.CheckBox
+    Friend WithEvents servman As System.Windows.Forms.ColumnHeader
+    Friend WithEvents howToLabel As System.Windows.Forms.Label
+    Friend WithEvents scrollPanel As System.Windows.Forms.Panel
+    Friend WithEvents LeftBut As System.Windows.Forms.Button
+    Friend WithEvents PDnBut As System.Windows.Forms.Button
+    Friend WithEvents DnBut As System.Windows.Forms.Button
+    Friend WithEvents RighBut As System.Windows.Forms.Button
+    Friend WithEvents PUpBut As System.Windows.Forms.Button
+    Friend WithEvents upBut As System.Windows.Forms.Button
+    Friend WithEvents PBotBut As System.Windows.Forms.Button
+    Friend WithEvents PTopBut As System.Windows.Forms.Button
+    Friend WithEvents openSBarBut As System.Windows.Forms.Button
+    Friend WithEvents openBut As System.Windows.Forms.Button
+    Friend WithEvents qkLaybuyBut As System.Windows.Forms.Button
+    Friend WithEvents printEmailSelbut As System.Windows.Forms.Button
+    Friend WithEvents emailsendlable As System.Windows.Forms.Label
+    Friend WithEvents PriEmlPanel As System.Windows.Forms.Panel
+    Friend WithEvents emailSelBut As System.Windows.Forms.Button
+    Friend WithEvents printSelbut As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents QHireBut As System.Windows.Forms.Button
+    Friend WithEvents QBackordBut As System.Windows.Forms.Button
+    Friend WithEvents QQuoteBut As System.Windows.Forms.Button
+    Friend WithEvents QJobsBut As System.Windows.Forms.Button
+    Friend WithEvents syncCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CodeCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents C1BarCode1 As C1.Win.C1BarCode.C1BarCode
+    Friend WithEvents Paidchk As System.Windows.Forms.CheckBox
+End Class

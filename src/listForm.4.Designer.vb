@@ -1,0 +1,4 @@
+Partial Class listForm
+    Inherits System.Windows.Forms.Form
+
+End Class
