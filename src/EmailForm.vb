@@ -46,10 +46,10 @@ Public Class EmailForm
         ' On Error Resume Next
         G.WriteLine("From . . " & Trim(HEAD0(1).textdata0) & " . . " & Trim(HEAD0(2).textdata0) & " . . " & Trim(HEAD0(3).textdata0) & " . . " & Trim(HEAD0(4).textdata0) & " <hr>")
         G.StartTable(HTMLProducer.HTMLTableBorderStyle.None)
-        G.ColumnHeaderWidths = New Integer() {100, 0}
-        G.ColumnHeaderAlignments = _
+        G.ColumnHeaderWidths(New Integer() {100, 0})
+        G.ColumnHeaderAlignments( _
                     New HTMLProducer.HTMLColumnAlignment() _
-                        {HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center}
+                        {HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center})
         ' The per-computer letterhead is used if it exists. Otherwise a 360 × 10 white.jpg keeps
         ' the table layout.
         HEAD0(0).textdata0 = "lheadpic-" & computer & ".jpg"
@@ -63,9 +63,9 @@ Public Class EmailForm
         HEAD0(0).height0 = "10"
 skiplhead2:
         If NetPath = "" Then
-            G.TableHeaderCaptions = New String() {G.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""}
+            G.TableHeaderCaptions(New String() {G.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""})
         Else
-            G.TableHeaderCaptions = New String() {G.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""}
+            G.TableHeaderCaptions(New String() {G.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""})
         End If
         G.EndTable()
         G.WriteLine(" <HR> " & MessageTxt.Text)

@@ -250,7 +250,7 @@ Partial Public Class invform
         ReDim invtotaray0(0)
         mainbut_Click(sender, e)
     End Sub
-    Private Sub noteBox1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub noteBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles noteBox1.KeyDown
         ' Enter or Down moves to the next control and Up moves to the previous one.
         ' SuppressKeyPress keeps the key from reaching the text box.
         If e.KeyData = Keys.Enter Or e.KeyData = Keys.Down Then SelectNextControl(CType(sender, Control), True, True, True, True) : e.SuppressKeyPress = True

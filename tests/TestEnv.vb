@@ -1,0 +1,47 @@
+' What every test needs before it drives the program: a data folder of its own, the globals that
+' invform_Load sets at the start, and an answer for the program's message and input boxes (they are
+' modal, so a timer on the test's thread answers them instead of a person).
+Public Module TestEnv
+
+    Public Answer As DialogResult = DialogResult.Yes
+    Public InputReply As String = ""
+    Public Messages As New List(Of String)
+    Public DataDir As String
+    Private WithEvents closer As Timer
+
+    ''' <summary>A new empty data folder made current and NetPath, with the start's globals.</summary>
+    Public Sub Fresh()
+        DataDir = Path.Combine(Path.GetTempPath(), "invtest-" & Guid.NewGuid().ToString("N")) & "/"
+        Directory.CreateDirectory(DataDir)
+        ChDir(DataDir)
+        Answer = DialogResult.Yes
+        InputReply = ""
+        Messages.Clear()
+        If closer IsNot Nothing Then closer.Dispose()
+        closer = New Timer With {.Interval = 100}
+        closer.Start()
+
+        ReDim IvBot10.line0(19)
+        ReDim IvBot20.line0(59)
+        computer = "1"
+        LoadNetPath(DataDir)
+    End Sub
+
+    Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
+        For Each f As Form In Application.OpenForms
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim t = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(If(t Is Nothing, f.Text, CStr(t.GetValue(f))))
+                f.DialogResult = Answer
+                Exit For
+            End If
+            If f.GetType() Is GetType(Form) AndAlso f.AcceptButton IsNot Nothing Then
+                Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
+                If box IsNot Nothing Then box.Text = InputReply
+                f.AcceptButton.PerformClick()
+                Exit For
+            End If
+        Next
+    End Sub
+
+End Module
