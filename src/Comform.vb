@@ -761,6 +761,270 @@ err2:   MsgBox("There was an error Openning Draw to " & CompSetup0.IDrawPort0, M
         End If
     End Sub
     ''' <summary>
+    ''' The invoice docket through the Windows driver: the lines of escInvoicePrint drawn on one
+    ''' page under the logo, placed as in PrinttestWin. PL and al are drawing offsets as there, wd
+    ''' is the docket width in characters. I is the drawing position below LogoTop (the caller
+    ''' zeroes it): 15 units a line, 8 a rule. Prices are drawn right-aligned to their column edge.
+    ''' </summary>
+    Sub winInvoicePrint(ByVal e)
+        Dim al As Integer = 0
+        Dim LogoTop As Integer
+        Dim del As String = ""
+        Dim amto As Double
+        Dim ratio As Double
+        Dim wd As Integer = Val(CompSetup0.DocketWD0)
+        Dim PL As Integer
+        If wd < 30 Then wd = 40
+        If wd < 40 Then
+            PL = 40 : al = 20
+        Else
+            PL = 0 : al = 0
+        End If
+        ' The logo is drawn as in PrinttestWin, its height from the width over height ratio.
+        ratio = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
+        If Trim(CompSetup0.IDPictSize0) = "FULL" Then
+            LogoTop = (280 - PL) / ratio
+            listForm.PrintImage(e, LogoImage, 1, 1, 280 - PL, LogoTop)
+        End If
+        If Trim(CompSetup0.IDPictSize0) = "2/3" Then
+            LogoTop = 186 / ratio
+            listForm.PrintImage(e, LogoImage, 48 - al, 1, 186, LogoTop)
+        End If
+        If Trim(CompSetup0.IDPictSize0) = "1/2" Then
+            LogoTop = 140 / ratio
+            listForm.PrintImage(e, LogoImage, 70 - al, 1, 140, LogoTop)
+        End If
+        If Trim(CompSetup0.IDPictSize0) = "1/3" Then
+            LogoTop = 105 / ratio
+            listForm.PrintImage(e, LogoImage, 90 - al, 1, 105, LogoTop)
+        End If
+        If Trim(CompSetup0.IDPictSize0) = "1/4" Then
+            LogoTop = 70 / ratio
+            listForm.PrintImage(e, LogoImage, 105 - al, 1, 70, LogoTop)
+        End If
+        PFontName = "Arial"
+        PFontBold = True
+        If PL = 40 Then PFontSize = 12 Else PFontSize = 14
+        LogoTop = LogoTop + 10
+        PrintText(e, Trim(HEAD0(1).textdata0), 1, LogoTop, True)
+        LogoTop = LogoTop + 25
+        PFontBold = False
+        If PL = 40 Then PFontSize = 8 Else PFontSize = 9
+        For J = 2 To 5
+            winlinefix(e, Trim(HEAD0(J).textdata0), wd, LogoTop)
+        Next
+        PDrawWidth = 1.5
+        PrintLine(e, 0, LogoTop + I + 2, 290 - PL, LogoTop + I + 2)
+        I = I + 8
+        PFontBold = True
+        listForm.InvoiceStatus(del)
+        winlinefix(e, Rub & " " & IvTopRec0.IPre0 & Trim(IvTopRec0.recordnum0) & "  Act.-" & Trim(IvTopRec0.Actnum0), wd, LogoTop)
+        PFontBold = False
+        If Trim(IvTopRec0.first0) = "" Then
+            winlinefix(e, Trim(IvTopRec0.name0), wd, LogoTop)
+        Else
+            winlinefix(e, Trim(IvTopRec0.first0) & "  " & Trim(IvTopRec0.name0), wd, LogoTop)
+        End If
+        If Val(IvTopRec0.add2tag0) = 0 Then
+            winlinefix(e, Trim(IvTopRec0.add0), wd, LogoTop)
+            winlinefix(e, Trim(IvTopRec0.city0) & " " & Trim(IvTopRec0.post0), wd, LogoTop)
+        Else
+            winlinefix(e, Trim(IvTopRec0.Dadd0), wd, LogoTop)
+            winlinefix(e, Trim(IvTopRec0.Dcity0) & " " & Trim(IvTopRec0.Dpost0), wd, LogoTop)
+        End If
+        winlinefix(e, del & " Date = " & IvTopRec0.IDay0 & datedash0 & IvTopRec0.IMonth0 & datedash0 & IvTopRec0.IYear0, wd, LogoTop)
+        If Trim(User0(Val(IvTopRec0.Staff0)).username0) <> "" Then winlinefix(e, "Sales Rep = " & Trim(User0(Val(IvTopRec0.Staff0)).username0), wd, LogoTop)
+        If Trim(IvTopRec0.order0) <> "" Then winlinefix(e, Trim(AllSetup0.InvOrderName0) & " = " & Trim(IvTopRec0.order0), wd, LogoTop)
+        PrintLine(e, 0, LogoTop + I + 2, 290 - PL, LogoTop + I + 2)
+        I = I + 8
+        'do parts: headings over the quantity, unit, tax and price columns
+        PFontBold = True
+        PrintText(e, "Qty.", 1, LogoTop + I, True)
+        If printToT = 6 Then
+            If CompSetup0.printunitwithTax0 = "1" Then
+                PrintText(e, "Each+", 125 - PL, LogoTop + I, False)
+            Else
+                PrintText(e, "xUnit", 125 - PL, LogoTop + I, False)
+            End If
+            If PL = 40 Then
+                PrintText(e, "tax", 185 - PL, LogoTop + I, False)
+            Else
+                PrintText(e, "Unit/tax", 185 - PL, LogoTop + I, False)
+            End If
+            PrintText(e, "Price", 275 - PL, LogoTop + I, False)
+        Else
+            PrintText(e, "Description", 45, LogoTop + I, True)
+        End If
+        I = I + 15
+        PrintLine(e, 0, LogoTop + I + 2, 290 - PL, LogoTop + I + 2)
+        I = I + 8
+        PFontBold = False
+        For J = 1 To Val(IvTopRec0.PageLen0)
+            If CompSetup0.printNoPart0 = "1" Then
+                If Trim(ivlist0(J).FileName0) <> "" Or Mid(ivlist0(J).partnum0, 1, 1) = ">" Then
+                    Rub = RTrim(ivlist0(J).partname0)
+                Else
+                    Rub = RTrim(ivlist0(J).partnum0 + ivlist0(J).partname0)
+                End If
+            Else
+                If Trim(ivlist0(J).FileName0) <> "" Or Mid(ivlist0(J).partnum0, 1, 1) = ">" Then
+                    Rub = RTrim(Trim(ivlist0(J).partnum0) + "  " + ivlist0(J).partname0)
+                Else
+                    Rub = RTrim(ivlist0(J).partnum0 + ivlist0(J).partname0)
+                End If
+            End If
+            winlinefix(e, Rub, wd, LogoTop)
+            sell = Val(ivlist0(J).Sell0)
+            TaxPer = Val(ivlist0(J).tax0)
+            cost = Val(ivlist0(J).cost0)
+            nogst = Val(ivlist0(J).TaxBeforMarkup0)
+            qty = Val(ivlist0(J).Qty0)
+            If qty = 0 And Trim(ivlist0(J).Qty0) <> "0" Then qty = 1
+            tax = GetTaxF(cost, sell, TaxPer, nogst)
+            A = CY & Format(sell - tax, CF)
+            B = CY & Format((sell - tax) * qty, CF)
+            C = Format(tax, "0.00")
+            D = Format(sell * qty, "c")
+            sel = CY & Format(sell, CF)
+            ' As in escInvoicePrint, a line with no price and a quantity of 1 has no price row.
+            If Val(ivlist0(J).Sell0) <> 0 Or qty <> 1 Then
+                PFontBold = True
+                If CompSetup0.noPrintQty0 <> "1" Then PrintText(e, Trim(ivlist0(J).Qty0), 1, LogoTop + I, True)
+                If (printToT = 6 Or Mid(ivlist0(J).partnum0, 1, 1) = "-") AndAlso Val(ivlist0(J).Sell0) <> 0 Then
+                    If Not (UCase(Mid(ivlist0(J).partnum0, 1, 9)) = "- TOTAL -" Or _
+                            UCase(Mid(ivlist0(J).partnum0, 1, 13)) = "- SUB-TOTAL -") Then
+                        If CompSetup0.printunitwithTax0 = "1" Then
+                            PrintText(e, sel, 125 - PL, LogoTop + I, False)
+                        Else
+                            PrintText(e, A, 125 - PL, LogoTop + I, False)
+                        End If
+                        If PL = 40 Or CompSetup0.PrintTaxPrice0 <> "1" Then
+                            PrintText(e, Val(ivlist0(J).tax0).ToString + "%", 185 - PL, LogoTop + I, False)
+                        Else
+                            PrintText(e, C, 185 - PL, LogoTop + I, False)
+                        End If
+                        If CompSetup0.printExTax0 = "1" Then
+                            PrintText(e, B, 275 - PL, LogoTop + I, False)
+                        Else
+                            PrintText(e, D, 275 - PL, LogoTop + I, False)
+                        End If
+                    Else
+                        If CompSetup0.printExTax0 = "1" Then
+                            PrintText(e, Format(Val(ivlist0(J).cost0), CF), 275 - PL, LogoTop + I, False)
+                        Else
+                            PrintText(e, Format(Val(ivlist0(J).Sell0), "c"), 275 - PL, LogoTop + I, False)
+                        End If
+                    End If
+                End If
+                I = I + 15
+                PFontBold = False
+            End If
+        Next
+        If custrec0.pointYN0 = "1" Then
+            If IvTopRec0.Stat0 = "P" Then
+                winlinefix(e, "Accrued Loyalty Points = " & Trim(custrec0.pointBAL0), wd, LogoTop)
+            Else
+                winlinefix(e, "Lty Points=" & Trim(custrec0.pointBAL0) & "+" & Trim(IvTopRec0.pointBAL0) & " When Paid", wd, LogoTop)
+            End If
+        End If
+        PrintLine(e, 0, LogoTop + I + 2, 290 - PL, LogoTop + I + 2)
+        I = I + 8
+        ' The totals are drawn right-aligned to the price column's edge.
+        PFontBold = True
+        PrintText(e, "Ex-" & taxL & " Total = " & Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.invtaxtot0), "currency"), 275 - PL, LogoTop + I, False)
+        I = I + 15
+        PrintText(e, taxL & " Total = " & Format(Val(IvTopRec0.invtaxtot0), "currency"), 275 - PL, LogoTop + I, False)
+        I = I + 15
+        PrintText(e, "Total With " & taxL & " = " & Format(Val(IvTopRec0.invTotal0), "currency"), 275 - PL, LogoTop + I, False)
+        I = I + 15
+        If Val(IvTopRec0.PartPaid0) <> 0 Or IvTopRec0.Stat0 = "P" Then
+            If IvTopRec0.Stat0 = "P" Then
+                PrintText(e, "Paid Amount = " & Format(Val(IvTopRec0.invTotal0), "currency"), 275 - PL, LogoTop + I, False)
+                I = I + 15
+                Rub = "Outstanding Total = " & Format(0, "currency")
+            Else
+                PrintText(e, "Paid Amount = " & Format(Val(IvTopRec0.PartPaid0), "currency"), 275 - PL, LogoTop + I, False)
+                I = I + 15
+                If InStr("LHNJB", IvTopRec0.Stat0) > 0 Then
+                    Rub = "Outstanding Total = "
+                Else
+                    Rub = del + " Total = "
+                End If
+                Rub = Rub + Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
+            End If
+        Else
+            Rub = del & " Total = " & Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
+        End If
+        PrintText(e, Rub, 275 - PL, LogoTop + I, False)
+        I = I + 15
+        PrintLine(e, 0, LogoTop + I + 2, 290 - PL, LogoTop + I + 2)
+        I = I + 8
+        If InStr("NHLJ", IvTopRec0.Stat0) > 0 Then
+            Rub = "PAYMENT TERMS "
+            If Val(IvTopRec0.term0) > 6 Then
+                Rub = Rub + Trim(IvTopRec0.term0) + " DAYS"
+            Else
+                Rub = Rub + "DUE NOW"
+            End If
+            winlinefix(e, Rub, wd, LogoTop)
+        End If
+        PFontBold = False
+        winlinefix(e, Trim(CompSetup0.invnote10), wd, LogoTop)
+        winlinefix(e, Trim(CompSetup0.invnote20), wd, LogoTop)
+        PFontBold = True
+        If InStr("NHLJ", IvTopRec0.Stat0) > 0 Then
+            ' The same rough day numbers as escInvoicePrint decide between the overdue and the
+            ' not paid note.
+            amto = (Val(IvTopRec0.IYear0) * 360) + (Val(IvTopRec0.IMonth0) * 30) + Val(IvTopRec0.term0)
+            If IvTopRec0.md0 = "M" Then
+                If CInt(Val(dateday0)) > 30 Then
+                    amto = amto + 31
+                Else
+                    amto = amto + 30
+                End If
+            Else
+                amto = amto + Val(IvTopRec0.IDay0)
+            End If
+            If todaynumber >= amto Then
+                If IvTopRec0.Stat0 = "N" Then winlinefix(e, Trim(CompSetup0.overDueNote0), wd, LogoTop)
+            Else
+                If IvTopRec0.Stat0 = "N" Then winlinefix(e, Trim(CompSetup0.notPaidNote0), wd, LogoTop)
+            End If
+        End If
+        If IvTopRec0.Stat0 = "L" Then winlinefix(e, Trim(CompSetup0.LaybuyNote0), wd, LogoTop)
+        If IvTopRec0.Stat0 = "H" Then winlinefix(e, Trim(CompSetup0.HireNote0), wd, LogoTop)
+        If IvTopRec0.Stat0 = "P" Then winlinefix(e, Trim(CompSetup0.paidNote0), wd, LogoTop)
+        If IvTopRec0.Stat0 = "Q" Then winlinefix(e, Trim(CompSetup0.QuoteNote0), wd, LogoTop)
+        If IvTopRec0.Stat0 = "E" Then winlinefix(e, Trim(CompSetup0.EstNote0), wd, LogoTop)
+        If IvTopRec0.Stat0 = "B" Then winlinefix(e, "Please Wait For Invoice Before Payment", wd, LogoTop)
+        PFontBold = False
+        ' The feed lines are drawn blank, as escInvoicePrint sends them before the cut.
+        For H = 1 To Val(CompSetup0.docLines0)
+            PrintText(e, " ", 1, LogoTop + I, True)
+            I = I + 15
+        Next
+    End Sub
+    ''' <summary>
+    ''' linefix for the Windows driver: draws txt at I below top, wrapped onto a second, indented
+    ''' line at the last space within wd characters, and moves I past what it drew.
+    ''' </summary>
+    Sub winlinefix(ByVal e As Object, ByVal txt As String, ByVal wd As Integer, ByVal top As Integer)
+        Dim K As Integer
+        Dim pos As Integer = 0
+        If Len(txt) > wd Then
+            For K = 1 To wd
+                If Mid(txt, wd + 2 - K, 1) = " " Then pos = wd + 2 - K : Exit For
+            Next
+            If pos = 0 Then pos = wd
+            PrintText(e, Mid(txt, 1, pos - 1), 1, top + I, True)
+            I = I + 15
+            PrintText(e, "    " & Mid(txt, pos, wd - 4), 1, top + I, True)
+        Else
+            PrintText(e, txt, 1, top + I, True)
+        End If
+        I = I + 15
+    End Sub
+    ''' <summary>
     ''' Wraps text longer than wd onto at most two lines. It breaks at the last space found from
     ''' position wd+1 down to position 2. Anything past the second line is dropped.
     ''' </summary>

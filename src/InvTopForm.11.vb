@@ -25,7 +25,7 @@ Partial Public Class InvTopForm
 		I = Len(RTrim(partbox(Row).Text))
 		' When the box is full and ends in a space, that last character is dropped so there is
 		' room to type. Setting Text moves the caret, so it is put back at J.
-		If partbox(Row).TextLength >= lentext And Right(partbox(Row).Text, 1) = " " And J < lentext Then
+		If partbox(Row).TextLength >= lentext And Strings.Right(partbox(Row).Text, 1) = " " And J < lentext Then
 			partbox(Row).Text = Mid(partbox(Row).Text, 1, lentext - 1)
 			partbox(Row).SelectionStart = J
 		End If

@@ -196,7 +196,7 @@ goout:
         PayInvBut_Click(sender, e)
     End Sub
 
-    Private Sub hotkeyCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub hotkeyCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hotkeyCk.Click
         If hotkeyCk.Checked = True Then
             hotkeyBut_Click(sender, e)
         Else

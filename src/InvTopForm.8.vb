@@ -75,7 +75,7 @@ Partial Public Class InvTopForm
         If Val(CompSetup0.round0) = 1 Then
             IvTopRec0.invTotal0 = Format(totsell, "0.00")
             tot = Val(IvTopRec0.invTotal0)
-            Dim cents As Decimal = Val(Right$(IvTopRec0.invTotal0, 1)) / 100
+            Dim cents As Decimal = Val(Strings.Right(IvTopRec0.invTotal0, 1)) / 100
             If tot < 0 Then cents = -cents
             If cents < 0.03 Then tot = tot - cents
             If cents > 0.02 And cents < 0.08 Then tot = tot - cents + 0.05

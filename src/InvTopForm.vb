@@ -37,5 +37,9 @@ Partial Public Class InvTopForm
     Dim InvMode As Integer = 0
     Dim wt As Integer = 1024
     Dim Ht As Integer = 740
+    Dim invfont As Font
+    Dim loadSubDone As Integer = 0
+    Dim rf As Integer = 0
+    Dim note As Integer = 0
 #End Region
 End Class

@@ -150,12 +150,12 @@ Partial Public Class Payform
     Private Sub daybox_Leave(sender As Object, e As EventArgs) Handles daybox.Leave
         ' A zero or out-of-range day falls back to today. The day is then padded, e.g. 7 becomes
         ' "07".
-        If Val(daybox.Text) = 0 Then daybox.Text = Format(Day(Now), "#00")
-        If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then daybox.Text = Format(Day(Now), "#00")
+        If Val(daybox.Text) = 0 Then daybox.Text = Format(DateAndTime.Day(Now), "#00")
+        If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then daybox.Text = Format(DateAndTime.Day(Now), "#00")
         daybox.Text = Format(Val(daybox.Text), "#00")
 
         ' Yellow flags a day other than today, or a todayDate0 that differs from filedate0.
-        If Val(daybox.Text) <> Day(Now) Or todayDate0 <> filedate0 Then
+        If Val(daybox.Text) <> DateAndTime.Day(Now) Or todayDate0 <> filedate0 Then
             daybox.BackColor = Color.Yellow
         Else
             daybox.BackColor = Color.White

@@ -22,16 +22,16 @@ Partial Public Class Payform
         If Val(cat0(catnum).defBank0) = 0 Then
             CompSetup0.inbank0 = banknum.ToString
         End If
-        rwmod.saveone(Var0 & "InvSetup" & computer & ".fil", N0, N1, CompSetup0Len, CompsetupLn)
+        rwmod.saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
         ' A blank box keeps the stored bank value rather than clearing it.
         If Trim(bknamebox.Text) <> "" Then custbank0.CustBankName0 = BCaseF(LCase(Trim(bknamebox.Text)), 0, 0) & " "
         If Trim(bkbranchbox.Text) <> "" Then custbank0.CustBankBranch0 = BCaseF(LCase(Trim(bkbranchbox.Text)), 0, 0) & " "
         If Trim(bkacctbox.Text) <> "" Then custbank0.CustBankActName0 = BCaseF(LCase(Trim(bkacctbox.Text)), 0, 0) & " "
         ' Only the text after the last ")" is kept. With no ")", LastIndexOf gives -1, so istart
         ' is 0 and the whole text is kept.
-        istart = desbox.Text.LastIndexOf(")") + 1
+        Dim istart As Integer = desbox.Text.LastIndexOf(")") + 1
         If Trim(desbox.Text) <> "" Then custbank0.description0 = BCaseF(LCase(Trim(desbox.Text.Substring(istart))), 0, 0) & " "
-        rwmod.saveone(Var0 & "ANamebank.bw1", 0, custrecnum, 14, 128)
+        rwmod.saveone("ANamebank.bw1", 0, custrecnum, 14, 128)
         If Val(amtbox.Text) = 0 Then
             MsgBox(" You can not continue without an Amount ")
             amtbox.Focus()
@@ -91,7 +91,7 @@ Partial Public Class Payform
                 IvTopRec0.Stat0 = "P"
                 If Trim(IvTopRec0.pda0) = "Done" And resync = 1 Then resync = 1 : IvTopRec0.pda0 = "Sync"
                 IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
-                IvTopRec0.IDay0 = Format(Val(daybox.Text), "00") : IvTopRec0.IMonth0 = Left(filedate0, 2) : IvTopRec0.IYear0 = Right(filedate0, 4)
+                IvTopRec0.IDay0 = Format(Val(daybox.Text), "00") : IvTopRec0.IMonth0 = Strings.Left(filedate0, 2) : IvTopRec0.IYear0 = Strings.Right(filedate0, 4)
             Else
                 ' The amount applied here is outstanding minus shortfall. For example, 70 - 20
                 ' adds 50 to PartPaid. Stat is not set to "P", so the invoice stays open.
@@ -105,7 +105,7 @@ Partial Public Class Payform
             IvTopRec0.PartPaid0 = "0.00" : IvTopRec0.Stat0 = "P"
             If Trim(IvTopRec0.pda0) = "Done" And resync = 1 Then resync = 1 : IvTopRec0.pda0 = "Sync"
             ' filedate0 holds the month in its first two characters and the year in its last four.
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text) : IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") : IvTopRec0.IMonth0 = Left(filedate0, 2) : IvTopRec0.IYear0 = Right(filedate0, 4)
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text) : IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") : IvTopRec0.IMonth0 = Strings.Left(filedate0, 2) : IvTopRec0.IYear0 = Strings.Right(filedate0, 4)
         End If
         ' For 2 to 25 invoices, the list of invoice numbers goes onto spare lines. Each line takes
         ' 15 characters as the part number and 45 as the name. Characters 61-120 take a second
@@ -121,7 +121,7 @@ Partial Public Class Payform
         ' Ledger fields are fixed width. Mid(x & Space(n), 1, n) pads or cuts each value to n
         ' characters.
         LEDrec0.cat0 = Trim(Format(Val(catnumlabel.Text), "000"))
-        LEDrec0.mon0 = Left(filedate0, 2)
+        LEDrec0.mon0 = Strings.Left(filedate0, 2)
         ' For example, record 27 becomes the prefix plus "0027".
         LEDrec0.inv0 = ivpayaray0(0).IPre0 & Format(Val(ivpayaray0(0).recordnum0), "0000")
         Call Trim(ivpayaray0(0).order0)
@@ -144,7 +144,7 @@ Partial Public Class Payform
         LEDrec0.crdate0 = Mid(Trim(creatbox.Text), 1, 4) & Mid(Trim(creatbox.Text), 6, 2)
         ' An empty entry, or a year before 2000, falls back to the first invoice's year and month.
         If Trim(LEDrec0.crdate0) = "" Or Val(Mid(LEDrec0.crdate0, 1, 4)) < 2000 Then LEDrec0.crdate0 = ivpayaray0(0).IYear0 & ivpayaray0(0).IMonth0 : MsgBox(" Creation Date was reset to " & ivpayaray0(0).IYear0 & "-" & ivpayaray0(0).IMonth0)
-        LEDrec0.year0 = Right(filedate0, 4)
+        LEDrec0.year0 = Strings.Right(filedate0, 4)
         LEDrec0.bankname0 = BCaseF(LCase(Trim(bknamebox.Text)), 0, 0) & " "
         LEDrec0.branchdep0 = BCaseF(LCase(Trim(bkbranchbox.Text)), 0, 0) & " "
         LEDrec0.accountdep0 = BCaseF(LCase(Trim(bkacctbox.Text)), 0, 0) & " "
@@ -158,7 +158,7 @@ Partial Public Class Payform
         LEDrec0.colltotrecnum0 = "     "
         LEDrec0.spare10 = " "
         'create Ledger record
-        rwmod.FindEmptyLedRec(filedate0 & ".LG3", H, ledrecnum, LedLn)
+        rwmod.FindEmptyLedRec(filedate0 & ".LG3", H, ledrecnum, 320)
         ' H = 0 means no free ledger slot was found. The function leaves before the invoice is
         ' saved.
         If H = 0 Then
@@ -168,7 +168,7 @@ Partial Public Class Payform
         custrecnum = Val(IvTopRec0.Actnum0)
         ' Account numbers of 1 or less earn no points.
         If custrecnum > 1 Then
-            rwmod.loadone(Var0 & "Anamedata.bw3", N0, custrecnum, CustLen0Len, custln)
+            rwmod.loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
             ' Points are added only for point-earning customers, and only when this invoice is now
             ' paid.
             If custrec0.pointYN0 = "1" And IvTopRec0.Stat0 = "P" Then 'if invoic yiedls points these ar non stock retuns only
@@ -176,12 +176,12 @@ Partial Public Class Payform
                     MsgBox("THIS SUPPLIER IS TAGGED AS IN USE BY ANOTHER USER PLEASE CHECK" & vbCr & "THAT NO OTHER USER HAS THIS RECORD OPEN " & vbCr & _
                                 "Press OK if safe.", MsgBoxStyle.Information)
                     ' Reloading after the warning uses the latest saved balance.
-                    rwmod.loadone(Var0 & "Anamedata.bw3", N0, custrecnum, CustLen0Len, custln)
+                    rwmod.loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
                 End If
                 ' The invoice's points are added, and the lock tag is cleared when the record is
                 ' saved.
                 tot = Val(IvTopRec0.pointBAL0) : custrec0.pointBAL0 = Format(Val(custrec0.pointBAL0) + tot, "0") : custrec0.locktag0 = 0
-                rwmod.saveone(Var0 & "Anamedata.bw3", N0, custrecnum, CustLen0Len, custln)
+                rwmod.saveone("Anamedata.bw3", 0, custrecnum, 10, custln)
             End If
         End If
         'save the file with new totals and details
@@ -193,26 +193,26 @@ Partial Public Class Payform
             ' paid, because any shortfall sits on that one.
             For I = 1 To Paycount
                 If Pre = ivpayaray0(I).IPre0 And InvNumber = Val(ivpayaray0(I).recordnum0) Then Continue For
-                rwmod.loadone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), IvTopLn)
+                rwmod.loadone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), 20, IvTopLn)
                 ' After the warning the record is reloaded, and its lock is cleared when it is
                 ' saved.
-                If IvTopRec0.locktag0 = "1" Then MsgBox("Invoice " & ivpayaray0(I).IPre0 & Val(ivpayaray0(I).recordnum0).ToString & " May be Open to Edit by Another User PLESAE CHECK! if so close before pressing OK", MsgBoxStyle.Exclamation, "Please Check Network Users") : rwmod.loadone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), IvTopLn) : IvTopRec0.locktag0 = "0"
+                If IvTopRec0.locktag0 = "1" Then MsgBox("Invoice " & ivpayaray0(I).IPre0 & Val(ivpayaray0(I).recordnum0).ToString & " May be Open to Edit by Another User PLESAE CHECK! if so close before pressing OK", MsgBoxStyle.Exclamation, "Please Check Network Users") : rwmod.loadone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), 20, IvTopLn) : IvTopRec0.locktag0 = "0"
                 IvTopRec0.PartPaid0 = "0.00" : IvTopRec0.Stat0 = "P" 'this is to make sure any stock profroma is posted
                 If Trim(IvTopRec0.pda0) = "Done" And resync = 1 Then IvTopRec0.pda0 = "Sync"
-                IvTopRec0.PaymentType0 = Trim(cqhbox.Text) : IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") : IvTopRec0.IMonth0 = Left(filedate0, 2) : IvTopRec0.IYear0 = Right(filedate0, 4)
-                rwmod.saveone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), IvTopLn)
+                IvTopRec0.PaymentType0 = Trim(cqhbox.Text) : IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") : IvTopRec0.IMonth0 = Strings.Left(filedate0, 2) : IvTopRec0.IYear0 = Strings.Right(filedate0, 4)
+                rwmod.saveone(ivpayaray0(I).IPre0 & "invtop.iv3", InvEndi, Val(ivpayaray0(I).recordnum0), 20, IvTopLn)
                 'do supplier point here
                 custrecnum = Val(IvTopRec0.Actnum0)
                 If custrecnum > 1 And IvTopRec0.Stat0 = "P" Then
-                    rwmod.loadone(Var0 & "Anamedata.bw3", 0, custrecnum, CustLen0Len, custln)
+                    rwmod.loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
                     If custrec0.pointYN0 = "1" Then
                         If custrec0.locktag0 = "1" Then
                             MsgBox("THIS SUPPLIER IS TAGGED AS IN USE BY ANOTHER USER PLEASE CHECK" & vbCr & "THAT NO OTHER USER HAS THIS RECORD OPEN " & vbCr & _
                                         "Press OK if safe.", MsgBoxStyle.Information)
-                            rwmod.loadone(Var0 & "Anamedata.bw3", 0, custrecnum, CustLen0Len, custln)
+                            rwmod.loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
                         End If
                         tot = Val(IvTopRec0.pointBAL0) : custrec0.pointBAL0 = Format(Val(custrec0.pointBAL0) + tot, "0") : custrec0.locktag0 = 0
-                        rwmod.saveone(Var0 & "Anamedata.bw3", 0, custrecnum, CustLen0Len, custln)
+                        rwmod.saveone("Anamedata.bw3", 0, custrecnum, 10, custln)
                     End If
                 End If
             Next

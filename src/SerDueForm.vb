@@ -574,19 +574,19 @@ cantcopy:
     End Sub
 
     Private Sub upBut_MouseDown(sender As Object, e As MouseEventArgs) Handles upBut.MouseDown
-        keyRepeat("{UP}", servList)
+        keyRepeat("{UP}", servList, Nothing)
     End Sub
 
     Private Sub DnBut_MouseDown(sender As Object, e As MouseEventArgs) Handles DnBut.MouseDown
-        keyRepeat("{DOWN}", servList)
+        keyRepeat("{DOWN}", servList, Nothing)
     End Sub
 
     Private Sub PUpBut_MouseDown(sender As Object, e As EventArgs) Handles PUpBut.MouseDown
-        keyRepeat("{PGUP}", servList)
+        keyRepeat("{PGUP}", servList, Nothing)
     End Sub
 
     Private Sub PDnBut_MouseDown(sender As Object, e As EventArgs) Handles PDnBut.MouseDown
-        keyRepeat("{PGDN}", servList)
+        keyRepeat("{PGDN}", servList, Nothing)
     End Sub
 
     Private Sub upBut_MouseUp(sender As Object, e As MouseEventArgs) Handles upBut.MouseUp, DnBut.MouseUp, PDnBut.MouseUp, LeftBut.MouseUp, RighBut.MouseUp, PUpBut.MouseUp
@@ -602,11 +602,11 @@ cantcopy:
     End Sub
 
     Private Sub LeftBut_MouseDown(sender As Object, e As MouseEventArgs) Handles LeftBut.MouseDown
-        keyRepeat("{LEFT}", servList)
+        keyRepeat("{LEFT}", servList, Nothing)
     End Sub
 
     Private Sub RighBut_MouseDown(sender As Object, e As MouseEventArgs) Handles RighBut.MouseDown
-        keyRepeat("{RIGHT}", servList)
+        keyRepeat("{RIGHT}", servList, Nothing)
     End Sub
 
 End Class

@@ -230,7 +230,7 @@ Partial Public Class ageForm
                 Else
                     invModule.Rub = Trim(invModule.IvTopRec0.name0)
                 End If
-                Printing.TextLongprint(e, invModule.Rub, 285, 80, BPosY)
+                Printing.TextLongprint(e, invModule.Rub, 285, 80, BPosY, 2, 12, 0)
                 BPosY = BPosY + 4
             End If
             ' ivlin is advanced before each line prints, so a page break resumes at the first
@@ -263,18 +263,18 @@ Partial Public Class ageForm
                         ' alone here. The other branch joins them with " - ".
                         If Trim(invModule.ivlist0(invModule.ivlin).FileName0) <> "" Or Mid(invModule.ivlist0(invModule.ivlin).partnum0, 1, 1) = ">" Then
                             invModule.Rub = RTrim(invModule.ivlist0(invModule.ivlin).partname0)
-                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY)
+                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY, 2, 10, 0)
                         Else
                             invModule.Rub = RTrim(invModule.ivlist0(invModule.ivlin).partnum0 & invModule.ivlist0(invModule.ivlin).partname0)
-                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY)
+                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY, 2, 10, 0)
                         End If
                     Else
                         If Trim(invModule.ivlist0(invModule.ivlin).FileName0) <> "" Or Mid(invModule.ivlist0(invModule.ivlin).partnum0, 1, 1) = ">" Then
                             invModule.Rub = RTrim(Trim(invModule.ivlist0(invModule.ivlin).partnum0) & " - " & invModule.ivlist0(invModule.ivlin).partname0)
-                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY)
+                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY, 2, 10, 0)
                         Else
                             invModule.Rub = RTrim(invModule.ivlist0(invModule.ivlin).partnum0 & invModule.ivlist0(invModule.ivlin).partname0)
-                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY)
+                            Printing.TextLongprint(e, invModule.Rub, 290, 80, BPosY, 2, 10, 0)
                         End If
                     End If
                 End If

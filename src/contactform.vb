@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' Edits the five contact slots in contactaray.cLine(0 to 4). Changes stay in that shared array.
+''' Edits the five contact slots in contactaray0.cLine0(0 to 4). Changes stay in that shared array.
 ''' Only tab switches and Exit Save write the boxes back to it.
 ''' </summary>
 Public Class contactform
@@ -40,32 +40,32 @@ Public Class contactform
                 Ctypebox.Enabled = True
                 ' The "&n" prefix keeps Alt+1 to Alt+5 as shortcuts when a tab shows the position
                 ' instead of "CONTACT".
-                If Trim(contactaray.cLine(0).cposition) <> "" Then
-                    tabBut1.Text = "&1 " & Trim(contactaray.cLine(0).cposition)
+                If Trim(contactaray0.cLine0(0).cposition0) <> "" Then
+                    tabBut1.Text = "&1 " & Trim(contactaray0.cLine0(0).cposition0)
                 Else
                     tabBut1.Text = "&1 CONTACT"
                 End If
 
-                If Trim(contactaray.cLine(1).cposition) <> "" Then
-                    tabBut2.Text = "&2 " & Trim(contactaray.cLine(1).cposition)
+                If Trim(contactaray0.cLine0(1).cposition0) <> "" Then
+                    tabBut2.Text = "&2 " & Trim(contactaray0.cLine0(1).cposition0)
                 Else
                     tabBut2.Text = "&2 CONTACT"
                 End If
 
-                If Trim(contactaray.cLine(2).cposition) <> "" Then
-                    tabBut3.Text = "&3 " & Trim(contactaray.cLine(2).cposition)
+                If Trim(contactaray0.cLine0(2).cposition0) <> "" Then
+                    tabBut3.Text = "&3 " & Trim(contactaray0.cLine0(2).cposition0)
                 Else
                     tabBut3.Text = "&3 CONTACT"
                 End If
 
-                If Trim(contactaray.cLine(3).cposition) <> "" Then
-                    tabBut4.Text = "&4 " & Trim(contactaray.cLine(3).cposition)
+                If Trim(contactaray0.cLine0(3).cposition0) <> "" Then
+                    tabBut4.Text = "&4 " & Trim(contactaray0.cLine0(3).cposition0)
                 Else
                     tabBut4.Text = "&4 CONTACT"
                 End If
 
-                If Trim(contactaray.cLine(4).cposition) <> "" Then
-                    tabBut5.Text = "&5 " & Trim(contactaray.cLine(4).cposition)
+                If Trim(contactaray0.cLine0(4).cposition0) <> "" Then
+                    tabBut5.Text = "&5 " & Trim(contactaray0.cLine0(4).cposition0)
                 Else
                     tabBut5.Text = "&5 CONTACT"
                 End If
@@ -73,7 +73,7 @@ Public Class contactform
                 ' The first slot with ctag "1" becomes the shown slot. If no slot is the default,
                 ' cindex keeps its value from the last showing.
                 For I = 0 To 4
-                    If contactaray.cLine(I).ctag = "1" Then
+                    If contactaray0.cLine0(I).ctag0 = "1" Then
                         cindex = I
                         GoTo 1
                     End If
@@ -127,18 +127,18 @@ Public Class contactform
                 tabBut5.BackColor = Color.Khaki
             End If
 
-            Contactbox.Text = Trim(contactaray.cLine(cindex).contactname)
-            positionBox.Text = Trim(contactaray.cLine(cindex).cposition)
-            phbox.Text = Trim(contactaray.cLine(cindex).cph)
-            Faxbox.Text = Trim(contactaray.cLine(cindex).cfax)
-            mobBox.Text = Trim(contactaray.cLine(cindex).cMOB)
-            EmailBox.Text = Trim(contactaray.cLine(cindex).cemail)
+            Contactbox.Text = Trim(contactaray0.cLine0(cindex).contactname0)
+            positionBox.Text = Trim(contactaray0.cLine0(cindex).cposition0)
+            phbox.Text = Trim(contactaray0.cLine0(cindex).cph0)
+            Faxbox.Text = Trim(contactaray0.cLine0(cindex).cfax0)
+            mobBox.Text = Trim(contactaray0.cLine0(cindex).cMOB0)
+            EmailBox.Text = Trim(contactaray0.cLine0(cindex).cemail0)
 
 
-            emaillinkBox.Text = Trim(contactaray.cLine(cindex).cemaillink)
+            emaillinkBox.Text = Trim(contactaray0.cLine0(cindex).cemaillink0)
 
 
-            If contactaray.cLine(cindex).ctag = "1" Then
+            If contactaray0.cLine0(cindex).ctag0 = "1" Then
                 contactdefaultCk.Checked = True
             Else
                 contactdefaultCk.Checked = False
@@ -147,7 +147,7 @@ Public Class contactform
             ' Val turns ctype into an index into Ctypebox's six items, None to Statement. An empty
             ' or non-numeric ctype gives 0 (None). A value outside 0 to 5 makes SelectedIndex
             ' throw.
-            Ctypebox.SelectedIndex = Val(contactaray.cLine(cindex).ctype)
+            Ctypebox.SelectedIndex = Val(contactaray0.cLine0(cindex).ctype0)
 
             ' conpos picks the field to focus: 1 position, 2 name, 3 phone, 4 fax, 5 mobile, 6
             ' email. Any other value leaves focus where it was set above.
@@ -189,22 +189,22 @@ Public Class contactform
     Private Sub savecontacts(ByVal num As Integer)
 
 
-        contactaray.cLine(num).contactname = Trim(Contactbox.Text) & Chr(32)
-        contactaray.cLine(num).cposition = Trim(positionBox.Text) & Chr(32)
-        contactaray.cLine(num).cph = Trim(phbox.Text) & Chr(32)
-        contactaray.cLine(num).cfax = Trim(Faxbox.Text) & Chr(32)
-        contactaray.cLine(num).cMOB = Trim(mobBox.Text) & Chr(32)
+        contactaray0.cLine0(num).contactname0 = Trim(Contactbox.Text) & Chr(32)
+        contactaray0.cLine0(num).cposition0 = Trim(positionBox.Text) & Chr(32)
+        contactaray0.cLine0(num).cph0 = Trim(phbox.Text) & Chr(32)
+        contactaray0.cLine0(num).cfax0 = Trim(Faxbox.Text) & Chr(32)
+        contactaray0.cLine0(num).cMOB0 = Trim(mobBox.Text) & Chr(32)
 
-        contactaray.cLine(num).cemail = Trim(EmailBox.Text) & Chr(32)
+        contactaray0.cLine0(num).cemail0 = Trim(EmailBox.Text) & Chr(32)
 
         If contactdefaultCk.Checked = True Then
-            contactaray.cLine(num).ctag = "1"
+            contactaray0.cLine0(num).ctag0 = "1"
         Else
-            contactaray.cLine(num).ctag = "0"
+            contactaray0.cLine0(num).ctag0 = "0"
         End If
-        contactaray.cLine(num).ctype = Ctypebox.SelectedIndex.ToString
+        contactaray0.cLine0(num).ctype0 = Ctypebox.SelectedIndex.ToString
 
-        contactaray.cLine(num).cemaillink = Trim(emaillinkBox.Text) & Chr(32)
+        contactaray0.cLine0(num).cemaillink0 = Trim(emaillinkBox.Text) & Chr(32)
     End Sub
 
 
@@ -229,21 +229,21 @@ Public Class contactform
         sender.Height = 35
         sender.BackColor = Color.Khaki
 
-        Contactbox.Text = Trim(contactaray.cLine(num).contactname)
-        positionBox.Text = Trim(contactaray.cLine(num).cposition)
-        phbox.Text = Trim(contactaray.cLine(num).cph)
-        Faxbox.Text = Trim(contactaray.cLine(num).cfax)
-        mobBox.Text = Trim(contactaray.cLine(num).cMOB)
-        EmailBox.Text = Trim(contactaray.cLine(num).cemail)
+        Contactbox.Text = Trim(contactaray0.cLine0(num).contactname0)
+        positionBox.Text = Trim(contactaray0.cLine0(num).cposition0)
+        phbox.Text = Trim(contactaray0.cLine0(num).cph0)
+        Faxbox.Text = Trim(contactaray0.cLine0(num).cfax0)
+        mobBox.Text = Trim(contactaray0.cLine0(num).cMOB0)
+        EmailBox.Text = Trim(contactaray0.cLine0(num).cemail0)
 
-        If contactaray.cLine(num).ctag = "1" Then
+        If contactaray0.cLine0(num).ctag0 = "1" Then
             contactdefaultCk.Checked = True
         Else
             contactdefaultCk.Checked = False
         End If
 
-        Ctypebox.SelectedIndex = Val(contactaray.cLine(num).ctype)
-        emaillinkBox.Text = Trim(contactaray.cLine(num).cemaillink)
+        Ctypebox.SelectedIndex = Val(contactaray0.cLine0(num).ctype0)
+        emaillinkBox.Text = Trim(contactaray0.cLine0(num).cemaillink0)
 
     End Sub
 
@@ -307,9 +307,9 @@ Public Class contactform
 
         If contactdefaultCk.Checked = True Then
             For I = 0 To 4
-                contactaray.cLine(I).ctag = "0"
+                contactaray0.cLine0(I).ctag0 = "0"
             Next
-            contactaray.cLine(cindex).ctag = "1"
+            contactaray0.cLine0(cindex).ctag0 = "1"
         End If
 
     End Sub
@@ -385,7 +385,7 @@ Public Class contactform
 
     ''' <summary>
     ''' The shown slot is not saved here. Edits made since the last tab switch are not written to
-    ''' contactaray.
+    ''' contactaray0.
     ''' </summary>
     Private Sub okbut_Click(sender As Object, e As EventArgs) Handles okbut.Click
 
@@ -457,7 +457,7 @@ Public Class contactform
     Private Sub phbox_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles phbox.MouseDoubleClick, mobBox.MouseDoubleClick, Faxbox.MouseDoubleClick
         ' The port and baud come from pinSetup and are trimmed. The number is passed exactly as it
         ' appears in the box.
-        Call DialComPort(Trim(pinSetup.PhComPort), Trim(pinSetup.PhBaudRate), sender.text)
+        Call DialComPort(Trim(pinSetup0.PhComPort0), Trim(pinSetup0.PhBaudRate0), sender.text)
     End Sub
 
 End Class

@@ -21,8 +21,8 @@ Partial Public Class custForm
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Serviceman's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0))
             User0(H + 1).userEmail0 = Rub
-            salesCombo.Items.Item(H) = User0.Item(H + 1).userNum0 & " - " & User0.Item(H + 1).username0
-            serviceCombo.Items.Item(H) = User0.Item(H + 1).userNum0 & " - " & User0.Item(H + 1).username0
+            salesCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
+            serviceCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
         End If
         saveNoPath(memoPath & "UserName" & "6.fil", 0, H + 1, 4, Userln)
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class custForm
         InvNumber = CInt(Val(Mid(custrec0.lastinv0, 2, Len(custrec0.lastinv0) - 1)))
         loadone(Pre & "invtop.iv3", InvEndi, 1, 0, IvTopLn)
         ' An invoice number above InvEndi ends the handler before loadInvoice runs.
-        If InvNumber > InvEndi Then MsgBox("Invoice Number was found!", vbCritical, " ") : Exit Sub
+        If InvNumber > InvEndi Then MsgBox("Invoice Number was not found!", vbCritical, " ") : Exit Sub
         Call RecentListAadd()
         loadInvoice(Pre, InvNumber)
         invreturn = 2

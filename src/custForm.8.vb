@@ -284,7 +284,7 @@ L0:     Beep()
             For I = 1 To custtempendi
                 ' Numbers are compared as 5-character zero-padded strings, so typed "12" becomes
                 ' "00012".
-                If Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
+                If Strings.Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
                     custlistnum = I
                     repeat = 0
                     Exit For

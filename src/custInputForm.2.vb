@@ -107,7 +107,7 @@ Partial Public Class custInputForm
         custForm.custlist.Focus()
         Hide()
     End Sub
-    Private Sub texitbut_Click(sender As Object, e As EventArgs) Handles texitbut.Click
+    Private Sub texitbut_Click(sender As Object, e As EventArgs) Handles texitbut.Click, exitbut.Click
         If CUSTNEW = 1 Then
             Dim answer As Integer
             answer = MsgBox("You are about to delete this NEW Contact" + Chr(13) + "Press Yes to delete record", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
@@ -148,7 +148,7 @@ Partial Public Class custInputForm
         End If
     End Sub
 
-    Private Sub inputform_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub inputform_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         If e.KeyData = Keys.Escape Then
             texitbut_Click(0, e)
@@ -170,7 +170,7 @@ Partial Public Class custInputForm
         Me.Height = 670
         Me.Width = 852
     End Sub
-    Private Sub exitbut_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub exitbut_MouseEnter(sender As Object, e As EventArgs) Handles exitbut.MouseEnter
 
         helpbox.Text = sender.tag
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class custInputForm
         Pcodebox1.Text = PcodeBox2.Text
         PcodeBox2.Text = Rub
     End Sub
-    Private Sub Pcodebox1_Enter(sender As Object, e As EventArgs)
+    Private Sub Pcodebox1_Enter(sender As Object, e As EventArgs) Handles Pcodebox1.Enter
 
         If Trim(Pcodebox1.Text) = "" Then
             For I = 1 To custendi
@@ -252,7 +252,7 @@ Partial Public Class custInputForm
             Next
         End If
     End Sub
-    Private Sub PcodeBox2_Enter(sender As Object, e As EventArgs)
+    Private Sub PcodeBox2_Enter(sender As Object, e As EventArgs) Handles PcodeBox2.Enter
 
         If Trim(PcodeBox2.Text) = "" Then
             ' When both cities match, the first postcode is copied without searching other
@@ -264,11 +264,11 @@ Partial Public Class custInputForm
             Next
         End If
     End Sub
-    Private Sub AddressBox2_Enter(sender As Object, e As EventArgs)
+    Private Sub AddressBox2_Enter(sender As Object, e As EventArgs) Handles AddressBox2.Enter
 
         If UCase(AddressBox2.Text) = "" Then AddressBox2.Text = Trim(Addressbox1.Text)
     End Sub
-    Private Sub cityBox2_Enter(sender As Object, e As EventArgs)
+    Private Sub cityBox2_Enter(sender As Object, e As EventArgs) Handles cityBox2.Enter
         If UCase(cityBox2.Text) = "" Then cityBox2.Text = Trim(citybox1.Text)
     End Sub
 

@@ -62,7 +62,7 @@ Partial Public Class custInputForm
         C1Spell1.CheckTyping(namebox)
     End Sub
 
-    Private Sub Contactbox_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Contactbox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Contactbox.Enter
         C1Spell1.CheckTyping(Contactbox)
     End Sub
 

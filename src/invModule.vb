@@ -23,6 +23,7 @@ Module invModule
     Public J As Int32
     Public K As Int32
     Public P As Int32
+    Public p2 As Int32
     Public Q As Int32
     Public N As Int32
     Public CNT As Int32

@@ -172,7 +172,7 @@ Partial Public Class listForm
                 If Trim(ivlist0(I).FileName0) = "" Then
                     ' A trailing space on partnum0 keeps a space before the name: "AB " and
                     ' "Widget" give "AB Widget", while "AB" gives "ABWidget".
-                    If Right(ivlist0(I).partnum0, 1) = " " Then
+                    If Strings.Right(ivlist0(I).partnum0, 1) = " " Then
                         XMLFILE.Write(" Description1=""" & xmlclean(Trim(ivlist0(I).partnum0) & " " & Rub) & """")
                     Else
                         XMLFILE.Write(" Description1=""" & xmlclean(LTrim(ivlist0(I).partnum0) & Rub) & """")

@@ -283,7 +283,7 @@ Partial Public Class partInputForm
         If stopCk = 1 Then Exit Sub
         If RollbackCk.CheckState = CheckState.Checked Then
             ' The rollback number is month * 31 + day, so month 3 day 5 gives 98.
-            RBackNum.Text = Trim(Str((Month(Now) * 31) + Day(Now)))
+            RBackNum.Text = Trim(Str((Month(Now) * 31) + DateAndTime.Day(Now)))
             Beep()
             ' Checking stores the current prices, and unchecking writes the stored ones back. Str
             ' puts a leading space before positive numbers, so Trim removes it.

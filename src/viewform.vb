@@ -111,8 +111,7 @@ Partial Public Class viewform
         ' Puts the working directory back to the one captured at the start of the export.
         ChDir(savedir)
         exportboxs = 1 : emailType = 0
-        ' This loop runs until a page routine sets pageNum to zero, so it depends on the selected
-        ' viewtype's routine doing that.
+        ' This loop runs until a page routine sets pageNum to zero; every viewtype has its routine here.
         While pageNum <> 0
             If viewtype = 0 Then listForm.PrintSTDformData(GraphicsWrapper)
             If viewtype = 1 Then listForm.PrintcutformData(GraphicsWrapper)
@@ -126,6 +125,8 @@ Partial Public Class viewform
             If viewtype = 5 Then listForm.printJoblist(GraphicsWrapper)
             If viewtype = 6 Then listForm.Printbackpage(GraphicsWrapper)
             If viewtype = 7 Then listForm.PrintTotalspage(GraphicsWrapper)
+            If viewtype = 8 Or viewtype = 9 Then listForm.PrintTotalslist(GraphicsWrapper)
+            If viewtype = 15 Then custForm.stickerprint(GraphicsWrapper)
             ' When more pages follow, the current page is closed and a new one opened. The last
             ' page opened is closed after the loop.
             If pageNum > 0 Then exportX.EndPage() : exportX.BeginPage()
