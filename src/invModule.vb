@@ -83,8 +83,8 @@ Module invModule
     Public password As Int32
     Public loadtest As Int32
     Public current() As Decimal
-    Public Due() As Decimal
-    Public overDue() As Decimal
+    Public Due(0) As Decimal
+    Public overDue(0) As Decimal
     Public Ovduecnt As Decimal
     Public Duecnt As Decimal
 

@@ -1,0 +1,3 @@
+Public Class MemoNewForm
+
+End Class

@@ -1,0 +1,223 @@
+' Invoice entry (InvTopForm) and payment (Payform): a stock part put on an invoice and saved, a part
+' payment to the ledger, a quote turned into an invoice, and the hot key editor.
+Public Class InvoiceEntryTests
+
+    ''' <summary>A data folder holding part 1 of Stock.Pbr (P100, cost 10, sell 22 with 10% tax,
+    ''' 10 in stock) and invoice A1 (cash account) with the status given, held in memory as saved.</summary>
+    Private Sub Setup(stat As String)
+        TestEnv.Fresh()
+        loaddate()
+        ReDim Due(1)
+        ReDim overDue(1)
+        AllSetup0.TaxBeforMarkup0 = "0"
+        AllSetup0.gstaccrual0 = "0"
+        CompSetup0.Isoundoff0 = "1"
+        CompSetup0.IDrawPrint0 = "0"
+        CompSetup0.WeightCalc0 = "0"
+        CompSetup0.round0 = "0"
+        CompSetup0.PartFileName0 = "Stock"
+        pinSetup0.pinChangeIv0 = "0"
+        newinvtag = 0
+        checkstop = 0
+
+        partrec0 = New Partrec
+        partrec0.recordNum0 = "1"
+        partrec0.partnum0 = "P100"
+        partrec0.partname0 = "Widget"
+        partrec0.cost0 = "10"
+        partrec0.Retail0 = "22"
+        partrec0.tax0 = "10"
+        partrec0.TaxBeforMarkup0 = "0"
+        partrec0.Stock0 = "10"
+        saveone("Stock.Pbr", 0, 1, 1, 448)
+
+        IvTopRec0 = New InvTop
+        IvTopRec0.IPre0 = "A"
+        IvTopRec0.recordnum0 = "1"
+        IvTopRec0.Actnum0 = "1"
+        IvTopRec0.name0 = "Cash Sale"
+        IvTopRec0.Stat0 = stat
+        IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0
+        IvTopRec0.invTotal0 = "0.00"
+        IvTopRec0.PartPaid0 = "0.00"
+        IvTopRec0.JobStat0 = "0"
+        IvTopRec0.pda0 = "None"
+        IvTopRec0.locktag0 = "0"
+        For i As Integer = 1 To 80
+            ivlist0(i) = New InvLine
+            IvListOrig0(i) = New InvLine
+        Next
+        Pre = "A"
+        InvNumber = 1
+        saveInvoice(Pre, InvNumber)
+    End Sub
+
+    ''' <summary>Runs a Private Sub or handler of a form, as its button or the program would.</summary>
+    Private Shared Sub Run(f As Object, name As String)
+        Dim m = f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        m.Invoke(f, If(m.GetParameters().Length = 0, Nothing, New Object() {f, EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>The invoice screen shown and opened for editing, with the Stock file loaded.</summary>
+    Private Shared Function OpenForEdit() As InvTopForm
+        Dim f As New InvTopForm()
+        f.Show()
+        Application.DoEvents()
+        Run(f, "editBut_Click")
+        f.fileBox.Text = "Stock"
+        f.loadparts()
+        ' No quantity, price or discount prompts; retail price.
+        f.askQutCk.Checked = False
+        f.AskPriceCk.Checked = False
+        f.AskDisCk.Checked = False
+        f.RetailCk.Checked = True
+        Return f
+    End Function
+
+    ''' <summary>The pay screen for invoice A1 as PayInvBut_Click fills it: one entry holding the
+    ''' balance given.</summary>
+    Private Shared Function OpenPay(balance As String) As Payform
+        ReDim ivpayaray0(1)
+        ivpayaray0(0) = IvTopRec0
+        ivpayaray0(0).invTotal0 = balance
+        ivpayaray0(0).invtaxtot0 = GettaxonsubF(Val(balance), Val(IvTopRec0.invTotal0), Val(IvTopRec0.invtaxtot0)).ToString
+        ivpayaray0(0).PartPaid0 = "0 "
+        Paycount = 1
+        Dim pf As New Payform()
+        pf.multbut.Enabled = False
+        pf.Show()
+        Application.DoEvents()
+        Return pf
+    End Function
+
+    Private Shared Function ReadLedger(file As String, rec As Integer) As LedReccord
+        Dim led As New LedReccord
+        Dim n As Integer = FreeFile()
+        FileOpen(n, NetPath & file, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 320)
+        FileGet(n, led, rec)
+        FileClose(n)
+        Return led
+    End Function
+
+    <Fact>
+    Public Sub PartFromStockFileIsSavedWithTotalsAndTax()
+        Setup("N")
+        Dim f = OpenForEdit()
+        partrecnum = 1
+        Row = 1
+        Run(f, "AddPartToInv")
+        Run(f, "SaveBut_Click")
+        f.Close()
+
+        IvTopRec0 = New InvTop
+        ivlist0(1) = New InvLine
+        loadInvoice("A", 1)
+        Assert.Equal("P100", Trim(ivlist0(1).partnum0))
+        Assert.Equal("Stock", Trim(ivlist0(1).FileName0))
+        Assert.Equal(1.0, Val(ivlist0(1).Qty0))
+        Assert.Equal("22.00", Trim(IvTopRec0.invTotal0))
+        Assert.Equal("2.00", Trim(IvTopRec0.invtaxtot0))
+    End Sub
+
+    <Fact>
+    Public Sub PartIsNotAddedToAPaidInvoice()
+        Setup("P")
+        Dim f As New InvTopForm()
+        f.Show()
+        Application.DoEvents()
+        partrecnum = 1
+        Row = 1
+        Run(f, "AddPartToInv")
+        f.Close()
+        Assert.Equal("", Trim(ivlist0(1).partnum0))
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("Paid Invoices can not be Added"))
+    End Sub
+
+    <Fact>
+    Public Sub PartPaymentWritesLedgerAndLeavesRestOwing()
+        Setup("N")
+        IvTopRec0.invTotal0 = "110.00"
+        IvTopRec0.invtaxtot0 = "10.00"
+        saveInvoice("A", 1)
+        Dim pf = OpenPay("110")
+        pf.amtbox.Text = "50"
+        TestEnv.Answer = DialogResult.Yes   ' Yes = part payment
+        Run(pf, "okbut_Click")
+        pf.Close()
+
+        Assert.NotEqual(0, H)
+        Dim led = ReadLedger(filedate0 & ".LG3", ledrecnum)
+        Assert.Equal("A0001", Trim(led.inv0))
+        Assert.Equal(50.0, Val(led.RecTot0))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("N", IvTopRec0.Stat0)
+        Assert.Equal(60.0, Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0))
+    End Sub
+
+    <Fact>
+    Public Sub ShortfallBiggerThanTheInvoiceBalanceStopsThePayment()
+        Setup("N")
+        IvTopRec0.invTotal0 = "110.00"
+        IvTopRec0.PartPaid0 = "80.00"
+        saveInvoice("A", 1)
+        ' The entry asks for 110 (as a list selection totals it) while the invoice owes only 30.
+        Dim pf = OpenPay("110")
+        pf.amtbox.Text = "20"
+        Run(pf, "okbut_Click")
+        pf.Close()
+
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("to small an amount"))
+        Assert.False(IO.File.Exists(NetPath & filedate0 & ".LG3"))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal(80.0, Val(IvTopRec0.PartPaid0))
+    End Sub
+
+    <Fact>
+    Public Sub QuoteChangedToInvoiceTakesStockOut()
+        Setup("Q")
+        ivlist0(1).recordNum0 = "1"
+        ivlist0(1).FileName0 = "Stock"
+        ivlist0(1).partnum0 = "P100"
+        ivlist0(1).partname0 = "Widget"
+        ivlist0(1).Qty0 = "3"
+        ivlist0(1).cost0 = "10"
+        ivlist0(1).Sell0 = "22"
+        ivlist0(1).tax0 = "10"
+        ivlist0(1).TaxBeforMarkup0 = "0"
+        IvTopRec0.PageLen0 = "1"
+        saveInvoice("A", 1)
+        Dim f = OpenForEdit()
+        TestEnv.Answer = DialogResult.Yes   ' reset the date, remove the stock
+        f.InvCk.Checked = True
+        Run(f, "SaveBut_Click")
+        f.Close()
+
+        loadone("Stock.Pbr", 0, 1, 1, 448)
+        Assert.Equal(7.0, Val(partrec0.Stock0))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("N", IvTopRec0.Stat0)
+    End Sub
+
+    <Fact>
+    Public Sub HotKeyEditorSavesTheKeyTheCallerNames()
+        TestEnv.Fresh()
+        ReDim hotkey0(170)
+        Dim f As New HotKeyEditForm()
+        f.hotindex = 45
+        f.Show()
+        f.captionBox.Text = "Bolts"
+        f.findBox.Text = "BLT"
+        f.findRb.Checked = True
+        f.discountCk.Checked = True
+        f.OK_Button.PerformClick()
+        f.Close()
+
+        ReDim hotkey0(170)
+        Loadhotkeys("hotkeys.fil", 0, hotln)
+        Assert.Equal("Bolts", Trim(hotkey0(45).caption0))
+        Assert.Equal("BLT", Trim(hotkey0(45).finddata0))
+        Assert.Equal("2", hotkey0(45).hotmode0)
+        Assert.Equal("1", hotkey0(45).discount0)
+    End Sub
+
+End Class
