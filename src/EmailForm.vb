@@ -860,7 +860,7 @@ Jmax2:  Me.Top = topp
         End Try
         ' Contacts are looked for beside the Documents folder. For example, "…\Documents" becomes
         ' "…\contacts".
-        pathname1 = pathname1.Remove(pathname1.LastIndexOf("\"))
+        pathname1 = pathname1.Remove(pathname1.LastIndexOfAny("\/".ToCharArray()))
         pathname1 = pathname1 & "\contacts"
 
         contactsPath = pathname1

@@ -8,94 +8,166 @@ Partial Class InvTopForm
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(InvTopForm))
-        Me.TextBox307 = New System.Windows.Forms.TextBox()
-        Me.TextBox308 = New System.Windows.Forms.TextBox()
-        Me.TextBox309 = New System.Windows.Forms.TextBox()
-        Me.TextBox310 = New System.Windows.Forms.TextBox()
-        Me.TextBox311 = New System.Windows.Forms.TextBox()
-        Me.TextBox312 = New System.Windows.Forms.TextBox()
-        Me.TextBox313 = New System.Windows.Forms.TextBox()
-        Me.TextBox314 = New System.Windows.Forms.TextBox()
-        Me.TextBox315 = New System.Windows.Forms.TextBox()
-        Me.TextBox316 = New System.Windows.Forms.TextBox()
-        Me.TextBox317 = New System.Windows.Forms.TextBox()
-        Me.TextBox318 = New System.Windows.Forms.TextBox()
-        Me.TextBox319 = New System.Windows.Forms.TextBox()
-        Me.TextBox320 = New System.Windows.Forms.TextBox()
-        Me.TextBox224 = New System.Windows.Forms.TextBox()
-        Me.TextBox225 = New System.Windows.Forms.TextBox()
-        Me.TextBox226 = New System.Windows.Forms.TextBox()
-        Me.TextBox227 = New System.Windows.Forms.TextBox()
-        Me.TextBox228 = New System.Windows.Forms.TextBox()
-        Me.TextBox229 = New System.Windows.Forms.TextBox()
-        Me.TextBox230 = New System.Windows.Forms.TextBox()
-        Me.TextBox231 = New System.Windows.Forms.TextBox()
-        Me.TextBox232 = New System.Windows.Forms.TextBox()
-        Me.TextBox233 = New System.Windows.Forms.TextBox()
-        Me.TextBox234 = New System.Windows.Forms.TextBox()
-        Me.TextBox235 = New System.Windows.Forms.TextBox()
-        Me.TextBox236 = New System.Windows.Forms.TextBox()
-        Me.TextBox237 = New System.Windows.Forms.TextBox()
-        Me.TextBox238 = New System.Windows.Forms.TextBox()
-        Me.TextBox239 = New System.Windows.Forms.TextBox()
-        Me.TextBox240 = New System.Windows.Forms.TextBox()
-        Me.TextBox221 = New System.Windows.Forms.TextBox()
-        Me.TextBox222 = New System.Windows.Forms.TextBox()
-        Me.TextBox223 = New System.Windows.Forms.TextBox()
-        Me.TextBox141 = New System.Windows.Forms.TextBox()
-        Me.TextBox142 = New System.Windows.Forms.TextBox()
-        Me.TextBox143 = New System.Windows.Forms.TextBox()
-        Me.TextBox144 = New System.Windows.Forms.TextBox()
-        Me.TextBox145 = New System.Windows.Forms.TextBox()
-        Me.TextBox146 = New System.Windows.Forms.TextBox()
-        Me.TextBox147 = New System.Windows.Forms.TextBox()
-        Me.TextBox148 = New System.Windows.Forms.TextBox()
-        Me.TextBox149 = New System.Windows.Forms.TextBox()
-        Me.TextBox150 = New System.Windows.Forms.TextBox()
-        Me.TextBox335 = New System.Windows.Forms.TextBox()
-        Me.TextBox336 = New System.Windows.Forms.TextBox()
-        Me.TextBox337 = New System.Windows.Forms.TextBox()
-        Me.TextBox338 = New System.Windows.Forms.TextBox()
-        Me.TextBox339 = New System.Windows.Forms.TextBox()
-        Me.TextBox340 = New System.Windows.Forms.TextBox()
-        Me.TextBox242 = New System.Windows.Forms.TextBox()
-        Me.TextBox243 = New System.Windows.Forms.TextBox()
-        Me.TextBox244 = New System.Windows.Forms.TextBox()
-        Me.TextBox245 = New System.Windows.Forms.TextBox()
-        Me.TextBox246 = New System.Windows.Forms.TextBox()
-        Me.TextBox247 = New System.Windows.Forms.TextBox()
-        Me.TextBox248 = New System.Windows.Forms.TextBox()
-        Me.TextBox249 = New System.Windows.Forms.TextBox()
-        Me.TextBox250 = New System.Windows.Forms.TextBox()
-        Me.TextBox251 = New System.Windows.Forms.TextBox()
-        Me.TextBox252 = New System.Windows.Forms.TextBox()
-        Me.TextBox253 = New System.Windows.Forms.TextBox()
-        Me.TextBox254 = New System.Windows.Forms.TextBox()
-        Me.TextBox255 = New System.Windows.Forms.TextBox()
-        Me.TextBox256 = New System.Windows.Forms.TextBox()
-        Me.TextBox4 = New System.Windows.Forms.TextBox()
-        Me.TextBox3 = New System.Windows.Forms.TextBox()
-        Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.TextBox162 = New System.Windows.Forms.TextBox()
-        Me.TextBox163 = New System.Windows.Forms.TextBox()
-        Me.TextBox164 = New System.Windows.Forms.TextBox()
-        Me.TextBox165 = New System.Windows.Forms.TextBox()
-        Me.TextBox166 = New System.Windows.Forms.TextBox()
-        Me.TextBox167 = New System.Windows.Forms.TextBox()
-        Me.TextBox168 = New System.Windows.Forms.TextBox()
-        Me.TextBox169 = New System.Windows.Forms.TextBox()
-        Me.TextBox170 = New System.Windows.Forms.TextBox()
-        Me.TextBox171 = New System.Windows.Forms.TextBox()
-        Me.TextBox172 = New System.Windows.Forms.TextBox()
-        Me.TextBox173 = New System.Windows.Forms.TextBox()
-        Me.TextBox174 = New System.Windows.Forms.TextBox()
-        Me.TextBox175 = New System.Windows.Forms.TextBox()
-        Me.TextBox176 = New System.Windows.Forms.TextBox()
-        Me.TextBox177 = New System.Windows.Forms.TextBox()
-        Me.TextBox178 = New System.Windows.Forms.TextBox()
-        Me.TextBox179 = New System.Windows.Forms.TextBox()
-        Me.TextBox180 = New System.Windows.Forms.TextBox()
-        Me.TextBox92 = New System.Windows.Forms.TextBox()
+        Me.invBotPanel = New System.Windows.Forms.Panel()
+        Me.FormExitBut = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.Label47 = New System.Windows.Forms.Label()
+        Me.Label48 = New System.Windows.Forms.Label()
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Label51 = New System.Windows.Forms.Label()
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.Label55 = New System.Windows.Forms.Label()
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Label59 = New System.Windows.Forms.Label()
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.Label63 = New System.Windows.Forms.Label()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label65 = New System.Windows.Forms.Label()
+        Me.Label66 = New System.Windows.Forms.Label()
+        Me.Label67 = New System.Windows.Forms.Label()
+        Me.Label68 = New System.Windows.Forms.Label()
+        Me.Label69 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
+        Me.Label71 = New System.Windows.Forms.Label()
+        Me.Label72 = New System.Windows.Forms.Label()
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Label74 = New System.Windows.Forms.Label()
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.Label77 = New System.Windows.Forms.Label()
+        Me.Label78 = New System.Windows.Forms.Label()
+        Me.Label79 = New System.Windows.Forms.Label()
+        Me.Label81 = New System.Windows.Forms.Label()
+        Me.namebox = New System.Windows.Forms.TextBox()
+        Me.toppanel = New System.Windows.Forms.Panel()
+        Me.topbutpanel = New System.Windows.Forms.Panel()
+        Me.helpBut = New System.Windows.Forms.Button()
+        Me.tmaxbut = New System.Windows.Forms.Button()
+        Me.texitbut = New System.Windows.Forms.Button()
+        Me.Tminbut = New System.Windows.Forms.Button()
+        Me.toplabel = New System.Windows.Forms.Label()
+        Me.botpanel = New System.Windows.Forms.Panel()
+        Me.helpbox = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.viewBut = New System.Windows.Forms.Button()
+        Me.editBut = New System.Windows.Forms.Button()
+        Me.StockBut = New System.Windows.Forms.Button()
+        Me.EditTopPanel = New System.Windows.Forms.Panel()
+        Me.Label87 = New System.Windows.Forms.Label()
+        Me.Label88 = New System.Windows.Forms.Label()
+        Me.ListSizeSmBut = New System.Windows.Forms.Button()
+        Me.ScanBox = New System.Windows.Forms.TextBox()
+        Me.OkScanBut = New System.Windows.Forms.Button()
+        Me.Label85 = New System.Windows.Forms.Label()
+        Me.Label86 = New System.Windows.Forms.Label()
+        Me.FindCk = New System.Windows.Forms.RadioButton()
+        Me.ScanCk = New System.Windows.Forms.RadioButton()
+        Me.PartsList = New System.Windows.Forms.ListView()
+        Me.recnum = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Part = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.des = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.Price = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.catalogue = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ListSizeLgBut = New System.Windows.Forms.Button()
+        Me.Label90 = New System.Windows.Forms.Label()
+        Me.fileBox = New System.Windows.Forms.TextBox()
+        Me.RefindCK = New System.Windows.Forms.RadioButton()
+        Me.partnumCk = New System.Windows.Forms.CheckBox()
+        Me.descripCk = New System.Windows.Forms.CheckBox()
+        Me.catalogCk = New System.Windows.Forms.CheckBox()
+        Me.groupCk = New System.Windows.Forms.CheckBox()
+        Me.Label91 = New System.Windows.Forms.Label()
+        Me.noteCk = New System.Windows.Forms.CheckBox()
+        Me.StockPanel = New System.Windows.Forms.Panel()
+        Me.StatPanel = New System.Windows.Forms.Panel()
+        Me.PaidCk = New System.Windows.Forms.RadioButton()
+        Me.InvCk = New System.Windows.Forms.RadioButton()
+        Me.Label92 = New System.Windows.Forms.Label()
+        Me.firstBox = New System.Windows.Forms.TextBox()
+        Me.contactBox = New System.Windows.Forms.TextBox()
+        Me.BOrderCk = New System.Windows.Forms.RadioButton()
+        Me.LaybuyCk = New System.Windows.Forms.RadioButton()
+        Me.EstCk = New System.Windows.Forms.RadioButton()
+        Me.QuoteCk = New System.Windows.Forms.RadioButton()
+        Me.JobCk = New System.Windows.Forms.RadioButton()
+        Me.HireCk = New System.Windows.Forms.RadioButton()
+        Me.Label95 = New System.Windows.Forms.Label()
+        Me.PhBox = New System.Windows.Forms.TextBox()
+        Me.Label94 = New System.Windows.Forms.Label()
+        Me.CityBox = New System.Windows.Forms.TextBox()
+        Me.addBox = New System.Windows.Forms.TextBox()
+        Me.PostBox = New System.Windows.Forms.TextBox()
+        Me.MobBox = New System.Windows.Forms.TextBox()
+        Me.FaxBox = New System.Windows.Forms.TextBox()
+        Me.Label97 = New System.Windows.Forms.Label()
+        Me.Label96 = New System.Windows.Forms.Label()
+        Me.JobL = New System.Windows.Forms.Label()
+        Me.OrdBox = New System.Windows.Forms.TextBox()
+        Me.CodeBox = New System.Windows.Forms.TextBox()
+        Me.SpareBox = New System.Windows.Forms.TextBox()
+        Me.OrderL = New System.Windows.Forms.Label()
+        Me.SpareL = New System.Windows.Forms.Label()
+        Me.CodeL = New System.Windows.Forms.Label()
+        Me.CrDateBox = New System.Windows.Forms.TextBox()
+        Me.Label104 = New System.Windows.Forms.Label()
+        Me.ABNBox = New System.Windows.Forms.TextBox()
+        Me.Label103 = New System.Windows.Forms.Label()
+        Me.jobBox = New System.Windows.Forms.TextBox()
+        Me.RateBox = New System.Windows.Forms.TextBox()
+        Me.Label107 = New System.Windows.Forms.Label()
+        Me.TermBox = New System.Windows.Forms.TextBox()
+        Me.Label106 = New System.Windows.Forms.Label()
+        Me.AgeBox = New System.Windows.Forms.TextBox()
+        Me.Label105 = New System.Windows.Forms.Label()
+        Me.Label108 = New System.Windows.Forms.Label()
+        Me.Label110 = New System.Windows.Forms.Label()
+        Me.YearBox = New System.Windows.Forms.TextBox()
+        Me.MonBox = New System.Windows.Forms.TextBox()
+        Me.DayBox = New System.Windows.Forms.TextBox()
+        Me.StaffBox = New System.Windows.Forms.TextBox()
+        Me.salespL = New System.Windows.Forms.Label()
         Me.invnumLabel = New System.Windows.Forms.Label()
         Me.YesEmailedCk = New System.Windows.Forms.CheckBox()
         Me.YesPrintedCk = New System.Windows.Forms.CheckBox()
@@ -330,485 +402,421 @@ Partial Class InvTopForm
         Me.C4Ck = New System.Windows.Forms.RadioButton()
         Me.C3Ck = New System.Windows.Forms.RadioButton()
         Me.C2Ck = New System.Windows.Forms.RadioButton()
-        Me.TextBox37 = New System.Windows.Forms.TextBox()
-        Me.TextBox38 = New System.Windows.Forms.TextBox()
-        Me.TextBox39 = New System.Windows.Forms.TextBox()
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label21 = New System.Windows.Forms.Label()
-        Me.Label22 = New System.Windows.Forms.Label()
-        Me.Label23 = New System.Windows.Forms.Label()
-        Me.Label24 = New System.Windows.Forms.Label()
-        Me.Label25 = New System.Windows.Forms.Label()
-        Me.Label26 = New System.Windows.Forms.Label()
-        Me.Label27 = New System.Windows.Forms.Label()
-        Me.Label28 = New System.Windows.Forms.Label()
-        Me.Label29 = New System.Windows.Forms.Label()
-        Me.Label30 = New System.Windows.Forms.Label()
-        Me.Label11 = New System.Windows.Forms.Label()
-        Me.Label12 = New System.Windows.Forms.Label()
-        Me.Label13 = New System.Windows.Forms.Label()
-        Me.Label14 = New System.Windows.Forms.Label()
-        Me.Label15 = New System.Windows.Forms.Label()
-        Me.Label16 = New System.Windows.Forms.Label()
-        Me.Label17 = New System.Windows.Forms.Label()
-        Me.Label18 = New System.Windows.Forms.Label()
-        Me.Label19 = New System.Windows.Forms.Label()
-        Me.Label20 = New System.Windows.Forms.Label()
-        Me.Label10 = New System.Windows.Forms.Label()
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Label8 = New System.Windows.Forms.Label()
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Label41 = New System.Windows.Forms.Label()
-        Me.Label42 = New System.Windows.Forms.Label()
-        Me.Label43 = New System.Windows.Forms.Label()
-        Me.Label44 = New System.Windows.Forms.Label()
-        Me.Label45 = New System.Windows.Forms.Label()
-        Me.Label46 = New System.Windows.Forms.Label()
-        Me.Label47 = New System.Windows.Forms.Label()
-        Me.Label48 = New System.Windows.Forms.Label()
-        Me.Label49 = New System.Windows.Forms.Label()
-        Me.Label50 = New System.Windows.Forms.Label()
-        Me.Label51 = New System.Windows.Forms.Label()
-        Me.Label52 = New System.Windows.Forms.Label()
-        Me.Label53 = New System.Windows.Forms.Label()
-        Me.Label54 = New System.Windows.Forms.Label()
-        Me.Label55 = New System.Windows.Forms.Label()
-        Me.Label56 = New System.Windows.Forms.Label()
-        Me.Label57 = New System.Windows.Forms.Label()
-        Me.Label58 = New System.Windows.Forms.Label()
-        Me.Label59 = New System.Windows.Forms.Label()
-        Me.Label60 = New System.Windows.Forms.Label()
-        Me.Label61 = New System.Windows.Forms.Label()
-        Me.Label62 = New System.Windows.Forms.Label()
-        Me.Label63 = New System.Windows.Forms.Label()
-        Me.Label64 = New System.Windows.Forms.Label()
-        Me.Label65 = New System.Windows.Forms.Label()
-        Me.Label66 = New System.Windows.Forms.Label()
-        Me.Label67 = New System.Windows.Forms.Label()
-        Me.Label68 = New System.Windows.Forms.Label()
-        Me.Label69 = New System.Windows.Forms.Label()
-        Me.Label70 = New System.Windows.Forms.Label()
-        Me.Label71 = New System.Windows.Forms.Label()
-        Me.Label72 = New System.Windows.Forms.Label()
-        Me.Label73 = New System.Windows.Forms.Label()
-        Me.Label74 = New System.Windows.Forms.Label()
-        Me.Label75 = New System.Windows.Forms.Label()
-        Me.Label76 = New System.Windows.Forms.Label()
-        Me.Label77 = New System.Windows.Forms.Label()
-        Me.Label78 = New System.Windows.Forms.Label()
-        Me.Label79 = New System.Windows.Forms.Label()
-        Me.TextBox385 = New System.Windows.Forms.TextBox()
-        Me.TextBox386 = New System.Windows.Forms.TextBox()
-        Me.TextBox387 = New System.Windows.Forms.TextBox()
-        Me.TextBox388 = New System.Windows.Forms.TextBox()
-        Me.TextBox389 = New System.Windows.Forms.TextBox()
-        Me.TextBox390 = New System.Windows.Forms.TextBox()
-        Me.TextBox391 = New System.Windows.Forms.TextBox()
-        Me.TextBox392 = New System.Windows.Forms.TextBox()
-        Me.TextBox393 = New System.Windows.Forms.TextBox()
-        Me.TextBox394 = New System.Windows.Forms.TextBox()
-        Me.TextBox395 = New System.Windows.Forms.TextBox()
-        Me.TextBox396 = New System.Windows.Forms.TextBox()
-        Me.TextBox397 = New System.Windows.Forms.TextBox()
-        Me.TextBox398 = New System.Windows.Forms.TextBox()
-        Me.TextBox399 = New System.Windows.Forms.TextBox()
-        Me.TextBox400 = New System.Windows.Forms.TextBox()
-        Me.TextBox301 = New System.Windows.Forms.TextBox()
-        Me.TextBox302 = New System.Windows.Forms.TextBox()
-        Me.TextBox303 = New System.Windows.Forms.TextBox()
-        Me.TextBox304 = New System.Windows.Forms.TextBox()
-        Me.TextBox305 = New System.Windows.Forms.TextBox()
-        Me.TextBox306 = New System.Windows.Forms.TextBox()
-        Me.TextBox5 = New System.Windows.Forms.TextBox()
-        Me.TextBox6 = New System.Windows.Forms.TextBox()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.TextBox9 = New System.Windows.Forms.TextBox()
-        Me.TextBox10 = New System.Windows.Forms.TextBox()
-        Me.TextBox11 = New System.Windows.Forms.TextBox()
-        Me.TextBox12 = New System.Windows.Forms.TextBox()
-        Me.TextBox13 = New System.Windows.Forms.TextBox()
-        Me.TextBox14 = New System.Windows.Forms.TextBox()
-        Me.TextBox15 = New System.Windows.Forms.TextBox()
-        Me.TextBox16 = New System.Windows.Forms.TextBox()
-        Me.TextBox17 = New System.Windows.Forms.TextBox()
-        Me.TextBox18 = New System.Windows.Forms.TextBox()
-        Me.TextBox19 = New System.Windows.Forms.TextBox()
-        Me.TextBox20 = New System.Windows.Forms.TextBox()
-        Me.TextBox41 = New System.Windows.Forms.TextBox()
-        Me.TextBox42 = New System.Windows.Forms.TextBox()
-        Me.TextBox43 = New System.Windows.Forms.TextBox()
-        Me.TextBox44 = New System.Windows.Forms.TextBox()
-        Me.TextBox45 = New System.Windows.Forms.TextBox()
-        Me.TextBox46 = New System.Windows.Forms.TextBox()
-        Me.TextBox47 = New System.Windows.Forms.TextBox()
-        Me.TextBox48 = New System.Windows.Forms.TextBox()
-        Me.TextBox49 = New System.Windows.Forms.TextBox()
-        Me.TextBox50 = New System.Windows.Forms.TextBox()
-        Me.TextBox51 = New System.Windows.Forms.TextBox()
-        Me.TextBox52 = New System.Windows.Forms.TextBox()
-        Me.TextBox53 = New System.Windows.Forms.TextBox()
-        Me.TextBox54 = New System.Windows.Forms.TextBox()
-        Me.TextBox55 = New System.Windows.Forms.TextBox()
-        Me.TextBox56 = New System.Windows.Forms.TextBox()
-        Me.TextBox57 = New System.Windows.Forms.TextBox()
-        Me.TextBox58 = New System.Windows.Forms.TextBox()
-        Me.TextBox59 = New System.Windows.Forms.TextBox()
-        Me.TextBox60 = New System.Windows.Forms.TextBox()
-        Me.TextBox61 = New System.Windows.Forms.TextBox()
-        Me.TextBox62 = New System.Windows.Forms.TextBox()
-        Me.TextBox63 = New System.Windows.Forms.TextBox()
-        Me.TextBox64 = New System.Windows.Forms.TextBox()
-        Me.TextBox65 = New System.Windows.Forms.TextBox()
-        Me.TextBox66 = New System.Windows.Forms.TextBox()
-        Me.TextBox67 = New System.Windows.Forms.TextBox()
-        Me.TextBox68 = New System.Windows.Forms.TextBox()
-        Me.TextBox69 = New System.Windows.Forms.TextBox()
-        Me.TextBox70 = New System.Windows.Forms.TextBox()
-        Me.TextBox71 = New System.Windows.Forms.TextBox()
-        Me.TextBox72 = New System.Windows.Forms.TextBox()
-        Me.TextBox73 = New System.Windows.Forms.TextBox()
-        Me.TextBox74 = New System.Windows.Forms.TextBox()
-        Me.TextBox75 = New System.Windows.Forms.TextBox()
-        Me.TextBox76 = New System.Windows.Forms.TextBox()
-        Me.TextBox77 = New System.Windows.Forms.TextBox()
-        Me.TextBox78 = New System.Windows.Forms.TextBox()
-        Me.TextBox79 = New System.Windows.Forms.TextBox()
-        Me.TextBox80 = New System.Windows.Forms.TextBox()
-        Me.TextBox82 = New System.Windows.Forms.TextBox()
-        Me.TextBox83 = New System.Windows.Forms.TextBox()
-        Me.TextBox84 = New System.Windows.Forms.TextBox()
-        Me.TextBox85 = New System.Windows.Forms.TextBox()
-        Me.TextBox86 = New System.Windows.Forms.TextBox()
-        Me.TextBox87 = New System.Windows.Forms.TextBox()
-        Me.TextBox88 = New System.Windows.Forms.TextBox()
-        Me.TextBox89 = New System.Windows.Forms.TextBox()
-        Me.TextBox90 = New System.Windows.Forms.TextBox()
-        Me.TextBox91 = New System.Windows.Forms.TextBox()
-        Me.TextBox93 = New System.Windows.Forms.TextBox()
-        Me.TextBox94 = New System.Windows.Forms.TextBox()
-        Me.TextBox95 = New System.Windows.Forms.TextBox()
-        Me.TextBox96 = New System.Windows.Forms.TextBox()
-        Me.TextBox97 = New System.Windows.Forms.TextBox()
-        Me.TextBox98 = New System.Windows.Forms.TextBox()
-        Me.TextBox99 = New System.Windows.Forms.TextBox()
-        Me.TextBox100 = New System.Windows.Forms.TextBox()
-        Me.TextBox101 = New System.Windows.Forms.TextBox()
-        Me.TextBox102 = New System.Windows.Forms.TextBox()
-        Me.TextBox103 = New System.Windows.Forms.TextBox()
-        Me.TextBox104 = New System.Windows.Forms.TextBox()
-        Me.TextBox105 = New System.Windows.Forms.TextBox()
-        Me.TextBox106 = New System.Windows.Forms.TextBox()
-        Me.TextBox107 = New System.Windows.Forms.TextBox()
-        Me.TextBox108 = New System.Windows.Forms.TextBox()
-        Me.TextBox109 = New System.Windows.Forms.TextBox()
-        Me.TextBox110 = New System.Windows.Forms.TextBox()
-        Me.TextBox111 = New System.Windows.Forms.TextBox()
-        Me.TextBox112 = New System.Windows.Forms.TextBox()
-        Me.TextBox113 = New System.Windows.Forms.TextBox()
-        Me.TextBox114 = New System.Windows.Forms.TextBox()
-        Me.TextBox115 = New System.Windows.Forms.TextBox()
-        Me.TextBox116 = New System.Windows.Forms.TextBox()
-        Me.TextBox117 = New System.Windows.Forms.TextBox()
-        Me.TextBox118 = New System.Windows.Forms.TextBox()
-        Me.TextBox119 = New System.Windows.Forms.TextBox()
-        Me.TextBox120 = New System.Windows.Forms.TextBox()
-        Me.TextBox121 = New System.Windows.Forms.TextBox()
-        Me.TextBox122 = New System.Windows.Forms.TextBox()
-        Me.TextBox123 = New System.Windows.Forms.TextBox()
-        Me.TextBox124 = New System.Windows.Forms.TextBox()
-        Me.TextBox125 = New System.Windows.Forms.TextBox()
-        Me.TextBox126 = New System.Windows.Forms.TextBox()
-        Me.TextBox127 = New System.Windows.Forms.TextBox()
-        Me.TextBox128 = New System.Windows.Forms.TextBox()
-        Me.TextBox129 = New System.Windows.Forms.TextBox()
-        Me.TextBox130 = New System.Windows.Forms.TextBox()
-        Me.TextBox131 = New System.Windows.Forms.TextBox()
-        Me.TextBox132 = New System.Windows.Forms.TextBox()
-        Me.TextBox133 = New System.Windows.Forms.TextBox()
-        Me.TextBox134 = New System.Windows.Forms.TextBox()
-        Me.TextBox135 = New System.Windows.Forms.TextBox()
-        Me.TextBox136 = New System.Windows.Forms.TextBox()
-        Me.TextBox137 = New System.Windows.Forms.TextBox()
-        Me.TextBox138 = New System.Windows.Forms.TextBox()
-        Me.TextBox139 = New System.Windows.Forms.TextBox()
-        Me.TextBox140 = New System.Windows.Forms.TextBox()
-        Me.TextBox151 = New System.Windows.Forms.TextBox()
-        Me.TextBox152 = New System.Windows.Forms.TextBox()
-        Me.TextBox153 = New System.Windows.Forms.TextBox()
-        Me.TextBox154 = New System.Windows.Forms.TextBox()
-        Me.TextBox155 = New System.Windows.Forms.TextBox()
-        Me.TextBox156 = New System.Windows.Forms.TextBox()
-        Me.TextBox157 = New System.Windows.Forms.TextBox()
-        Me.TextBox158 = New System.Windows.Forms.TextBox()
-        Me.TextBox159 = New System.Windows.Forms.TextBox()
-        Me.TextBox160 = New System.Windows.Forms.TextBox()
-        Me.TextBox161 = New System.Windows.Forms.TextBox()
-        Me.TextBox181 = New System.Windows.Forms.TextBox()
-        Me.TextBox182 = New System.Windows.Forms.TextBox()
-        Me.TextBox183 = New System.Windows.Forms.TextBox()
-        Me.TextBox184 = New System.Windows.Forms.TextBox()
-        Me.TextBox185 = New System.Windows.Forms.TextBox()
-        Me.TextBox186 = New System.Windows.Forms.TextBox()
-        Me.TextBox187 = New System.Windows.Forms.TextBox()
-        Me.TextBox188 = New System.Windows.Forms.TextBox()
-        Me.TextBox189 = New System.Windows.Forms.TextBox()
-        Me.TextBox190 = New System.Windows.Forms.TextBox()
-        Me.TextBox191 = New System.Windows.Forms.TextBox()
-        Me.TextBox192 = New System.Windows.Forms.TextBox()
-        Me.TextBox193 = New System.Windows.Forms.TextBox()
-        Me.TextBox194 = New System.Windows.Forms.TextBox()
-        Me.TextBox195 = New System.Windows.Forms.TextBox()
-        Me.TextBox196 = New System.Windows.Forms.TextBox()
-        Me.TextBox197 = New System.Windows.Forms.TextBox()
-        Me.TextBox198 = New System.Windows.Forms.TextBox()
-        Me.TextBox199 = New System.Windows.Forms.TextBox()
-        Me.TextBox200 = New System.Windows.Forms.TextBox()
-        Me.TextBox201 = New System.Windows.Forms.TextBox()
-        Me.TextBox202 = New System.Windows.Forms.TextBox()
-        Me.TextBox257 = New System.Windows.Forms.TextBox()
-        Me.TextBox258 = New System.Windows.Forms.TextBox()
-        Me.TextBox259 = New System.Windows.Forms.TextBox()
-        Me.TextBox260 = New System.Windows.Forms.TextBox()
-        Me.TextBox322 = New System.Windows.Forms.TextBox()
-        Me.TextBox323 = New System.Windows.Forms.TextBox()
-        Me.TextBox324 = New System.Windows.Forms.TextBox()
-        Me.TextBox325 = New System.Windows.Forms.TextBox()
-        Me.TextBox326 = New System.Windows.Forms.TextBox()
-        Me.TextBox327 = New System.Windows.Forms.TextBox()
-        Me.TextBox328 = New System.Windows.Forms.TextBox()
-        Me.TextBox329 = New System.Windows.Forms.TextBox()
-        Me.TextBox330 = New System.Windows.Forms.TextBox()
-        Me.TextBox331 = New System.Windows.Forms.TextBox()
-        Me.TextBox332 = New System.Windows.Forms.TextBox()
-        Me.TextBox333 = New System.Windows.Forms.TextBox()
-        Me.TextBox334 = New System.Windows.Forms.TextBox()
         Me.TaxTotLabel = New System.Windows.Forms.Label()
         Me.OStandingLabel = New System.Windows.Forms.Label()
         Me.partscostLabel = New System.Windows.Forms.Label()
-        Me.TextBox203 = New System.Windows.Forms.TextBox()
-        Me.TextBox204 = New System.Windows.Forms.TextBox()
-        Me.TextBox205 = New System.Windows.Forms.TextBox()
-        Me.TextBox206 = New System.Windows.Forms.TextBox()
-        Me.TextBox207 = New System.Windows.Forms.TextBox()
-        Me.TextBox208 = New System.Windows.Forms.TextBox()
-        Me.TextBox209 = New System.Windows.Forms.TextBox()
-        Me.TextBox210 = New System.Windows.Forms.TextBox()
-        Me.TextBox211 = New System.Windows.Forms.TextBox()
-        Me.TextBox212 = New System.Windows.Forms.TextBox()
-        Me.TextBox213 = New System.Windows.Forms.TextBox()
-        Me.TextBox214 = New System.Windows.Forms.TextBox()
-        Me.TextBox215 = New System.Windows.Forms.TextBox()
-        Me.TextBox216 = New System.Windows.Forms.TextBox()
-        Me.TextBox217 = New System.Windows.Forms.TextBox()
-        Me.TextBox218 = New System.Windows.Forms.TextBox()
-        Me.TextBox219 = New System.Windows.Forms.TextBox()
-        Me.TextBox220 = New System.Windows.Forms.TextBox()
-        Me.TextBox241 = New System.Windows.Forms.TextBox()
-        Me.TextBox261 = New System.Windows.Forms.TextBox()
-        Me.TextBox262 = New System.Windows.Forms.TextBox()
-        Me.TextBox263 = New System.Windows.Forms.TextBox()
-        Me.TextBox264 = New System.Windows.Forms.TextBox()
         Me.c1Ck = New System.Windows.Forms.RadioButton()
         Me.C0Ck = New System.Windows.Forms.RadioButton()
         Me.colorLable = New System.Windows.Forms.Label()
-        Me.TextBox265 = New System.Windows.Forms.TextBox()
-        Me.TextBox266 = New System.Windows.Forms.TextBox()
-        Me.TextBox267 = New System.Windows.Forms.TextBox()
-        Me.TextBox268 = New System.Windows.Forms.TextBox()
-        Me.TextBox269 = New System.Windows.Forms.TextBox()
-        Me.TextBox270 = New System.Windows.Forms.TextBox()
-        Me.TextBox271 = New System.Windows.Forms.TextBox()
-        Me.TextBox272 = New System.Windows.Forms.TextBox()
-        Me.TextBox273 = New System.Windows.Forms.TextBox()
-        Me.TextBox274 = New System.Windows.Forms.TextBox()
-        Me.TextBox275 = New System.Windows.Forms.TextBox()
-        Me.TextBox276 = New System.Windows.Forms.TextBox()
-        Me.TextBox277 = New System.Windows.Forms.TextBox()
-        Me.TextBox278 = New System.Windows.Forms.TextBox()
-        Me.TextBox279 = New System.Windows.Forms.TextBox()
-        Me.TextBox280 = New System.Windows.Forms.TextBox()
-        Me.TextBox281 = New System.Windows.Forms.TextBox()
-        Me.TextBox282 = New System.Windows.Forms.TextBox()
-        Me.TextBox283 = New System.Windows.Forms.TextBox()
-        Me.TextBox284 = New System.Windows.Forms.TextBox()
-        Me.TextBox285 = New System.Windows.Forms.TextBox()
-        Me.TextBox286 = New System.Windows.Forms.TextBox()
-        Me.TextBox287 = New System.Windows.Forms.TextBox()
-        Me.TextBox288 = New System.Windows.Forms.TextBox()
-        Me.TextBox289 = New System.Windows.Forms.TextBox()
-        Me.TextBox290 = New System.Windows.Forms.TextBox()
-        Me.TextBox291 = New System.Windows.Forms.TextBox()
-        Me.TextBox292 = New System.Windows.Forms.TextBox()
-        Me.TextBox293 = New System.Windows.Forms.TextBox()
-        Me.TextBox294 = New System.Windows.Forms.TextBox()
-        Me.TextBox295 = New System.Windows.Forms.TextBox()
-        Me.TextBox296 = New System.Windows.Forms.TextBox()
-        Me.TextBox297 = New System.Windows.Forms.TextBox()
-        Me.TextBox298 = New System.Windows.Forms.TextBox()
-        Me.TextBox299 = New System.Windows.Forms.TextBox()
-        Me.TextBox300 = New System.Windows.Forms.TextBox()
-        Me.TextBox321 = New System.Windows.Forms.TextBox()
-        Me.TextBox361 = New System.Windows.Forms.TextBox()
-        Me.TextBox362 = New System.Windows.Forms.TextBox()
-        Me.TextBox363 = New System.Windows.Forms.TextBox()
-        Me.TextBox364 = New System.Windows.Forms.TextBox()
-        Me.TextBox365 = New System.Windows.Forms.TextBox()
-        Me.TextBox366 = New System.Windows.Forms.TextBox()
-        Me.TextBox367 = New System.Windows.Forms.TextBox()
-        Me.TextBox368 = New System.Windows.Forms.TextBox()
-        Me.TextBox369 = New System.Windows.Forms.TextBox()
-        Me.TextBox370 = New System.Windows.Forms.TextBox()
-        Me.TextBox371 = New System.Windows.Forms.TextBox()
-        Me.TextBox372 = New System.Windows.Forms.TextBox()
-        Me.TextBox373 = New System.Windows.Forms.TextBox()
-        Me.TextBox374 = New System.Windows.Forms.TextBox()
-        Me.TextBox375 = New System.Windows.Forms.TextBox()
-        Me.TextBox376 = New System.Windows.Forms.TextBox()
-        Me.TextBox377 = New System.Windows.Forms.TextBox()
-        Me.TextBox378 = New System.Windows.Forms.TextBox()
-        Me.TextBox379 = New System.Windows.Forms.TextBox()
-        Me.TextBox380 = New System.Windows.Forms.TextBox()
-        Me.TextBox341 = New System.Windows.Forms.TextBox()
-        Me.TextBox342 = New System.Windows.Forms.TextBox()
-        Me.TextBox343 = New System.Windows.Forms.TextBox()
-        Me.TextBox344 = New System.Windows.Forms.TextBox()
-        Me.TextBox345 = New System.Windows.Forms.TextBox()
-        Me.TextBox346 = New System.Windows.Forms.TextBox()
-        Me.TextBox347 = New System.Windows.Forms.TextBox()
-        Me.TextBox348 = New System.Windows.Forms.TextBox()
-        Me.TextBox349 = New System.Windows.Forms.TextBox()
-        Me.TextBox350 = New System.Windows.Forms.TextBox()
-        Me.TextBox351 = New System.Windows.Forms.TextBox()
-        Me.TextBox352 = New System.Windows.Forms.TextBox()
-        Me.TextBox353 = New System.Windows.Forms.TextBox()
-        Me.TextBox354 = New System.Windows.Forms.TextBox()
-        Me.TextBox355 = New System.Windows.Forms.TextBox()
-        Me.TextBox356 = New System.Windows.Forms.TextBox()
-        Me.TextBox357 = New System.Windows.Forms.TextBox()
-        Me.TextBox358 = New System.Windows.Forms.TextBox()
-        Me.TextBox359 = New System.Windows.Forms.TextBox()
-        Me.TextBox360 = New System.Windows.Forms.TextBox()
-        Me.Label81 = New System.Windows.Forms.Label()
-        Me.namebox = New System.Windows.Forms.TextBox()
-        Me.toppanel = New System.Windows.Forms.Panel()
-        Me.topbutpanel = New System.Windows.Forms.Panel()
-        Me.helpBut = New System.Windows.Forms.Button()
-        Me.tmaxbut = New System.Windows.Forms.Button()
-        Me.texitbut = New System.Windows.Forms.Button()
-        Me.Tminbut = New System.Windows.Forms.Button()
-        Me.toplabel = New System.Windows.Forms.Label()
-        Me.botpanel = New System.Windows.Forms.Panel()
-        Me.helpbox = New System.Windows.Forms.Label()
-        Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.viewBut = New System.Windows.Forms.Button()
-        Me.editBut = New System.Windows.Forms.Button()
-        Me.StockBut = New System.Windows.Forms.Button()
-        Me.EditTopPanel = New System.Windows.Forms.Panel()
-        Me.Label87 = New System.Windows.Forms.Label()
-        Me.Label88 = New System.Windows.Forms.Label()
-        Me.ListSizeSmBut = New System.Windows.Forms.Button()
-        Me.ScanBox = New System.Windows.Forms.TextBox()
-        Me.OkScanBut = New System.Windows.Forms.Button()
-        Me.Label85 = New System.Windows.Forms.Label()
-        Me.Label86 = New System.Windows.Forms.Label()
         Me.WordRapCk = New System.Windows.Forms.CheckBox()
-        Me.FindCk = New System.Windows.Forms.RadioButton()
-        Me.ScanCk = New System.Windows.Forms.RadioButton()
-        Me.PartsList = New System.Windows.Forms.ListView()
-        Me.recnum = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.Part = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.des = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.Price = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.catalogue = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.ListSizeLgBut = New System.Windows.Forms.Button()
-        Me.Label90 = New System.Windows.Forms.Label()
-        Me.fileBox = New System.Windows.Forms.TextBox()
-        Me.RefindCK = New System.Windows.Forms.RadioButton()
-        Me.partnumCk = New System.Windows.Forms.CheckBox()
-        Me.descripCk = New System.Windows.Forms.CheckBox()
-        Me.catalogCk = New System.Windows.Forms.CheckBox()
-        Me.groupCk = New System.Windows.Forms.CheckBox()
-        Me.Label91 = New System.Windows.Forms.Label()
-        Me.noteCk = New System.Windows.Forms.CheckBox()
-        Me.StockPanel = New System.Windows.Forms.Panel()
-        Me.StatPanel = New System.Windows.Forms.Panel()
-        Me.PaidCk = New System.Windows.Forms.RadioButton()
-        Me.InvCk = New System.Windows.Forms.RadioButton()
-        Me.Label92 = New System.Windows.Forms.Label()
-        Me.firstBox = New System.Windows.Forms.TextBox()
-        Me.contactBox = New System.Windows.Forms.TextBox()
-        Me.BOrderCk = New System.Windows.Forms.RadioButton()
-        Me.LaybuyCk = New System.Windows.Forms.RadioButton()
-        Me.EstCk = New System.Windows.Forms.RadioButton()
-        Me.QuoteCk = New System.Windows.Forms.RadioButton()
-        Me.JobCk = New System.Windows.Forms.RadioButton()
-        Me.HireCk = New System.Windows.Forms.RadioButton()
-        Me.Label95 = New System.Windows.Forms.Label()
-        Me.PhBox = New System.Windows.Forms.TextBox()
-        Me.Label94 = New System.Windows.Forms.Label()
-        Me.CityBox = New System.Windows.Forms.TextBox()
-        Me.addBox = New System.Windows.Forms.TextBox()
-        Me.PostBox = New System.Windows.Forms.TextBox()
-        Me.MobBox = New System.Windows.Forms.TextBox()
-        Me.FaxBox = New System.Windows.Forms.TextBox()
-        Me.Label97 = New System.Windows.Forms.Label()
-        Me.Label96 = New System.Windows.Forms.Label()
-        Me.JobL = New System.Windows.Forms.Label()
-        Me.OrdBox = New System.Windows.Forms.TextBox()
-        Me.CodeBox = New System.Windows.Forms.TextBox()
-        Me.SpareBox = New System.Windows.Forms.TextBox()
-        Me.OrderL = New System.Windows.Forms.Label()
-        Me.SpareL = New System.Windows.Forms.Label()
-        Me.CodeL = New System.Windows.Forms.Label()
-        Me.CrDateBox = New System.Windows.Forms.TextBox()
-        Me.Label104 = New System.Windows.Forms.Label()
-        Me.ABNBox = New System.Windows.Forms.TextBox()
-        Me.Label103 = New System.Windows.Forms.Label()
-        Me.jobBox = New System.Windows.Forms.TextBox()
-        Me.RateBox = New System.Windows.Forms.TextBox()
-        Me.Label107 = New System.Windows.Forms.Label()
-        Me.TermBox = New System.Windows.Forms.TextBox()
-        Me.Label106 = New System.Windows.Forms.Label()
-        Me.AgeBox = New System.Windows.Forms.TextBox()
-        Me.Label105 = New System.Windows.Forms.Label()
-        Me.Label108 = New System.Windows.Forms.Label()
-        Me.Label110 = New System.Windows.Forms.Label()
-        Me.YearBox = New System.Windows.Forms.TextBox()
-        Me.MonBox = New System.Windows.Forms.TextBox()
-        Me.DayBox = New System.Windows.Forms.TextBox()
-        Me.StaffBox = New System.Windows.Forms.TextBox()
-        Me.salespL = New System.Windows.Forms.Label()
-        Me.TextBox381 = New System.Windows.Forms.TextBox()
-        Me.TextBox382 = New System.Windows.Forms.TextBox()
-        Me.TextBox383 = New System.Windows.Forms.TextBox()
-        Me.TextBox384 = New System.Windows.Forms.TextBox()
-        Me.invBotPanel = New System.Windows.Forms.Panel()
-        Me.FormExitBut = New System.Windows.Forms.Button()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox81 = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.TextBox40 = New System.Windows.Forms.TextBox()
+        Me.TextBox161 = New System.Windows.Forms.TextBox()
+        Me.TextBox241 = New System.Windows.Forms.TextBox()
+        Me.TextBox321 = New System.Windows.Forms.TextBox()
+        Me.TextBox2 = New System.Windows.Forms.TextBox()
+        Me.TextBox82 = New System.Windows.Forms.TextBox()
+        Me.TextBox162 = New System.Windows.Forms.TextBox()
+        Me.TextBox242 = New System.Windows.Forms.TextBox()
+        Me.TextBox322 = New System.Windows.Forms.TextBox()
+        Me.TextBox3 = New System.Windows.Forms.TextBox()
+        Me.TextBox83 = New System.Windows.Forms.TextBox()
+        Me.TextBox163 = New System.Windows.Forms.TextBox()
+        Me.TextBox243 = New System.Windows.Forms.TextBox()
+        Me.TextBox323 = New System.Windows.Forms.TextBox()
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.TextBox84 = New System.Windows.Forms.TextBox()
+        Me.TextBox164 = New System.Windows.Forms.TextBox()
+        Me.TextBox244 = New System.Windows.Forms.TextBox()
+        Me.TextBox324 = New System.Windows.Forms.TextBox()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.TextBox85 = New System.Windows.Forms.TextBox()
+        Me.TextBox165 = New System.Windows.Forms.TextBox()
+        Me.TextBox245 = New System.Windows.Forms.TextBox()
+        Me.TextBox325 = New System.Windows.Forms.TextBox()
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.TextBox86 = New System.Windows.Forms.TextBox()
+        Me.TextBox166 = New System.Windows.Forms.TextBox()
+        Me.TextBox246 = New System.Windows.Forms.TextBox()
+        Me.TextBox326 = New System.Windows.Forms.TextBox()
+        Me.TextBox7 = New System.Windows.Forms.TextBox()
+        Me.TextBox87 = New System.Windows.Forms.TextBox()
+        Me.TextBox167 = New System.Windows.Forms.TextBox()
+        Me.TextBox247 = New System.Windows.Forms.TextBox()
+        Me.TextBox327 = New System.Windows.Forms.TextBox()
+        Me.TextBox8 = New System.Windows.Forms.TextBox()
+        Me.TextBox88 = New System.Windows.Forms.TextBox()
+        Me.TextBox168 = New System.Windows.Forms.TextBox()
+        Me.TextBox248 = New System.Windows.Forms.TextBox()
+        Me.TextBox328 = New System.Windows.Forms.TextBox()
+        Me.TextBox9 = New System.Windows.Forms.TextBox()
+        Me.TextBox89 = New System.Windows.Forms.TextBox()
+        Me.TextBox169 = New System.Windows.Forms.TextBox()
+        Me.TextBox249 = New System.Windows.Forms.TextBox()
+        Me.TextBox329 = New System.Windows.Forms.TextBox()
+        Me.TextBox10 = New System.Windows.Forms.TextBox()
+        Me.TextBox90 = New System.Windows.Forms.TextBox()
+        Me.TextBox170 = New System.Windows.Forms.TextBox()
+        Me.TextBox250 = New System.Windows.Forms.TextBox()
+        Me.TextBox330 = New System.Windows.Forms.TextBox()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.TextBox91 = New System.Windows.Forms.TextBox()
+        Me.TextBox171 = New System.Windows.Forms.TextBox()
+        Me.TextBox251 = New System.Windows.Forms.TextBox()
+        Me.TextBox331 = New System.Windows.Forms.TextBox()
+        Me.TextBox12 = New System.Windows.Forms.TextBox()
+        Me.TextBox92 = New System.Windows.Forms.TextBox()
+        Me.TextBox172 = New System.Windows.Forms.TextBox()
+        Me.TextBox252 = New System.Windows.Forms.TextBox()
+        Me.TextBox332 = New System.Windows.Forms.TextBox()
+        Me.TextBox13 = New System.Windows.Forms.TextBox()
+        Me.TextBox93 = New System.Windows.Forms.TextBox()
+        Me.TextBox173 = New System.Windows.Forms.TextBox()
+        Me.TextBox253 = New System.Windows.Forms.TextBox()
+        Me.TextBox333 = New System.Windows.Forms.TextBox()
+        Me.TextBox14 = New System.Windows.Forms.TextBox()
+        Me.TextBox94 = New System.Windows.Forms.TextBox()
+        Me.TextBox174 = New System.Windows.Forms.TextBox()
+        Me.TextBox254 = New System.Windows.Forms.TextBox()
+        Me.TextBox334 = New System.Windows.Forms.TextBox()
+        Me.TextBox15 = New System.Windows.Forms.TextBox()
+        Me.TextBox95 = New System.Windows.Forms.TextBox()
+        Me.TextBox175 = New System.Windows.Forms.TextBox()
+        Me.TextBox255 = New System.Windows.Forms.TextBox()
+        Me.TextBox335 = New System.Windows.Forms.TextBox()
+        Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.TextBox96 = New System.Windows.Forms.TextBox()
+        Me.TextBox176 = New System.Windows.Forms.TextBox()
+        Me.TextBox256 = New System.Windows.Forms.TextBox()
+        Me.TextBox336 = New System.Windows.Forms.TextBox()
+        Me.TextBox17 = New System.Windows.Forms.TextBox()
+        Me.TextBox97 = New System.Windows.Forms.TextBox()
+        Me.TextBox177 = New System.Windows.Forms.TextBox()
+        Me.TextBox257 = New System.Windows.Forms.TextBox()
+        Me.TextBox337 = New System.Windows.Forms.TextBox()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.TextBox98 = New System.Windows.Forms.TextBox()
+        Me.TextBox178 = New System.Windows.Forms.TextBox()
+        Me.TextBox258 = New System.Windows.Forms.TextBox()
+        Me.TextBox338 = New System.Windows.Forms.TextBox()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.TextBox99 = New System.Windows.Forms.TextBox()
+        Me.TextBox179 = New System.Windows.Forms.TextBox()
+        Me.TextBox259 = New System.Windows.Forms.TextBox()
+        Me.TextBox339 = New System.Windows.Forms.TextBox()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.TextBox100 = New System.Windows.Forms.TextBox()
+        Me.TextBox180 = New System.Windows.Forms.TextBox()
+        Me.TextBox260 = New System.Windows.Forms.TextBox()
+        Me.TextBox340 = New System.Windows.Forms.TextBox()
         Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.TextBox101 = New System.Windows.Forms.TextBox()
+        Me.TextBox181 = New System.Windows.Forms.TextBox()
+        Me.TextBox261 = New System.Windows.Forms.TextBox()
+        Me.TextBox341 = New System.Windows.Forms.TextBox()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
+        Me.TextBox102 = New System.Windows.Forms.TextBox()
+        Me.TextBox182 = New System.Windows.Forms.TextBox()
+        Me.TextBox262 = New System.Windows.Forms.TextBox()
+        Me.TextBox342 = New System.Windows.Forms.TextBox()
         Me.TextBox23 = New System.Windows.Forms.TextBox()
+        Me.TextBox103 = New System.Windows.Forms.TextBox()
+        Me.TextBox183 = New System.Windows.Forms.TextBox()
+        Me.TextBox263 = New System.Windows.Forms.TextBox()
+        Me.TextBox343 = New System.Windows.Forms.TextBox()
         Me.TextBox24 = New System.Windows.Forms.TextBox()
+        Me.TextBox104 = New System.Windows.Forms.TextBox()
+        Me.TextBox184 = New System.Windows.Forms.TextBox()
+        Me.TextBox264 = New System.Windows.Forms.TextBox()
+        Me.TextBox344 = New System.Windows.Forms.TextBox()
         Me.TextBox25 = New System.Windows.Forms.TextBox()
+        Me.TextBox105 = New System.Windows.Forms.TextBox()
+        Me.TextBox185 = New System.Windows.Forms.TextBox()
+        Me.TextBox265 = New System.Windows.Forms.TextBox()
+        Me.TextBox345 = New System.Windows.Forms.TextBox()
         Me.TextBox26 = New System.Windows.Forms.TextBox()
+        Me.TextBox106 = New System.Windows.Forms.TextBox()
+        Me.TextBox186 = New System.Windows.Forms.TextBox()
+        Me.TextBox266 = New System.Windows.Forms.TextBox()
+        Me.TextBox346 = New System.Windows.Forms.TextBox()
         Me.TextBox27 = New System.Windows.Forms.TextBox()
+        Me.TextBox107 = New System.Windows.Forms.TextBox()
+        Me.TextBox187 = New System.Windows.Forms.TextBox()
+        Me.TextBox267 = New System.Windows.Forms.TextBox()
+        Me.TextBox347 = New System.Windows.Forms.TextBox()
         Me.TextBox28 = New System.Windows.Forms.TextBox()
+        Me.TextBox108 = New System.Windows.Forms.TextBox()
+        Me.TextBox188 = New System.Windows.Forms.TextBox()
+        Me.TextBox268 = New System.Windows.Forms.TextBox()
+        Me.TextBox348 = New System.Windows.Forms.TextBox()
         Me.TextBox29 = New System.Windows.Forms.TextBox()
+        Me.TextBox109 = New System.Windows.Forms.TextBox()
+        Me.TextBox189 = New System.Windows.Forms.TextBox()
+        Me.TextBox269 = New System.Windows.Forms.TextBox()
+        Me.TextBox349 = New System.Windows.Forms.TextBox()
         Me.TextBox30 = New System.Windows.Forms.TextBox()
+        Me.TextBox110 = New System.Windows.Forms.TextBox()
+        Me.TextBox190 = New System.Windows.Forms.TextBox()
+        Me.TextBox270 = New System.Windows.Forms.TextBox()
+        Me.TextBox350 = New System.Windows.Forms.TextBox()
         Me.TextBox31 = New System.Windows.Forms.TextBox()
+        Me.TextBox111 = New System.Windows.Forms.TextBox()
+        Me.TextBox191 = New System.Windows.Forms.TextBox()
+        Me.TextBox271 = New System.Windows.Forms.TextBox()
+        Me.TextBox351 = New System.Windows.Forms.TextBox()
         Me.TextBox32 = New System.Windows.Forms.TextBox()
+        Me.TextBox112 = New System.Windows.Forms.TextBox()
+        Me.TextBox192 = New System.Windows.Forms.TextBox()
+        Me.TextBox272 = New System.Windows.Forms.TextBox()
+        Me.TextBox352 = New System.Windows.Forms.TextBox()
         Me.TextBox33 = New System.Windows.Forms.TextBox()
+        Me.TextBox113 = New System.Windows.Forms.TextBox()
+        Me.TextBox193 = New System.Windows.Forms.TextBox()
+        Me.TextBox273 = New System.Windows.Forms.TextBox()
+        Me.TextBox353 = New System.Windows.Forms.TextBox()
         Me.TextBox34 = New System.Windows.Forms.TextBox()
+        Me.TextBox114 = New System.Windows.Forms.TextBox()
+        Me.TextBox194 = New System.Windows.Forms.TextBox()
+        Me.TextBox274 = New System.Windows.Forms.TextBox()
+        Me.TextBox354 = New System.Windows.Forms.TextBox()
         Me.TextBox35 = New System.Windows.Forms.TextBox()
+        Me.TextBox115 = New System.Windows.Forms.TextBox()
+        Me.TextBox195 = New System.Windows.Forms.TextBox()
+        Me.TextBox275 = New System.Windows.Forms.TextBox()
+        Me.TextBox355 = New System.Windows.Forms.TextBox()
         Me.TextBox36 = New System.Windows.Forms.TextBox()
+        Me.TextBox116 = New System.Windows.Forms.TextBox()
+        Me.TextBox196 = New System.Windows.Forms.TextBox()
+        Me.TextBox276 = New System.Windows.Forms.TextBox()
+        Me.TextBox356 = New System.Windows.Forms.TextBox()
+        Me.TextBox37 = New System.Windows.Forms.TextBox()
+        Me.TextBox117 = New System.Windows.Forms.TextBox()
+        Me.TextBox197 = New System.Windows.Forms.TextBox()
+        Me.TextBox277 = New System.Windows.Forms.TextBox()
+        Me.TextBox357 = New System.Windows.Forms.TextBox()
+        Me.TextBox38 = New System.Windows.Forms.TextBox()
+        Me.TextBox118 = New System.Windows.Forms.TextBox()
+        Me.TextBox198 = New System.Windows.Forms.TextBox()
+        Me.TextBox278 = New System.Windows.Forms.TextBox()
+        Me.TextBox358 = New System.Windows.Forms.TextBox()
+        Me.TextBox39 = New System.Windows.Forms.TextBox()
+        Me.TextBox119 = New System.Windows.Forms.TextBox()
+        Me.TextBox199 = New System.Windows.Forms.TextBox()
+        Me.TextBox279 = New System.Windows.Forms.TextBox()
+        Me.TextBox359 = New System.Windows.Forms.TextBox()
+        Me.TextBox40 = New System.Windows.Forms.TextBox()
+        Me.TextBox120 = New System.Windows.Forms.TextBox()
+        Me.TextBox200 = New System.Windows.Forms.TextBox()
+        Me.TextBox280 = New System.Windows.Forms.TextBox()
+        Me.TextBox360 = New System.Windows.Forms.TextBox()
+        Me.TextBox41 = New System.Windows.Forms.TextBox()
+        Me.TextBox121 = New System.Windows.Forms.TextBox()
+        Me.TextBox201 = New System.Windows.Forms.TextBox()
+        Me.TextBox281 = New System.Windows.Forms.TextBox()
+        Me.TextBox361 = New System.Windows.Forms.TextBox()
+        Me.TextBox42 = New System.Windows.Forms.TextBox()
+        Me.TextBox122 = New System.Windows.Forms.TextBox()
+        Me.TextBox202 = New System.Windows.Forms.TextBox()
+        Me.TextBox282 = New System.Windows.Forms.TextBox()
+        Me.TextBox362 = New System.Windows.Forms.TextBox()
+        Me.TextBox43 = New System.Windows.Forms.TextBox()
+        Me.TextBox123 = New System.Windows.Forms.TextBox()
+        Me.TextBox203 = New System.Windows.Forms.TextBox()
+        Me.TextBox283 = New System.Windows.Forms.TextBox()
+        Me.TextBox363 = New System.Windows.Forms.TextBox()
+        Me.TextBox44 = New System.Windows.Forms.TextBox()
+        Me.TextBox124 = New System.Windows.Forms.TextBox()
+        Me.TextBox204 = New System.Windows.Forms.TextBox()
+        Me.TextBox284 = New System.Windows.Forms.TextBox()
+        Me.TextBox364 = New System.Windows.Forms.TextBox()
+        Me.TextBox45 = New System.Windows.Forms.TextBox()
+        Me.TextBox125 = New System.Windows.Forms.TextBox()
+        Me.TextBox205 = New System.Windows.Forms.TextBox()
+        Me.TextBox285 = New System.Windows.Forms.TextBox()
+        Me.TextBox365 = New System.Windows.Forms.TextBox()
+        Me.TextBox46 = New System.Windows.Forms.TextBox()
+        Me.TextBox126 = New System.Windows.Forms.TextBox()
+        Me.TextBox206 = New System.Windows.Forms.TextBox()
+        Me.TextBox286 = New System.Windows.Forms.TextBox()
+        Me.TextBox366 = New System.Windows.Forms.TextBox()
+        Me.TextBox47 = New System.Windows.Forms.TextBox()
+        Me.TextBox127 = New System.Windows.Forms.TextBox()
+        Me.TextBox207 = New System.Windows.Forms.TextBox()
+        Me.TextBox287 = New System.Windows.Forms.TextBox()
+        Me.TextBox367 = New System.Windows.Forms.TextBox()
+        Me.TextBox48 = New System.Windows.Forms.TextBox()
+        Me.TextBox128 = New System.Windows.Forms.TextBox()
+        Me.TextBox208 = New System.Windows.Forms.TextBox()
+        Me.TextBox288 = New System.Windows.Forms.TextBox()
+        Me.TextBox368 = New System.Windows.Forms.TextBox()
+        Me.TextBox49 = New System.Windows.Forms.TextBox()
+        Me.TextBox129 = New System.Windows.Forms.TextBox()
+        Me.TextBox209 = New System.Windows.Forms.TextBox()
+        Me.TextBox289 = New System.Windows.Forms.TextBox()
+        Me.TextBox369 = New System.Windows.Forms.TextBox()
+        Me.TextBox50 = New System.Windows.Forms.TextBox()
+        Me.TextBox130 = New System.Windows.Forms.TextBox()
+        Me.TextBox210 = New System.Windows.Forms.TextBox()
+        Me.TextBox290 = New System.Windows.Forms.TextBox()
+        Me.TextBox370 = New System.Windows.Forms.TextBox()
+        Me.TextBox51 = New System.Windows.Forms.TextBox()
+        Me.TextBox131 = New System.Windows.Forms.TextBox()
+        Me.TextBox211 = New System.Windows.Forms.TextBox()
+        Me.TextBox291 = New System.Windows.Forms.TextBox()
+        Me.TextBox371 = New System.Windows.Forms.TextBox()
+        Me.TextBox52 = New System.Windows.Forms.TextBox()
+        Me.TextBox132 = New System.Windows.Forms.TextBox()
+        Me.TextBox212 = New System.Windows.Forms.TextBox()
+        Me.TextBox292 = New System.Windows.Forms.TextBox()
+        Me.TextBox372 = New System.Windows.Forms.TextBox()
+        Me.TextBox53 = New System.Windows.Forms.TextBox()
+        Me.TextBox133 = New System.Windows.Forms.TextBox()
+        Me.TextBox213 = New System.Windows.Forms.TextBox()
+        Me.TextBox293 = New System.Windows.Forms.TextBox()
+        Me.TextBox373 = New System.Windows.Forms.TextBox()
+        Me.TextBox54 = New System.Windows.Forms.TextBox()
+        Me.TextBox134 = New System.Windows.Forms.TextBox()
+        Me.TextBox214 = New System.Windows.Forms.TextBox()
+        Me.TextBox294 = New System.Windows.Forms.TextBox()
+        Me.TextBox374 = New System.Windows.Forms.TextBox()
+        Me.TextBox55 = New System.Windows.Forms.TextBox()
+        Me.TextBox135 = New System.Windows.Forms.TextBox()
+        Me.TextBox215 = New System.Windows.Forms.TextBox()
+        Me.TextBox295 = New System.Windows.Forms.TextBox()
+        Me.TextBox375 = New System.Windows.Forms.TextBox()
+        Me.TextBox56 = New System.Windows.Forms.TextBox()
+        Me.TextBox136 = New System.Windows.Forms.TextBox()
+        Me.TextBox216 = New System.Windows.Forms.TextBox()
+        Me.TextBox296 = New System.Windows.Forms.TextBox()
+        Me.TextBox376 = New System.Windows.Forms.TextBox()
+        Me.TextBox57 = New System.Windows.Forms.TextBox()
+        Me.TextBox137 = New System.Windows.Forms.TextBox()
+        Me.TextBox217 = New System.Windows.Forms.TextBox()
+        Me.TextBox297 = New System.Windows.Forms.TextBox()
+        Me.TextBox377 = New System.Windows.Forms.TextBox()
+        Me.TextBox58 = New System.Windows.Forms.TextBox()
+        Me.TextBox138 = New System.Windows.Forms.TextBox()
+        Me.TextBox218 = New System.Windows.Forms.TextBox()
+        Me.TextBox298 = New System.Windows.Forms.TextBox()
+        Me.TextBox378 = New System.Windows.Forms.TextBox()
+        Me.TextBox59 = New System.Windows.Forms.TextBox()
+        Me.TextBox139 = New System.Windows.Forms.TextBox()
+        Me.TextBox219 = New System.Windows.Forms.TextBox()
+        Me.TextBox299 = New System.Windows.Forms.TextBox()
+        Me.TextBox379 = New System.Windows.Forms.TextBox()
+        Me.TextBox60 = New System.Windows.Forms.TextBox()
+        Me.TextBox140 = New System.Windows.Forms.TextBox()
+        Me.TextBox220 = New System.Windows.Forms.TextBox()
+        Me.TextBox300 = New System.Windows.Forms.TextBox()
+        Me.TextBox380 = New System.Windows.Forms.TextBox()
+        Me.TextBox61 = New System.Windows.Forms.TextBox()
+        Me.TextBox141 = New System.Windows.Forms.TextBox()
+        Me.TextBox221 = New System.Windows.Forms.TextBox()
+        Me.TextBox301 = New System.Windows.Forms.TextBox()
+        Me.TextBox381 = New System.Windows.Forms.TextBox()
+        Me.TextBox62 = New System.Windows.Forms.TextBox()
+        Me.TextBox142 = New System.Windows.Forms.TextBox()
+        Me.TextBox222 = New System.Windows.Forms.TextBox()
+        Me.TextBox302 = New System.Windows.Forms.TextBox()
+        Me.TextBox382 = New System.Windows.Forms.TextBox()
+        Me.TextBox63 = New System.Windows.Forms.TextBox()
+        Me.TextBox143 = New System.Windows.Forms.TextBox()
+        Me.TextBox223 = New System.Windows.Forms.TextBox()
+        Me.TextBox303 = New System.Windows.Forms.TextBox()
+        Me.TextBox383 = New System.Windows.Forms.TextBox()
+        Me.TextBox64 = New System.Windows.Forms.TextBox()
+        Me.TextBox144 = New System.Windows.Forms.TextBox()
+        Me.TextBox224 = New System.Windows.Forms.TextBox()
+        Me.TextBox304 = New System.Windows.Forms.TextBox()
+        Me.TextBox384 = New System.Windows.Forms.TextBox()
+        Me.TextBox65 = New System.Windows.Forms.TextBox()
+        Me.TextBox145 = New System.Windows.Forms.TextBox()
+        Me.TextBox225 = New System.Windows.Forms.TextBox()
+        Me.TextBox305 = New System.Windows.Forms.TextBox()
+        Me.TextBox385 = New System.Windows.Forms.TextBox()
+        Me.TextBox66 = New System.Windows.Forms.TextBox()
+        Me.TextBox146 = New System.Windows.Forms.TextBox()
+        Me.TextBox226 = New System.Windows.Forms.TextBox()
+        Me.TextBox306 = New System.Windows.Forms.TextBox()
+        Me.TextBox386 = New System.Windows.Forms.TextBox()
+        Me.TextBox67 = New System.Windows.Forms.TextBox()
+        Me.TextBox147 = New System.Windows.Forms.TextBox()
+        Me.TextBox227 = New System.Windows.Forms.TextBox()
+        Me.TextBox307 = New System.Windows.Forms.TextBox()
+        Me.TextBox387 = New System.Windows.Forms.TextBox()
+        Me.TextBox68 = New System.Windows.Forms.TextBox()
+        Me.TextBox148 = New System.Windows.Forms.TextBox()
+        Me.TextBox228 = New System.Windows.Forms.TextBox()
+        Me.TextBox308 = New System.Windows.Forms.TextBox()
+        Me.TextBox388 = New System.Windows.Forms.TextBox()
+        Me.TextBox69 = New System.Windows.Forms.TextBox()
+        Me.TextBox149 = New System.Windows.Forms.TextBox()
+        Me.TextBox229 = New System.Windows.Forms.TextBox()
+        Me.TextBox309 = New System.Windows.Forms.TextBox()
+        Me.TextBox389 = New System.Windows.Forms.TextBox()
+        Me.TextBox70 = New System.Windows.Forms.TextBox()
+        Me.TextBox150 = New System.Windows.Forms.TextBox()
+        Me.TextBox230 = New System.Windows.Forms.TextBox()
+        Me.TextBox310 = New System.Windows.Forms.TextBox()
+        Me.TextBox390 = New System.Windows.Forms.TextBox()
+        Me.TextBox71 = New System.Windows.Forms.TextBox()
+        Me.TextBox151 = New System.Windows.Forms.TextBox()
+        Me.TextBox231 = New System.Windows.Forms.TextBox()
+        Me.TextBox311 = New System.Windows.Forms.TextBox()
+        Me.TextBox391 = New System.Windows.Forms.TextBox()
+        Me.TextBox72 = New System.Windows.Forms.TextBox()
+        Me.TextBox152 = New System.Windows.Forms.TextBox()
+        Me.TextBox232 = New System.Windows.Forms.TextBox()
+        Me.TextBox312 = New System.Windows.Forms.TextBox()
+        Me.TextBox392 = New System.Windows.Forms.TextBox()
+        Me.TextBox73 = New System.Windows.Forms.TextBox()
+        Me.TextBox153 = New System.Windows.Forms.TextBox()
+        Me.TextBox233 = New System.Windows.Forms.TextBox()
+        Me.TextBox313 = New System.Windows.Forms.TextBox()
+        Me.TextBox393 = New System.Windows.Forms.TextBox()
+        Me.TextBox74 = New System.Windows.Forms.TextBox()
+        Me.TextBox154 = New System.Windows.Forms.TextBox()
+        Me.TextBox234 = New System.Windows.Forms.TextBox()
+        Me.TextBox314 = New System.Windows.Forms.TextBox()
+        Me.TextBox394 = New System.Windows.Forms.TextBox()
+        Me.TextBox75 = New System.Windows.Forms.TextBox()
+        Me.TextBox155 = New System.Windows.Forms.TextBox()
+        Me.TextBox235 = New System.Windows.Forms.TextBox()
+        Me.TextBox315 = New System.Windows.Forms.TextBox()
+        Me.TextBox395 = New System.Windows.Forms.TextBox()
+        Me.TextBox76 = New System.Windows.Forms.TextBox()
+        Me.TextBox156 = New System.Windows.Forms.TextBox()
+        Me.TextBox236 = New System.Windows.Forms.TextBox()
+        Me.TextBox316 = New System.Windows.Forms.TextBox()
+        Me.TextBox396 = New System.Windows.Forms.TextBox()
+        Me.TextBox77 = New System.Windows.Forms.TextBox()
+        Me.TextBox157 = New System.Windows.Forms.TextBox()
+        Me.TextBox237 = New System.Windows.Forms.TextBox()
+        Me.TextBox317 = New System.Windows.Forms.TextBox()
+        Me.TextBox397 = New System.Windows.Forms.TextBox()
+        Me.TextBox78 = New System.Windows.Forms.TextBox()
+        Me.TextBox158 = New System.Windows.Forms.TextBox()
+        Me.TextBox238 = New System.Windows.Forms.TextBox()
+        Me.TextBox318 = New System.Windows.Forms.TextBox()
+        Me.TextBox398 = New System.Windows.Forms.TextBox()
+        Me.TextBox79 = New System.Windows.Forms.TextBox()
+        Me.TextBox159 = New System.Windows.Forms.TextBox()
+        Me.TextBox239 = New System.Windows.Forms.TextBox()
+        Me.TextBox319 = New System.Windows.Forms.TextBox()
+        Me.TextBox399 = New System.Windows.Forms.TextBox()
+        Me.TextBox80 = New System.Windows.Forms.TextBox()
+        Me.TextBox160 = New System.Windows.Forms.TextBox()
+        Me.TextBox240 = New System.Windows.Forms.TextBox()
+        Me.TextBox320 = New System.Windows.Forms.TextBox()
+        Me.TextBox400 = New System.Windows.Forms.TextBox()
+        Me.invBotPanel.SuspendLayout()
+        Me.toppanel.SuspendLayout()
+        Me.topbutpanel.SuspendLayout()
+        Me.botpanel.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.EditTopPanel.SuspendLayout()
+        Me.StockPanel.SuspendLayout()
+        Me.StatPanel.SuspendLayout()
         Me.TotalsPanel.SuspendLayout()
         Me.EditButPanel.SuspendLayout()
         Me.ViewButPanel.SuspendLayout()
@@ -829,20 +837,1572 @@ Partial Class InvTopForm
         Me.barGr.SuspendLayout()
         Me.scrollPanel.SuspendLayout()
         Me.colPanel.SuspendLayout()
-        Me.toppanel.SuspendLayout()
-        Me.topbutpanel.SuspendLayout()
-        Me.botpanel.SuspendLayout()
-        Me.Panel3.SuspendLayout()
-        Me.EditTopPanel.SuspendLayout()
-        Me.PartsList.SuspendLayout()
-        Me.StockPanel.SuspendLayout()
-        Me.StatPanel.SuspendLayout()
-        Me.invBotPanel.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'invBotPanel
+        '
+        Me.invBotPanel.Controls.Add(Me.marktag)
+        Me.invBotPanel.Controls.Add(Me.TextBox1)
+        Me.invBotPanel.Controls.Add(Me.TextBox81)
+        Me.invBotPanel.Controls.Add(Me.TextBox161)
+        Me.invBotPanel.Controls.Add(Me.TextBox241)
+        Me.invBotPanel.Controls.Add(Me.TextBox321)
+        Me.invBotPanel.Controls.Add(Me.TextBox2)
+        Me.invBotPanel.Controls.Add(Me.TextBox82)
+        Me.invBotPanel.Controls.Add(Me.TextBox162)
+        Me.invBotPanel.Controls.Add(Me.TextBox242)
+        Me.invBotPanel.Controls.Add(Me.TextBox322)
+        Me.invBotPanel.Controls.Add(Me.TextBox3)
+        Me.invBotPanel.Controls.Add(Me.TextBox83)
+        Me.invBotPanel.Controls.Add(Me.TextBox163)
+        Me.invBotPanel.Controls.Add(Me.TextBox243)
+        Me.invBotPanel.Controls.Add(Me.TextBox323)
+        Me.invBotPanel.Controls.Add(Me.TextBox4)
+        Me.invBotPanel.Controls.Add(Me.TextBox84)
+        Me.invBotPanel.Controls.Add(Me.TextBox164)
+        Me.invBotPanel.Controls.Add(Me.TextBox244)
+        Me.invBotPanel.Controls.Add(Me.TextBox324)
+        Me.invBotPanel.Controls.Add(Me.TextBox5)
+        Me.invBotPanel.Controls.Add(Me.TextBox85)
+        Me.invBotPanel.Controls.Add(Me.TextBox165)
+        Me.invBotPanel.Controls.Add(Me.TextBox245)
+        Me.invBotPanel.Controls.Add(Me.TextBox325)
+        Me.invBotPanel.Controls.Add(Me.TextBox6)
+        Me.invBotPanel.Controls.Add(Me.TextBox86)
+        Me.invBotPanel.Controls.Add(Me.TextBox166)
+        Me.invBotPanel.Controls.Add(Me.TextBox246)
+        Me.invBotPanel.Controls.Add(Me.TextBox326)
+        Me.invBotPanel.Controls.Add(Me.TextBox7)
+        Me.invBotPanel.Controls.Add(Me.TextBox87)
+        Me.invBotPanel.Controls.Add(Me.TextBox167)
+        Me.invBotPanel.Controls.Add(Me.TextBox247)
+        Me.invBotPanel.Controls.Add(Me.TextBox327)
+        Me.invBotPanel.Controls.Add(Me.TextBox8)
+        Me.invBotPanel.Controls.Add(Me.TextBox88)
+        Me.invBotPanel.Controls.Add(Me.TextBox168)
+        Me.invBotPanel.Controls.Add(Me.TextBox248)
+        Me.invBotPanel.Controls.Add(Me.TextBox328)
+        Me.invBotPanel.Controls.Add(Me.TextBox9)
+        Me.invBotPanel.Controls.Add(Me.TextBox89)
+        Me.invBotPanel.Controls.Add(Me.TextBox169)
+        Me.invBotPanel.Controls.Add(Me.TextBox249)
+        Me.invBotPanel.Controls.Add(Me.TextBox329)
+        Me.invBotPanel.Controls.Add(Me.TextBox10)
+        Me.invBotPanel.Controls.Add(Me.TextBox90)
+        Me.invBotPanel.Controls.Add(Me.TextBox170)
+        Me.invBotPanel.Controls.Add(Me.TextBox250)
+        Me.invBotPanel.Controls.Add(Me.TextBox330)
+        Me.invBotPanel.Controls.Add(Me.TextBox11)
+        Me.invBotPanel.Controls.Add(Me.TextBox91)
+        Me.invBotPanel.Controls.Add(Me.TextBox171)
+        Me.invBotPanel.Controls.Add(Me.TextBox251)
+        Me.invBotPanel.Controls.Add(Me.TextBox331)
+        Me.invBotPanel.Controls.Add(Me.TextBox12)
+        Me.invBotPanel.Controls.Add(Me.TextBox92)
+        Me.invBotPanel.Controls.Add(Me.TextBox172)
+        Me.invBotPanel.Controls.Add(Me.TextBox252)
+        Me.invBotPanel.Controls.Add(Me.TextBox332)
+        Me.invBotPanel.Controls.Add(Me.TextBox13)
+        Me.invBotPanel.Controls.Add(Me.TextBox93)
+        Me.invBotPanel.Controls.Add(Me.TextBox173)
+        Me.invBotPanel.Controls.Add(Me.TextBox253)
+        Me.invBotPanel.Controls.Add(Me.TextBox333)
+        Me.invBotPanel.Controls.Add(Me.TextBox14)
+        Me.invBotPanel.Controls.Add(Me.TextBox94)
+        Me.invBotPanel.Controls.Add(Me.TextBox174)
+        Me.invBotPanel.Controls.Add(Me.TextBox254)
+        Me.invBotPanel.Controls.Add(Me.TextBox334)
+        Me.invBotPanel.Controls.Add(Me.TextBox15)
+        Me.invBotPanel.Controls.Add(Me.TextBox95)
+        Me.invBotPanel.Controls.Add(Me.TextBox175)
+        Me.invBotPanel.Controls.Add(Me.TextBox255)
+        Me.invBotPanel.Controls.Add(Me.TextBox335)
+        Me.invBotPanel.Controls.Add(Me.TextBox16)
+        Me.invBotPanel.Controls.Add(Me.TextBox96)
+        Me.invBotPanel.Controls.Add(Me.TextBox176)
+        Me.invBotPanel.Controls.Add(Me.TextBox256)
+        Me.invBotPanel.Controls.Add(Me.TextBox336)
+        Me.invBotPanel.Controls.Add(Me.TextBox17)
+        Me.invBotPanel.Controls.Add(Me.TextBox97)
+        Me.invBotPanel.Controls.Add(Me.TextBox177)
+        Me.invBotPanel.Controls.Add(Me.TextBox257)
+        Me.invBotPanel.Controls.Add(Me.TextBox337)
+        Me.invBotPanel.Controls.Add(Me.TextBox18)
+        Me.invBotPanel.Controls.Add(Me.TextBox98)
+        Me.invBotPanel.Controls.Add(Me.TextBox178)
+        Me.invBotPanel.Controls.Add(Me.TextBox258)
+        Me.invBotPanel.Controls.Add(Me.TextBox338)
+        Me.invBotPanel.Controls.Add(Me.TextBox19)
+        Me.invBotPanel.Controls.Add(Me.TextBox99)
+        Me.invBotPanel.Controls.Add(Me.TextBox179)
+        Me.invBotPanel.Controls.Add(Me.TextBox259)
+        Me.invBotPanel.Controls.Add(Me.TextBox339)
+        Me.invBotPanel.Controls.Add(Me.TextBox20)
+        Me.invBotPanel.Controls.Add(Me.TextBox100)
+        Me.invBotPanel.Controls.Add(Me.TextBox180)
+        Me.invBotPanel.Controls.Add(Me.TextBox260)
+        Me.invBotPanel.Controls.Add(Me.TextBox340)
+        Me.invBotPanel.Controls.Add(Me.TextBox21)
+        Me.invBotPanel.Controls.Add(Me.TextBox101)
+        Me.invBotPanel.Controls.Add(Me.TextBox181)
+        Me.invBotPanel.Controls.Add(Me.TextBox261)
+        Me.invBotPanel.Controls.Add(Me.TextBox341)
+        Me.invBotPanel.Controls.Add(Me.TextBox22)
+        Me.invBotPanel.Controls.Add(Me.TextBox102)
+        Me.invBotPanel.Controls.Add(Me.TextBox182)
+        Me.invBotPanel.Controls.Add(Me.TextBox262)
+        Me.invBotPanel.Controls.Add(Me.TextBox342)
+        Me.invBotPanel.Controls.Add(Me.TextBox23)
+        Me.invBotPanel.Controls.Add(Me.TextBox103)
+        Me.invBotPanel.Controls.Add(Me.TextBox183)
+        Me.invBotPanel.Controls.Add(Me.TextBox263)
+        Me.invBotPanel.Controls.Add(Me.TextBox343)
+        Me.invBotPanel.Controls.Add(Me.TextBox24)
+        Me.invBotPanel.Controls.Add(Me.TextBox104)
+        Me.invBotPanel.Controls.Add(Me.TextBox184)
+        Me.invBotPanel.Controls.Add(Me.TextBox264)
+        Me.invBotPanel.Controls.Add(Me.TextBox344)
+        Me.invBotPanel.Controls.Add(Me.TextBox25)
+        Me.invBotPanel.Controls.Add(Me.TextBox105)
+        Me.invBotPanel.Controls.Add(Me.TextBox185)
+        Me.invBotPanel.Controls.Add(Me.TextBox265)
+        Me.invBotPanel.Controls.Add(Me.TextBox345)
+        Me.invBotPanel.Controls.Add(Me.TextBox26)
+        Me.invBotPanel.Controls.Add(Me.TextBox106)
+        Me.invBotPanel.Controls.Add(Me.TextBox186)
+        Me.invBotPanel.Controls.Add(Me.TextBox266)
+        Me.invBotPanel.Controls.Add(Me.TextBox346)
+        Me.invBotPanel.Controls.Add(Me.TextBox27)
+        Me.invBotPanel.Controls.Add(Me.TextBox107)
+        Me.invBotPanel.Controls.Add(Me.TextBox187)
+        Me.invBotPanel.Controls.Add(Me.TextBox267)
+        Me.invBotPanel.Controls.Add(Me.TextBox347)
+        Me.invBotPanel.Controls.Add(Me.TextBox28)
+        Me.invBotPanel.Controls.Add(Me.TextBox108)
+        Me.invBotPanel.Controls.Add(Me.TextBox188)
+        Me.invBotPanel.Controls.Add(Me.TextBox268)
+        Me.invBotPanel.Controls.Add(Me.TextBox348)
+        Me.invBotPanel.Controls.Add(Me.TextBox29)
+        Me.invBotPanel.Controls.Add(Me.TextBox109)
+        Me.invBotPanel.Controls.Add(Me.TextBox189)
+        Me.invBotPanel.Controls.Add(Me.TextBox269)
+        Me.invBotPanel.Controls.Add(Me.TextBox349)
+        Me.invBotPanel.Controls.Add(Me.TextBox30)
+        Me.invBotPanel.Controls.Add(Me.TextBox110)
+        Me.invBotPanel.Controls.Add(Me.TextBox190)
+        Me.invBotPanel.Controls.Add(Me.TextBox270)
+        Me.invBotPanel.Controls.Add(Me.TextBox350)
+        Me.invBotPanel.Controls.Add(Me.TextBox31)
+        Me.invBotPanel.Controls.Add(Me.TextBox111)
+        Me.invBotPanel.Controls.Add(Me.TextBox191)
+        Me.invBotPanel.Controls.Add(Me.TextBox271)
+        Me.invBotPanel.Controls.Add(Me.TextBox351)
+        Me.invBotPanel.Controls.Add(Me.TextBox32)
+        Me.invBotPanel.Controls.Add(Me.TextBox112)
+        Me.invBotPanel.Controls.Add(Me.TextBox192)
+        Me.invBotPanel.Controls.Add(Me.TextBox272)
+        Me.invBotPanel.Controls.Add(Me.TextBox352)
+        Me.invBotPanel.Controls.Add(Me.TextBox33)
+        Me.invBotPanel.Controls.Add(Me.TextBox113)
+        Me.invBotPanel.Controls.Add(Me.TextBox193)
+        Me.invBotPanel.Controls.Add(Me.TextBox273)
+        Me.invBotPanel.Controls.Add(Me.TextBox353)
+        Me.invBotPanel.Controls.Add(Me.TextBox34)
+        Me.invBotPanel.Controls.Add(Me.TextBox114)
+        Me.invBotPanel.Controls.Add(Me.TextBox194)
+        Me.invBotPanel.Controls.Add(Me.TextBox274)
+        Me.invBotPanel.Controls.Add(Me.TextBox354)
+        Me.invBotPanel.Controls.Add(Me.TextBox35)
+        Me.invBotPanel.Controls.Add(Me.TextBox115)
+        Me.invBotPanel.Controls.Add(Me.TextBox195)
+        Me.invBotPanel.Controls.Add(Me.TextBox275)
+        Me.invBotPanel.Controls.Add(Me.TextBox355)
+        Me.invBotPanel.Controls.Add(Me.TextBox36)
+        Me.invBotPanel.Controls.Add(Me.TextBox116)
+        Me.invBotPanel.Controls.Add(Me.TextBox196)
+        Me.invBotPanel.Controls.Add(Me.TextBox276)
+        Me.invBotPanel.Controls.Add(Me.TextBox356)
+        Me.invBotPanel.Controls.Add(Me.TextBox37)
+        Me.invBotPanel.Controls.Add(Me.TextBox117)
+        Me.invBotPanel.Controls.Add(Me.TextBox197)
+        Me.invBotPanel.Controls.Add(Me.TextBox277)
+        Me.invBotPanel.Controls.Add(Me.TextBox357)
+        Me.invBotPanel.Controls.Add(Me.TextBox38)
+        Me.invBotPanel.Controls.Add(Me.TextBox118)
+        Me.invBotPanel.Controls.Add(Me.TextBox198)
+        Me.invBotPanel.Controls.Add(Me.TextBox278)
+        Me.invBotPanel.Controls.Add(Me.TextBox358)
+        Me.invBotPanel.Controls.Add(Me.TextBox39)
+        Me.invBotPanel.Controls.Add(Me.TextBox119)
+        Me.invBotPanel.Controls.Add(Me.TextBox199)
+        Me.invBotPanel.Controls.Add(Me.TextBox279)
+        Me.invBotPanel.Controls.Add(Me.TextBox359)
+        Me.invBotPanel.Controls.Add(Me.TextBox40)
+        Me.invBotPanel.Controls.Add(Me.TextBox120)
+        Me.invBotPanel.Controls.Add(Me.TextBox200)
+        Me.invBotPanel.Controls.Add(Me.TextBox280)
+        Me.invBotPanel.Controls.Add(Me.TextBox360)
+        Me.invBotPanel.Controls.Add(Me.TextBox41)
+        Me.invBotPanel.Controls.Add(Me.TextBox121)
+        Me.invBotPanel.Controls.Add(Me.TextBox201)
+        Me.invBotPanel.Controls.Add(Me.TextBox281)
+        Me.invBotPanel.Controls.Add(Me.TextBox361)
+        Me.invBotPanel.Controls.Add(Me.TextBox42)
+        Me.invBotPanel.Controls.Add(Me.TextBox122)
+        Me.invBotPanel.Controls.Add(Me.TextBox202)
+        Me.invBotPanel.Controls.Add(Me.TextBox282)
+        Me.invBotPanel.Controls.Add(Me.TextBox362)
+        Me.invBotPanel.Controls.Add(Me.TextBox43)
+        Me.invBotPanel.Controls.Add(Me.TextBox123)
+        Me.invBotPanel.Controls.Add(Me.TextBox203)
+        Me.invBotPanel.Controls.Add(Me.TextBox283)
+        Me.invBotPanel.Controls.Add(Me.TextBox363)
+        Me.invBotPanel.Controls.Add(Me.TextBox44)
+        Me.invBotPanel.Controls.Add(Me.TextBox124)
+        Me.invBotPanel.Controls.Add(Me.TextBox204)
+        Me.invBotPanel.Controls.Add(Me.TextBox284)
+        Me.invBotPanel.Controls.Add(Me.TextBox364)
+        Me.invBotPanel.Controls.Add(Me.TextBox45)
+        Me.invBotPanel.Controls.Add(Me.TextBox125)
+        Me.invBotPanel.Controls.Add(Me.TextBox205)
+        Me.invBotPanel.Controls.Add(Me.TextBox285)
+        Me.invBotPanel.Controls.Add(Me.TextBox365)
+        Me.invBotPanel.Controls.Add(Me.TextBox46)
+        Me.invBotPanel.Controls.Add(Me.TextBox126)
+        Me.invBotPanel.Controls.Add(Me.TextBox206)
+        Me.invBotPanel.Controls.Add(Me.TextBox286)
+        Me.invBotPanel.Controls.Add(Me.TextBox366)
+        Me.invBotPanel.Controls.Add(Me.TextBox47)
+        Me.invBotPanel.Controls.Add(Me.TextBox127)
+        Me.invBotPanel.Controls.Add(Me.TextBox207)
+        Me.invBotPanel.Controls.Add(Me.TextBox287)
+        Me.invBotPanel.Controls.Add(Me.TextBox367)
+        Me.invBotPanel.Controls.Add(Me.TextBox48)
+        Me.invBotPanel.Controls.Add(Me.TextBox128)
+        Me.invBotPanel.Controls.Add(Me.TextBox208)
+        Me.invBotPanel.Controls.Add(Me.TextBox288)
+        Me.invBotPanel.Controls.Add(Me.TextBox368)
+        Me.invBotPanel.Controls.Add(Me.TextBox49)
+        Me.invBotPanel.Controls.Add(Me.TextBox129)
+        Me.invBotPanel.Controls.Add(Me.TextBox209)
+        Me.invBotPanel.Controls.Add(Me.TextBox289)
+        Me.invBotPanel.Controls.Add(Me.TextBox369)
+        Me.invBotPanel.Controls.Add(Me.TextBox50)
+        Me.invBotPanel.Controls.Add(Me.TextBox130)
+        Me.invBotPanel.Controls.Add(Me.TextBox210)
+        Me.invBotPanel.Controls.Add(Me.TextBox290)
+        Me.invBotPanel.Controls.Add(Me.TextBox370)
+        Me.invBotPanel.Controls.Add(Me.TextBox51)
+        Me.invBotPanel.Controls.Add(Me.TextBox131)
+        Me.invBotPanel.Controls.Add(Me.TextBox211)
+        Me.invBotPanel.Controls.Add(Me.TextBox291)
+        Me.invBotPanel.Controls.Add(Me.TextBox371)
+        Me.invBotPanel.Controls.Add(Me.TextBox52)
+        Me.invBotPanel.Controls.Add(Me.TextBox132)
+        Me.invBotPanel.Controls.Add(Me.TextBox212)
+        Me.invBotPanel.Controls.Add(Me.TextBox292)
+        Me.invBotPanel.Controls.Add(Me.TextBox372)
+        Me.invBotPanel.Controls.Add(Me.TextBox53)
+        Me.invBotPanel.Controls.Add(Me.TextBox133)
+        Me.invBotPanel.Controls.Add(Me.TextBox213)
+        Me.invBotPanel.Controls.Add(Me.TextBox293)
+        Me.invBotPanel.Controls.Add(Me.TextBox373)
+        Me.invBotPanel.Controls.Add(Me.TextBox54)
+        Me.invBotPanel.Controls.Add(Me.TextBox134)
+        Me.invBotPanel.Controls.Add(Me.TextBox214)
+        Me.invBotPanel.Controls.Add(Me.TextBox294)
+        Me.invBotPanel.Controls.Add(Me.TextBox374)
+        Me.invBotPanel.Controls.Add(Me.TextBox55)
+        Me.invBotPanel.Controls.Add(Me.TextBox135)
+        Me.invBotPanel.Controls.Add(Me.TextBox215)
+        Me.invBotPanel.Controls.Add(Me.TextBox295)
+        Me.invBotPanel.Controls.Add(Me.TextBox375)
+        Me.invBotPanel.Controls.Add(Me.TextBox56)
+        Me.invBotPanel.Controls.Add(Me.TextBox136)
+        Me.invBotPanel.Controls.Add(Me.TextBox216)
+        Me.invBotPanel.Controls.Add(Me.TextBox296)
+        Me.invBotPanel.Controls.Add(Me.TextBox376)
+        Me.invBotPanel.Controls.Add(Me.TextBox57)
+        Me.invBotPanel.Controls.Add(Me.TextBox137)
+        Me.invBotPanel.Controls.Add(Me.TextBox217)
+        Me.invBotPanel.Controls.Add(Me.TextBox297)
+        Me.invBotPanel.Controls.Add(Me.TextBox377)
+        Me.invBotPanel.Controls.Add(Me.TextBox58)
+        Me.invBotPanel.Controls.Add(Me.TextBox138)
+        Me.invBotPanel.Controls.Add(Me.TextBox218)
+        Me.invBotPanel.Controls.Add(Me.TextBox298)
+        Me.invBotPanel.Controls.Add(Me.TextBox378)
+        Me.invBotPanel.Controls.Add(Me.TextBox59)
+        Me.invBotPanel.Controls.Add(Me.TextBox139)
+        Me.invBotPanel.Controls.Add(Me.TextBox219)
+        Me.invBotPanel.Controls.Add(Me.TextBox299)
+        Me.invBotPanel.Controls.Add(Me.TextBox379)
+        Me.invBotPanel.Controls.Add(Me.TextBox60)
+        Me.invBotPanel.Controls.Add(Me.TextBox140)
+        Me.invBotPanel.Controls.Add(Me.TextBox220)
+        Me.invBotPanel.Controls.Add(Me.TextBox300)
+        Me.invBotPanel.Controls.Add(Me.TextBox380)
+        Me.invBotPanel.Controls.Add(Me.TextBox61)
+        Me.invBotPanel.Controls.Add(Me.TextBox141)
+        Me.invBotPanel.Controls.Add(Me.TextBox221)
+        Me.invBotPanel.Controls.Add(Me.TextBox301)
+        Me.invBotPanel.Controls.Add(Me.TextBox381)
+        Me.invBotPanel.Controls.Add(Me.TextBox62)
+        Me.invBotPanel.Controls.Add(Me.TextBox142)
+        Me.invBotPanel.Controls.Add(Me.TextBox222)
+        Me.invBotPanel.Controls.Add(Me.TextBox302)
+        Me.invBotPanel.Controls.Add(Me.TextBox382)
+        Me.invBotPanel.Controls.Add(Me.TextBox63)
+        Me.invBotPanel.Controls.Add(Me.TextBox143)
+        Me.invBotPanel.Controls.Add(Me.TextBox223)
+        Me.invBotPanel.Controls.Add(Me.TextBox303)
+        Me.invBotPanel.Controls.Add(Me.TextBox383)
+        Me.invBotPanel.Controls.Add(Me.TextBox64)
+        Me.invBotPanel.Controls.Add(Me.TextBox144)
+        Me.invBotPanel.Controls.Add(Me.TextBox224)
+        Me.invBotPanel.Controls.Add(Me.TextBox304)
+        Me.invBotPanel.Controls.Add(Me.TextBox384)
+        Me.invBotPanel.Controls.Add(Me.TextBox65)
+        Me.invBotPanel.Controls.Add(Me.TextBox145)
+        Me.invBotPanel.Controls.Add(Me.TextBox225)
+        Me.invBotPanel.Controls.Add(Me.TextBox305)
+        Me.invBotPanel.Controls.Add(Me.TextBox385)
+        Me.invBotPanel.Controls.Add(Me.TextBox66)
+        Me.invBotPanel.Controls.Add(Me.TextBox146)
+        Me.invBotPanel.Controls.Add(Me.TextBox226)
+        Me.invBotPanel.Controls.Add(Me.TextBox306)
+        Me.invBotPanel.Controls.Add(Me.TextBox386)
+        Me.invBotPanel.Controls.Add(Me.TextBox67)
+        Me.invBotPanel.Controls.Add(Me.TextBox147)
+        Me.invBotPanel.Controls.Add(Me.TextBox227)
+        Me.invBotPanel.Controls.Add(Me.TextBox307)
+        Me.invBotPanel.Controls.Add(Me.TextBox387)
+        Me.invBotPanel.Controls.Add(Me.TextBox68)
+        Me.invBotPanel.Controls.Add(Me.TextBox148)
+        Me.invBotPanel.Controls.Add(Me.TextBox228)
+        Me.invBotPanel.Controls.Add(Me.TextBox308)
+        Me.invBotPanel.Controls.Add(Me.TextBox388)
+        Me.invBotPanel.Controls.Add(Me.TextBox69)
+        Me.invBotPanel.Controls.Add(Me.TextBox149)
+        Me.invBotPanel.Controls.Add(Me.TextBox229)
+        Me.invBotPanel.Controls.Add(Me.TextBox309)
+        Me.invBotPanel.Controls.Add(Me.TextBox389)
+        Me.invBotPanel.Controls.Add(Me.TextBox70)
+        Me.invBotPanel.Controls.Add(Me.TextBox150)
+        Me.invBotPanel.Controls.Add(Me.TextBox230)
+        Me.invBotPanel.Controls.Add(Me.TextBox310)
+        Me.invBotPanel.Controls.Add(Me.TextBox390)
+        Me.invBotPanel.Controls.Add(Me.TextBox71)
+        Me.invBotPanel.Controls.Add(Me.TextBox151)
+        Me.invBotPanel.Controls.Add(Me.TextBox231)
+        Me.invBotPanel.Controls.Add(Me.TextBox311)
+        Me.invBotPanel.Controls.Add(Me.TextBox391)
+        Me.invBotPanel.Controls.Add(Me.TextBox72)
+        Me.invBotPanel.Controls.Add(Me.TextBox152)
+        Me.invBotPanel.Controls.Add(Me.TextBox232)
+        Me.invBotPanel.Controls.Add(Me.TextBox312)
+        Me.invBotPanel.Controls.Add(Me.TextBox392)
+        Me.invBotPanel.Controls.Add(Me.TextBox73)
+        Me.invBotPanel.Controls.Add(Me.TextBox153)
+        Me.invBotPanel.Controls.Add(Me.TextBox233)
+        Me.invBotPanel.Controls.Add(Me.TextBox313)
+        Me.invBotPanel.Controls.Add(Me.TextBox393)
+        Me.invBotPanel.Controls.Add(Me.TextBox74)
+        Me.invBotPanel.Controls.Add(Me.TextBox154)
+        Me.invBotPanel.Controls.Add(Me.TextBox234)
+        Me.invBotPanel.Controls.Add(Me.TextBox314)
+        Me.invBotPanel.Controls.Add(Me.TextBox394)
+        Me.invBotPanel.Controls.Add(Me.TextBox75)
+        Me.invBotPanel.Controls.Add(Me.TextBox155)
+        Me.invBotPanel.Controls.Add(Me.TextBox235)
+        Me.invBotPanel.Controls.Add(Me.TextBox315)
+        Me.invBotPanel.Controls.Add(Me.TextBox395)
+        Me.invBotPanel.Controls.Add(Me.TextBox76)
+        Me.invBotPanel.Controls.Add(Me.TextBox156)
+        Me.invBotPanel.Controls.Add(Me.TextBox236)
+        Me.invBotPanel.Controls.Add(Me.TextBox316)
+        Me.invBotPanel.Controls.Add(Me.TextBox396)
+        Me.invBotPanel.Controls.Add(Me.TextBox77)
+        Me.invBotPanel.Controls.Add(Me.TextBox157)
+        Me.invBotPanel.Controls.Add(Me.TextBox237)
+        Me.invBotPanel.Controls.Add(Me.TextBox317)
+        Me.invBotPanel.Controls.Add(Me.TextBox397)
+        Me.invBotPanel.Controls.Add(Me.TextBox78)
+        Me.invBotPanel.Controls.Add(Me.TextBox158)
+        Me.invBotPanel.Controls.Add(Me.TextBox238)
+        Me.invBotPanel.Controls.Add(Me.TextBox318)
+        Me.invBotPanel.Controls.Add(Me.TextBox398)
+        Me.invBotPanel.Controls.Add(Me.TextBox79)
+        Me.invBotPanel.Controls.Add(Me.TextBox159)
+        Me.invBotPanel.Controls.Add(Me.TextBox239)
+        Me.invBotPanel.Controls.Add(Me.TextBox319)
+        Me.invBotPanel.Controls.Add(Me.TextBox399)
+        Me.invBotPanel.Controls.Add(Me.TextBox80)
+        Me.invBotPanel.Controls.Add(Me.TextBox160)
+        Me.invBotPanel.Controls.Add(Me.TextBox240)
+        Me.invBotPanel.Controls.Add(Me.TextBox320)
+        Me.invBotPanel.Controls.Add(Me.TextBox400)
+        Me.invBotPanel.AutoScroll = True
+        Me.invBotPanel.Location = New System.Drawing.Point(0, 248)
+        Me.invBotPanel.Name = "invBotPanel"
+        Me.invBotPanel.Size = New System.Drawing.Size(715, 404)
+        '
+        'FormExitBut
+        '
+        Me.FormExitBut.Location = New System.Drawing.Point(2, 2)
+        Me.FormExitBut.Name = "FormExitBut"
+        Me.FormExitBut.Size = New System.Drawing.Size(88, 38)
+        Me.FormExitBut.TabIndex = 0
+        Me.FormExitBut.Tag = "Leave invoices."
+        Me.FormExitBut.Text = "Exit"
+        Me.FormExitBut.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Name = "Label1"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Name = "Label3"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Name = "Label2"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Name = "Label21"
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Name = "Label22"
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Name = "Label23"
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Name = "Label24"
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Name = "Label25"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Name = "Label26"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Name = "Label27"
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Name = "Label28"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Name = "Label29"
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.Name = "Label30"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Name = "Label11"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Name = "Label12"
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Name = "Label13"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Name = "Label14"
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Name = "Label15"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Name = "Label16"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Name = "Label17"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Name = "Label18"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Name = "Label19"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Name = "Label20"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Name = "Label10"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Name = "Label7"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Name = "Label8"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Name = "Label9"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Name = "Label4"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Name = "Label5"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Name = "Label6"
+        '
+        'Label41
+        '
+        Me.Label41.AutoSize = True
+        Me.Label41.Name = "Label41"
+        '
+        'Label42
+        '
+        Me.Label42.AutoSize = True
+        Me.Label42.Name = "Label42"
+        '
+        'Label43
+        '
+        Me.Label43.AutoSize = True
+        Me.Label43.Name = "Label43"
+        '
+        'Label44
+        '
+        Me.Label44.AutoSize = True
+        Me.Label44.Name = "Label44"
+        '
+        'Label45
+        '
+        Me.Label45.AutoSize = True
+        Me.Label45.Name = "Label45"
+        '
+        'Label46
+        '
+        Me.Label46.AutoSize = True
+        Me.Label46.Name = "Label46"
+        '
+        'Label47
+        '
+        Me.Label47.AutoSize = True
+        Me.Label47.Name = "Label47"
+        '
+        'Label48
+        '
+        Me.Label48.AutoSize = True
+        Me.Label48.Name = "Label48"
+        '
+        'Label49
+        '
+        Me.Label49.AutoSize = True
+        Me.Label49.Name = "Label49"
+        '
+        'Label50
+        '
+        Me.Label50.AutoSize = True
+        Me.Label50.Name = "Label50"
+        '
+        'Label51
+        '
+        Me.Label51.AutoSize = True
+        Me.Label51.Name = "Label51"
+        '
+        'Label52
+        '
+        Me.Label52.AutoSize = True
+        Me.Label52.Name = "Label52"
+        '
+        'Label53
+        '
+        Me.Label53.AutoSize = True
+        Me.Label53.Name = "Label53"
+        '
+        'Label54
+        '
+        Me.Label54.AutoSize = True
+        Me.Label54.Name = "Label54"
+        '
+        'Label55
+        '
+        Me.Label55.AutoSize = True
+        Me.Label55.Name = "Label55"
+        '
+        'Label56
+        '
+        Me.Label56.AutoSize = True
+        Me.Label56.Name = "Label56"
+        '
+        'Label57
+        '
+        Me.Label57.AutoSize = True
+        Me.Label57.Name = "Label57"
+        '
+        'Label58
+        '
+        Me.Label58.AutoSize = True
+        Me.Label58.Name = "Label58"
+        '
+        'Label59
+        '
+        Me.Label59.AutoSize = True
+        Me.Label59.Name = "Label59"
+        '
+        'Label60
+        '
+        Me.Label60.AutoSize = True
+        Me.Label60.Name = "Label60"
+        '
+        'Label61
+        '
+        Me.Label61.AutoSize = True
+        Me.Label61.Name = "Label61"
+        '
+        'Label62
+        '
+        Me.Label62.AutoSize = True
+        Me.Label62.Name = "Label62"
+        '
+        'Label63
+        '
+        Me.Label63.AutoSize = True
+        Me.Label63.Name = "Label63"
+        '
+        'Label64
+        '
+        Me.Label64.AutoSize = True
+        Me.Label64.Name = "Label64"
+        '
+        'Label65
+        '
+        Me.Label65.AutoSize = True
+        Me.Label65.Name = "Label65"
+        '
+        'Label66
+        '
+        Me.Label66.AutoSize = True
+        Me.Label66.Name = "Label66"
+        '
+        'Label67
+        '
+        Me.Label67.AutoSize = True
+        Me.Label67.Name = "Label67"
+        '
+        'Label68
+        '
+        Me.Label68.AutoSize = True
+        Me.Label68.Name = "Label68"
+        '
+        'Label69
+        '
+        Me.Label69.AutoSize = True
+        Me.Label69.Name = "Label69"
+        '
+        'Label70
+        '
+        Me.Label70.AutoSize = True
+        Me.Label70.Name = "Label70"
+        '
+        'Label71
+        '
+        Me.Label71.AutoSize = True
+        Me.Label71.Name = "Label71"
+        '
+        'Label72
+        '
+        Me.Label72.AutoSize = True
+        Me.Label72.Name = "Label72"
+        '
+        'Label73
+        '
+        Me.Label73.AutoSize = True
+        Me.Label73.Name = "Label73"
+        '
+        'Label74
+        '
+        Me.Label74.AutoSize = True
+        Me.Label74.Name = "Label74"
+        '
+        'Label75
+        '
+        Me.Label75.AutoSize = True
+        Me.Label75.Name = "Label75"
+        '
+        'Label76
+        '
+        Me.Label76.AutoSize = True
+        Me.Label76.Name = "Label76"
+        '
+        'Label77
+        '
+        Me.Label77.AutoSize = True
+        Me.Label77.Name = "Label77"
+        '
+        'Label78
+        '
+        Me.Label78.AutoSize = True
+        Me.Label78.Name = "Label78"
+        '
+        'Label79
+        '
+        Me.Label79.AutoSize = True
+        Me.Label79.Name = "Label79"
+        '
+        'Label81
+        '
+        Me.Label81.AutoSize = True
+        Me.Label81.Name = "Label81"
+        '
+        'namebox
+        '
+        Me.namebox.Location = New System.Drawing.Point(2, 4)
+        Me.namebox.Name = "namebox"
+        Me.namebox.Size = New System.Drawing.Size(246, 22)
+        Me.namebox.TabIndex = 0
+        Me.namebox.Tag = "Customer name."
+        '
+        'toppanel
+        '
+        Me.toppanel.Controls.Add(Me.Label81)
+        Me.toppanel.Controls.Add(Me.topbutpanel)
+        Me.toppanel.Controls.Add(Me.toplabel)
+        Me.toppanel.Controls.Add(Me.Panel3)
+        Me.toppanel.Controls.Add(Me.invnumLabel)
+        Me.toppanel.Controls.Add(Me.TypeLabel)
+        Me.toppanel.Dock = System.Windows.Forms.DockStyle.Top
+        Me.toppanel.Name = "toppanel"
+        Me.toppanel.Size = New System.Drawing.Size(1008, 50)
+        Me.toppanel.Tag = "Invoices."
+        '
+        'topbutpanel
+        '
+        Me.topbutpanel.Controls.Add(Me.helpBut)
+        Me.topbutpanel.Controls.Add(Me.tmaxbut)
+        Me.topbutpanel.Controls.Add(Me.texitbut)
+        Me.topbutpanel.Controls.Add(Me.Tminbut)
+        Me.topbutpanel.Dock = System.Windows.Forms.DockStyle.Right
+        Me.topbutpanel.Name = "topbutpanel"
+        Me.topbutpanel.Size = New System.Drawing.Size(130, 50)
+        '
+        'helpBut
+        '
+        Me.helpBut.Location = New System.Drawing.Point(2, 10)
+        Me.helpBut.Name = "helpBut"
+        Me.helpBut.Size = New System.Drawing.Size(30, 30)
+        Me.helpBut.TabIndex = 0
+        Me.helpBut.Tag = "Help."
+        Me.helpBut.Text = "?"
+        Me.helpBut.UseVisualStyleBackColor = True
+        '
+        'tmaxbut
+        '
+        Me.tmaxbut.Location = New System.Drawing.Point(66, 10)
+        Me.tmaxbut.Name = "tmaxbut"
+        Me.tmaxbut.Size = New System.Drawing.Size(30, 30)
+        Me.tmaxbut.TabIndex = 1
+        Me.tmaxbut.Tag = "Enlarge or restore the screen."
+        Me.tmaxbut.Text = "[ ]"
+        Me.tmaxbut.UseVisualStyleBackColor = True
+        '
+        'texitbut
+        '
+        Me.texitbut.Location = New System.Drawing.Point(98, 10)
+        Me.texitbut.Name = "texitbut"
+        Me.texitbut.Size = New System.Drawing.Size(30, 30)
+        Me.texitbut.TabIndex = 2
+        Me.texitbut.Tag = "Leave invoices."
+        Me.texitbut.Text = "X"
+        Me.texitbut.UseVisualStyleBackColor = True
+        '
+        'Tminbut
+        '
+        Me.Tminbut.Location = New System.Drawing.Point(34, 10)
+        Me.Tminbut.Name = "Tminbut"
+        Me.Tminbut.Size = New System.Drawing.Size(30, 30)
+        Me.Tminbut.TabIndex = 3
+        Me.Tminbut.Tag = "Minimise the screen."
+        Me.Tminbut.Text = "_"
+        Me.Tminbut.UseVisualStyleBackColor = True
+        '
+        'toplabel
+        '
+        Me.toplabel.Location = New System.Drawing.Point(260, 4)
+        Me.toplabel.Name = "toplabel"
+        Me.toplabel.Size = New System.Drawing.Size(400, 20)
+        Me.toplabel.Tag = "Account of this invoice."
+        '
+        'botpanel
+        '
+        Me.botpanel.Controls.Add(Me.helpbox)
+        Me.botpanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.botpanel.Name = "botpanel"
+        Me.botpanel.Size = New System.Drawing.Size(1008, 44)
+        '
+        'helpbox
+        '
+        Me.helpbox.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.helpbox.Name = "helpbox"
+        Me.helpbox.Tag = "Help line."
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.viewBut)
+        Me.Panel3.Controls.Add(Me.editBut)
+        Me.Panel3.Controls.Add(Me.StockBut)
+        Me.Panel3.Location = New System.Drawing.Point(0, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(250, 50)
+        '
+        'viewBut
+        '
+        Me.viewBut.Location = New System.Drawing.Point(4, 4)
+        Me.viewBut.Name = "viewBut"
+        Me.viewBut.Size = New System.Drawing.Size(76, 42)
+        Me.viewBut.TabIndex = 0
+        Me.viewBut.Tag = "View the invoice."
+        Me.viewBut.Text = "View"
+        Me.viewBut.UseVisualStyleBackColor = True
+        '
+        'editBut
+        '
+        Me.editBut.Location = New System.Drawing.Point(84, 4)
+        Me.editBut.Name = "editBut"
+        Me.editBut.Size = New System.Drawing.Size(76, 42)
+        Me.editBut.TabIndex = 1
+        Me.editBut.Tag = "Edit the invoice."
+        Me.editBut.Text = "Edit"
+        Me.editBut.UseVisualStyleBackColor = True
+        '
+        'StockBut
+        '
+        Me.StockBut.Location = New System.Drawing.Point(164, 4)
+        Me.StockBut.Name = "StockBut"
+        Me.StockBut.Size = New System.Drawing.Size(76, 42)
+        Me.StockBut.TabIndex = 2
+        Me.StockBut.Tag = "Add parts from stock."
+        Me.StockBut.Text = "Stock"
+        Me.StockBut.UseVisualStyleBackColor = True
+        '
+        'EditTopPanel
+        '
+        Me.EditTopPanel.Controls.Add(Me.namebox)
+        Me.EditTopPanel.Controls.Add(Me.StatPanel)
+        Me.EditTopPanel.Controls.Add(Me.Label92)
+        Me.EditTopPanel.Controls.Add(Me.firstBox)
+        Me.EditTopPanel.Controls.Add(Me.contactBox)
+        Me.EditTopPanel.Controls.Add(Me.Label95)
+        Me.EditTopPanel.Controls.Add(Me.PhBox)
+        Me.EditTopPanel.Controls.Add(Me.Label94)
+        Me.EditTopPanel.Controls.Add(Me.CityBox)
+        Me.EditTopPanel.Controls.Add(Me.addBox)
+        Me.EditTopPanel.Controls.Add(Me.PostBox)
+        Me.EditTopPanel.Controls.Add(Me.MobBox)
+        Me.EditTopPanel.Controls.Add(Me.FaxBox)
+        Me.EditTopPanel.Controls.Add(Me.Label97)
+        Me.EditTopPanel.Controls.Add(Me.Label96)
+        Me.EditTopPanel.Controls.Add(Me.JobL)
+        Me.EditTopPanel.Controls.Add(Me.OrdBox)
+        Me.EditTopPanel.Controls.Add(Me.CodeBox)
+        Me.EditTopPanel.Controls.Add(Me.SpareBox)
+        Me.EditTopPanel.Controls.Add(Me.OrderL)
+        Me.EditTopPanel.Controls.Add(Me.SpareL)
+        Me.EditTopPanel.Controls.Add(Me.CodeL)
+        Me.EditTopPanel.Controls.Add(Me.CrDateBox)
+        Me.EditTopPanel.Controls.Add(Me.Label104)
+        Me.EditTopPanel.Controls.Add(Me.ABNBox)
+        Me.EditTopPanel.Controls.Add(Me.Label103)
+        Me.EditTopPanel.Controls.Add(Me.jobBox)
+        Me.EditTopPanel.Controls.Add(Me.RateBox)
+        Me.EditTopPanel.Controls.Add(Me.Label107)
+        Me.EditTopPanel.Controls.Add(Me.TermBox)
+        Me.EditTopPanel.Controls.Add(Me.Label106)
+        Me.EditTopPanel.Controls.Add(Me.AgeBox)
+        Me.EditTopPanel.Controls.Add(Me.Label105)
+        Me.EditTopPanel.Controls.Add(Me.Label108)
+        Me.EditTopPanel.Controls.Add(Me.Label110)
+        Me.EditTopPanel.Controls.Add(Me.YearBox)
+        Me.EditTopPanel.Controls.Add(Me.MonBox)
+        Me.EditTopPanel.Controls.Add(Me.DayBox)
+        Me.EditTopPanel.Controls.Add(Me.StaffBox)
+        Me.EditTopPanel.Controls.Add(Me.salespL)
+        Me.EditTopPanel.Controls.Add(Me.YesEmailedCk)
+        Me.EditTopPanel.Controls.Add(Me.YesPrintedCk)
+        Me.EditTopPanel.Controls.Add(Me.Timebox)
+        Me.EditTopPanel.Controls.Add(Me.Label155)
+        Me.EditTopPanel.Controls.Add(Me.TextBox401)
+        Me.EditTopPanel.Controls.Add(Me.Label84)
+        Me.EditTopPanel.Controls.Add(Me.Label140)
+        Me.EditTopPanel.Controls.Add(Me.pdaBox)
+        Me.EditTopPanel.Controls.Add(Me.jobStatCombo)
+        Me.EditTopPanel.Controls.Add(Me.Label83)
+        Me.EditTopPanel.Controls.Add(Me.AddressCombo)
+        Me.EditTopPanel.Controls.Add(Me.serviceBox)
+        Me.EditTopPanel.Controls.Add(Me.serviceLabel)
+        Me.EditTopPanel.Controls.Add(Me.contactsBut)
+        Me.EditTopPanel.Controls.Add(Me.contactNumbox)
+        Me.EditTopPanel.Controls.Add(Me.Label153)
+        Me.EditTopPanel.Controls.Add(Me.Label154)
+        Me.EditTopPanel.Controls.Add(Me.Label93)
+        Me.EditTopPanel.Controls.Add(Me.Label89)
+        Me.EditTopPanel.Controls.Add(Me.Label152)
+        Me.EditTopPanel.Controls.Add(Me.Label151)
+        Me.EditTopPanel.Controls.Add(Me.Label143)
+        Me.EditTopPanel.Controls.Add(Me.Label149)
+        Me.EditTopPanel.Controls.Add(Me.ehrsBox)
+        Me.EditTopPanel.Controls.Add(Me.Label157)
+        Me.EditTopPanel.Controls.Add(Me.emailbox)
+        Me.EditTopPanel.Controls.Add(Me.FindwebBut)
+        Me.EditTopPanel.Controls.Add(Me.MapBut1)
+        Me.EditTopPanel.Location = New System.Drawing.Point(0, 52)
+        Me.EditTopPanel.Name = "EditTopPanel"
+        Me.EditTopPanel.Size = New System.Drawing.Size(1008, 170)
+        Me.EditTopPanel.Tag = "Customer details of this invoice."
+        '
+        'Label87
+        '
+        Me.Label87.AutoSize = True
+        Me.Label87.Location = New System.Drawing.Point(134, 3)
+        Me.Label87.Name = "Label87"
+        '
+        'Label88
+        '
+        Me.Label88.Location = New System.Drawing.Point(0, 3)
+        Me.Label88.Name = "Label88"
+        Me.Label88.Size = New System.Drawing.Size(12, 16)
+        '
+        'ListSizeSmBut
+        '
+        Me.ListSizeSmBut.Location = New System.Drawing.Point(252, 4)
+        Me.ListSizeSmBut.Name = "ListSizeSmBut"
+        Me.ListSizeSmBut.Size = New System.Drawing.Size(21, 22)
+        Me.ListSizeSmBut.TabIndex = 0
+        Me.ListSizeSmBut.Tag = "Make the stock list smaller."
+        Me.ListSizeSmBut.Text = "-"
+        Me.ListSizeSmBut.UseVisualStyleBackColor = True
+        '
+        'ScanBox
+        '
+        Me.ScanBox.Location = New System.Drawing.Point(2, 4)
+        Me.ScanBox.Name = "ScanBox"
+        Me.ScanBox.Size = New System.Drawing.Size(186, 22)
+        Me.ScanBox.TabIndex = 1
+        Me.ScanBox.Tag = "Type or scan a part to find."
+        '
+        'OkScanBut
+        '
+        Me.OkScanBut.Location = New System.Drawing.Point(192, 4)
+        Me.OkScanBut.Name = "OkScanBut"
+        Me.OkScanBut.Size = New System.Drawing.Size(56, 22)
+        Me.OkScanBut.TabIndex = 2
+        Me.OkScanBut.Tag = "Find or scan the typed part."
+        Me.OkScanBut.Text = "&Search"
+        Me.OkScanBut.UseVisualStyleBackColor = True
+        '
+        'Label85
+        '
+        Me.Label85.AutoSize = True
+        Me.Label85.Name = "Label85"
+        '
+        'Label86
+        '
+        Me.Label86.AutoSize = True
+        Me.Label86.Name = "Label86"
+        '
+        'FindCk
+        '
+        Me.FindCk.Location = New System.Drawing.Point(2, 30)
+        Me.FindCk.Name = "FindCk"
+        Me.FindCk.Size = New System.Drawing.Size(66, 22)
+        Me.FindCk.TabIndex = 3
+        Me.FindCk.Tag = "Find parts by the typed words."
+        Me.FindCk.Text = "Find"
+        Me.FindCk.UseVisualStyleBackColor = True
+        '
+        'ScanCk
+        '
+        Me.ScanCk.Location = New System.Drawing.Point(72, 30)
+        Me.ScanCk.Name = "ScanCk"
+        Me.ScanCk.Size = New System.Drawing.Size(66, 22)
+        Me.ScanCk.TabIndex = 4
+        Me.ScanCk.Tag = "Scan a barcode or part number."
+        Me.ScanCk.Text = "Scan"
+        Me.ScanCk.UseVisualStyleBackColor = True
+        '
+        'PartsList
+        '
+        Me.PartsList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.recnum, Me.Part, Me.des, Me.catalogue, Me.Price})
+        Me.PartsList.FullRowSelect = True
+        Me.PartsList.HideSelection = False
+        Me.PartsList.MultiSelect = False
+        Me.PartsList.View = System.Windows.Forms.View.Details
+        Me.PartsList.VirtualMode = True
+        Me.PartsList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PartsList.Name = "PartsList"
+        Me.PartsList.TabIndex = 0
+        Me.PartsList.Tag = "Double click or press Enter to add the part."
+        '
+        'recnum
+        '
+        Me.recnum.Text = "Rec"
+        Me.recnum.Width = 50
+        '
+        'Part
+        '
+        Me.Part.Text = "Part Number"
+        Me.Part.Width = 130
+        '
+        'des
+        '
+        Me.des.Text = "Part Description"
+        Me.des.Width = 300
+        '
+        'Price
+        '
+        Me.Price.Text = "Price"
+        Me.Price.Width = 90
+        '
+        'catalogue
+        '
+        Me.catalogue.Text = "Catalogue"
+        Me.catalogue.Width = 110
+        '
+        'ListSizeLgBut
+        '
+        Me.ListSizeLgBut.Location = New System.Drawing.Point(277, 4)
+        Me.ListSizeLgBut.Name = "ListSizeLgBut"
+        Me.ListSizeLgBut.Size = New System.Drawing.Size(21, 22)
+        Me.ListSizeLgBut.TabIndex = 5
+        Me.ListSizeLgBut.Tag = "Make the stock list larger."
+        Me.ListSizeLgBut.Text = "+"
+        Me.ListSizeLgBut.UseVisualStyleBackColor = True
+        '
+        'Label90
+        '
+        Me.Label90.AutoSize = True
+        Me.Label90.Location = New System.Drawing.Point(2, 85)
+        Me.Label90.Name = "Label90"
+        Me.Label90.Tag = "Stock file in use."
+        '
+        'fileBox
+        '
+        Me.fileBox.Location = New System.Drawing.Point(52, 82)
+        Me.fileBox.Name = "fileBox"
+        Me.fileBox.Size = New System.Drawing.Size(156, 22)
+        Me.fileBox.TabIndex = 6
+        Me.fileBox.Tag = "Stock file in use. Click to choose another."
+        '
+        'RefindCK
+        '
+        Me.RefindCK.Location = New System.Drawing.Point(142, 30)
+        Me.RefindCK.Name = "RefindCK"
+        Me.RefindCK.Size = New System.Drawing.Size(76, 22)
+        Me.RefindCK.TabIndex = 7
+        Me.RefindCK.Tag = "Refine the last find."
+        Me.RefindCK.Text = "Refind"
+        Me.RefindCK.UseVisualStyleBackColor = True
+        '
+        'partnumCk
+        '
+        Me.partnumCk.Location = New System.Drawing.Point(2, 2)
+        Me.partnumCk.Name = "partnumCk"
+        Me.partnumCk.Size = New System.Drawing.Size(93, 20)
+        Me.partnumCk.TabIndex = 0
+        Me.partnumCk.Tag = "Find looks in the part number."
+        Me.partnumCk.Text = "Part No."
+        Me.partnumCk.UseVisualStyleBackColor = True
+        '
+        'descripCk
+        '
+        Me.descripCk.Location = New System.Drawing.Point(97, 2)
+        Me.descripCk.Name = "descripCk"
+        Me.descripCk.Size = New System.Drawing.Size(93, 20)
+        Me.descripCk.TabIndex = 1
+        Me.descripCk.Tag = "Find looks in the description."
+        Me.descripCk.Text = "Description"
+        Me.descripCk.UseVisualStyleBackColor = True
+        '
+        'catalogCk
+        '
+        Me.catalogCk.Location = New System.Drawing.Point(192, 2)
+        Me.catalogCk.Name = "catalogCk"
+        Me.catalogCk.Size = New System.Drawing.Size(93, 20)
+        Me.catalogCk.TabIndex = 2
+        Me.catalogCk.Tag = "Find looks in the catalogue number."
+        Me.catalogCk.Text = "Catalogue"
+        Me.catalogCk.UseVisualStyleBackColor = True
+        '
+        'groupCk
+        '
+        Me.groupCk.Location = New System.Drawing.Point(2, 24)
+        Me.groupCk.Name = "groupCk"
+        Me.groupCk.Size = New System.Drawing.Size(93, 20)
+        Me.groupCk.TabIndex = 3
+        Me.groupCk.Tag = "Find looks in the group."
+        Me.groupCk.Text = "Group"
+        Me.groupCk.UseVisualStyleBackColor = True
+        '
+        'Label91
+        '
+        Me.Label91.AutoSize = True
+        Me.Label91.Name = "Label91"
+        '
+        'noteCk
+        '
+        Me.noteCk.Location = New System.Drawing.Point(97, 24)
+        Me.noteCk.Name = "noteCk"
+        Me.noteCk.Size = New System.Drawing.Size(93, 20)
+        Me.noteCk.TabIndex = 4
+        Me.noteCk.Tag = "Find looks in the part notes."
+        Me.noteCk.Text = "Notes"
+        Me.noteCk.UseVisualStyleBackColor = True
+        '
+        'StockPanel
+        '
+        Me.StockPanel.Controls.Add(Me.ListSizeSmBut)
+        Me.StockPanel.Controls.Add(Me.ScanBox)
+        Me.StockPanel.Controls.Add(Me.OkScanBut)
+        Me.StockPanel.Controls.Add(Me.Label85)
+        Me.StockPanel.Controls.Add(Me.Label86)
+        Me.StockPanel.Controls.Add(Me.FindCk)
+        Me.StockPanel.Controls.Add(Me.ScanCk)
+        Me.StockPanel.Controls.Add(Me.ListSizeLgBut)
+        Me.StockPanel.Controls.Add(Me.Label90)
+        Me.StockPanel.Controls.Add(Me.fileBox)
+        Me.StockPanel.Controls.Add(Me.RefindCK)
+        Me.StockPanel.Controls.Add(Me.ScanFindLabel)
+        Me.StockPanel.Controls.Add(Me.Label82)
+        Me.StockPanel.Controls.Add(Me.Label115)
+        Me.StockPanel.Controls.Add(Me.Label113)
+        Me.StockPanel.Controls.Add(Me.Label119)
+        Me.StockPanel.Controls.Add(Me.Label117)
+        Me.StockPanel.Controls.Add(Me.Label141)
+        Me.StockPanel.Controls.Add(Me.loadStockbookBut)
+        Me.StockPanel.Controls.Add(Me.ExitStockBut)
+        Me.StockPanel.Controls.Add(Me.reloadBut)
+        Me.StockPanel.Controls.Add(Me.showPictBut)
+        Me.StockPanel.Controls.Add(Me.Button1)
+        Me.StockPanel.Controls.Add(Me.Panel4)
+        Me.StockPanel.Controls.Add(Me.PEditBut)
+        Me.StockPanel.Controls.Add(Me.PAddBut)
+        Me.StockPanel.Controls.Add(Me.scrollPanel)
+        Me.StockPanel.Controls.Add(Me.FileListBox1)
+        Me.StockPanel.Location = New System.Drawing.Point(0, 52)
+        Me.StockPanel.Name = "StockPanel"
+        Me.StockPanel.Size = New System.Drawing.Size(1008, 170)
+        Me.StockPanel.Tag = "Stock list."
+        Me.StockPanel.Visible = False
+        '
+        'StatPanel
+        '
+        Me.StatPanel.Controls.Add(Me.PaidCk)
+        Me.StatPanel.Controls.Add(Me.InvCk)
+        Me.StatPanel.Controls.Add(Me.BOrderCk)
+        Me.StatPanel.Controls.Add(Me.LaybuyCk)
+        Me.StatPanel.Controls.Add(Me.EstCk)
+        Me.StatPanel.Controls.Add(Me.QuoteCk)
+        Me.StatPanel.Controls.Add(Me.JobCk)
+        Me.StatPanel.Controls.Add(Me.HireCk)
+        Me.StatPanel.Location = New System.Drawing.Point(720, 2)
+        Me.StatPanel.Name = "StatPanel"
+        Me.StatPanel.Size = New System.Drawing.Size(286, 50)
+        '
+        'PaidCk
+        '
+        Me.PaidCk.Location = New System.Drawing.Point(212, 26)
+        Me.PaidCk.Name = "PaidCk"
+        Me.PaidCk.Size = New System.Drawing.Size(68, 22)
+        Me.PaidCk.TabIndex = 0
+        Me.PaidCk.Tag = "Paid."
+        Me.PaidCk.Text = "Paid"
+        Me.PaidCk.UseVisualStyleBackColor = True
+        '
+        'InvCk
+        '
+        Me.InvCk.Location = New System.Drawing.Point(2, 2)
+        Me.InvCk.Name = "InvCk"
+        Me.InvCk.Size = New System.Drawing.Size(68, 22)
+        Me.InvCk.TabIndex = 1
+        Me.InvCk.Tag = "Invoice."
+        Me.InvCk.Text = "Invoice"
+        Me.InvCk.UseVisualStyleBackColor = True
+        '
+        'Label92
+        '
+        Me.Label92.AutoSize = True
+        Me.Label92.Name = "Label92"
+        '
+        'firstBox
+        '
+        Me.firstBox.Location = New System.Drawing.Point(252, 4)
+        Me.firstBox.Name = "firstBox"
+        Me.firstBox.Size = New System.Drawing.Size(146, 22)
+        Me.firstBox.TabIndex = 1
+        Me.firstBox.Tag = "First name."
+        '
+        'contactBox
+        '
+        Me.contactBox.Location = New System.Drawing.Point(402, 4)
+        Me.contactBox.Name = "contactBox"
+        Me.contactBox.Size = New System.Drawing.Size(146, 22)
+        Me.contactBox.TabIndex = 2
+        Me.contactBox.Tag = "Contact."
+        '
+        'BOrderCk
+        '
+        Me.BOrderCk.Location = New System.Drawing.Point(142, 26)
+        Me.BOrderCk.Name = "BOrderCk"
+        Me.BOrderCk.Size = New System.Drawing.Size(68, 22)
+        Me.BOrderCk.TabIndex = 2
+        Me.BOrderCk.Tag = "Back order."
+        Me.BOrderCk.Text = "Back Order"
+        Me.BOrderCk.UseVisualStyleBackColor = True
+        '
+        'LaybuyCk
+        '
+        Me.LaybuyCk.Location = New System.Drawing.Point(2, 26)
+        Me.LaybuyCk.Name = "LaybuyCk"
+        Me.LaybuyCk.Size = New System.Drawing.Size(68, 22)
+        Me.LaybuyCk.TabIndex = 3
+        Me.LaybuyCk.Tag = "Lay by."
+        Me.LaybuyCk.Text = "Lay By"
+        Me.LaybuyCk.UseVisualStyleBackColor = True
+        '
+        'EstCk
+        '
+        Me.EstCk.Location = New System.Drawing.Point(212, 2)
+        Me.EstCk.Name = "EstCk"
+        Me.EstCk.Size = New System.Drawing.Size(68, 22)
+        Me.EstCk.TabIndex = 4
+        Me.EstCk.Tag = "Estimate."
+        Me.EstCk.Text = "Estimate"
+        Me.EstCk.UseVisualStyleBackColor = True
+        '
+        'QuoteCk
+        '
+        Me.QuoteCk.Location = New System.Drawing.Point(72, 2)
+        Me.QuoteCk.Name = "QuoteCk"
+        Me.QuoteCk.Size = New System.Drawing.Size(68, 22)
+        Me.QuoteCk.TabIndex = 5
+        Me.QuoteCk.Tag = "Quote."
+        Me.QuoteCk.Text = "Quote"
+        Me.QuoteCk.UseVisualStyleBackColor = True
+        '
+        'JobCk
+        '
+        Me.JobCk.Location = New System.Drawing.Point(142, 2)
+        Me.JobCk.Name = "JobCk"
+        Me.JobCk.Size = New System.Drawing.Size(68, 22)
+        Me.JobCk.TabIndex = 6
+        Me.JobCk.Tag = "Job card."
+        Me.JobCk.Text = "Job"
+        Me.JobCk.UseVisualStyleBackColor = True
+        '
+        'HireCk
+        '
+        Me.HireCk.Location = New System.Drawing.Point(72, 26)
+        Me.HireCk.Name = "HireCk"
+        Me.HireCk.Size = New System.Drawing.Size(68, 22)
+        Me.HireCk.TabIndex = 7
+        Me.HireCk.Tag = "Hire."
+        Me.HireCk.Text = "Hire"
+        Me.HireCk.UseVisualStyleBackColor = True
+        '
+        'Label95
+        '
+        Me.Label95.AutoSize = True
+        Me.Label95.Name = "Label95"
+        '
+        'PhBox
+        '
+        Me.PhBox.Location = New System.Drawing.Point(2, 56)
+        Me.PhBox.Name = "PhBox"
+        Me.PhBox.Size = New System.Drawing.Size(126, 22)
+        Me.PhBox.TabIndex = 3
+        Me.PhBox.Tag = "Phone."
+        '
+        'Label94
+        '
+        Me.Label94.AutoSize = True
+        Me.Label94.Name = "Label94"
+        '
+        'CityBox
+        '
+        Me.CityBox.Location = New System.Drawing.Point(252, 30)
+        Me.CityBox.Name = "CityBox"
+        Me.CityBox.Size = New System.Drawing.Size(146, 22)
+        Me.CityBox.TabIndex = 4
+        Me.CityBox.Tag = "City."
+        '
+        'addBox
+        '
+        Me.addBox.Location = New System.Drawing.Point(2, 30)
+        Me.addBox.Name = "addBox"
+        Me.addBox.Size = New System.Drawing.Size(246, 22)
+        Me.addBox.TabIndex = 5
+        Me.addBox.Tag = "Address."
+        '
+        'PostBox
+        '
+        Me.PostBox.Location = New System.Drawing.Point(402, 30)
+        Me.PostBox.Name = "PostBox"
+        Me.PostBox.Size = New System.Drawing.Size(66, 22)
+        Me.PostBox.TabIndex = 6
+        Me.PostBox.Tag = "Post code."
+        '
+        'MobBox
+        '
+        Me.MobBox.Location = New System.Drawing.Point(262, 56)
+        Me.MobBox.Name = "MobBox"
+        Me.MobBox.Size = New System.Drawing.Size(126, 22)
+        Me.MobBox.TabIndex = 7
+        Me.MobBox.Tag = "Mobile."
+        '
+        'FaxBox
+        '
+        Me.FaxBox.Location = New System.Drawing.Point(132, 56)
+        Me.FaxBox.Name = "FaxBox"
+        Me.FaxBox.Size = New System.Drawing.Size(126, 22)
+        Me.FaxBox.TabIndex = 8
+        Me.FaxBox.Tag = "Fax."
+        '
+        'Label97
+        '
+        Me.Label97.AutoSize = True
+        Me.Label97.Name = "Label97"
+        '
+        'Label96
+        '
+        Me.Label96.AutoSize = True
+        Me.Label96.Name = "Label96"
+        '
+        'JobL
+        '
+        Me.JobL.AutoSize = True
+        Me.JobL.Location = New System.Drawing.Point(172, 85)
+        Me.JobL.Name = "JobL"
+        '
+        'OrdBox
+        '
+        Me.OrdBox.Location = New System.Drawing.Point(62, 82)
+        Me.OrdBox.Name = "OrdBox"
+        Me.OrdBox.Size = New System.Drawing.Size(106, 22)
+        Me.OrdBox.TabIndex = 9
+        Me.OrdBox.Tag = "Order number."
+        '
+        'CodeBox
+        '
+        Me.CodeBox.Location = New System.Drawing.Point(402, 82)
+        Me.CodeBox.Name = "CodeBox"
+        Me.CodeBox.Size = New System.Drawing.Size(106, 22)
+        Me.CodeBox.TabIndex = 10
+        Me.CodeBox.Tag = "Code."
+        '
+        'SpareBox
+        '
+        Me.SpareBox.Location = New System.Drawing.Point(572, 82)
+        Me.SpareBox.Name = "SpareBox"
+        Me.SpareBox.Size = New System.Drawing.Size(196, 22)
+        Me.SpareBox.TabIndex = 11
+        Me.SpareBox.Tag = "Spare."
+        '
+        'OrderL
+        '
+        Me.OrderL.AutoSize = True
+        Me.OrderL.Location = New System.Drawing.Point(2, 85)
+        Me.OrderL.Name = "OrderL"
+        '
+        'SpareL
+        '
+        Me.SpareL.AutoSize = True
+        Me.SpareL.Location = New System.Drawing.Point(512, 85)
+        Me.SpareL.Name = "SpareL"
+        '
+        'CodeL
+        '
+        Me.CodeL.AutoSize = True
+        Me.CodeL.Location = New System.Drawing.Point(342, 85)
+        Me.CodeL.Name = "CodeL"
+        '
+        'CrDateBox
+        '
+        Me.CrDateBox.Location = New System.Drawing.Point(92, 108)
+        Me.CrDateBox.Name = "CrDateBox"
+        Me.CrDateBox.Size = New System.Drawing.Size(86, 22)
+        Me.CrDateBox.TabIndex = 12
+        Me.CrDateBox.Tag = "Created date DD-MM-YYYY."
+        '
+        'Label104
+        '
+        Me.Label104.AutoSize = True
+        Me.Label104.Location = New System.Drawing.Point(2, 111)
+        Me.Label104.Name = "Label104"
+        '
+        'ABNBox
+        '
+        Me.ABNBox.Location = New System.Drawing.Point(392, 56)
+        Me.ABNBox.Name = "ABNBox"
+        Me.ABNBox.Size = New System.Drawing.Size(126, 22)
+        Me.ABNBox.TabIndex = 13
+        Me.ABNBox.Tag = "Tax number."
+        '
+        'Label103
+        '
+        Me.Label103.AutoSize = True
+        Me.Label103.Name = "Label103"
+        '
+        'jobBox
+        '
+        Me.jobBox.Location = New System.Drawing.Point(232, 82)
+        Me.jobBox.Name = "jobBox"
+        Me.jobBox.Size = New System.Drawing.Size(106, 22)
+        Me.jobBox.TabIndex = 14
+        Me.jobBox.Tag = "Job number."
+        '
+        'RateBox
+        '
+        Me.RateBox.Location = New System.Drawing.Point(730, 108)
+        Me.RateBox.Name = "RateBox"
+        Me.RateBox.Size = New System.Drawing.Size(46, 22)
+        Me.RateBox.TabIndex = 15
+        Me.RateBox.Tag = "Rate."
+        '
+        'Label107
+        '
+        Me.Label107.AutoSize = True
+        Me.Label107.Name = "Label107"
+        '
+        'TermBox
+        '
+        Me.TermBox.Location = New System.Drawing.Point(680, 108)
+        Me.TermBox.Name = "TermBox"
+        Me.TermBox.Size = New System.Drawing.Size(46, 22)
+        Me.TermBox.TabIndex = 16
+        Me.TermBox.Tag = "Terms in days."
+        '
+        'Label106
+        '
+        Me.Label106.AutoSize = True
+        Me.Label106.Name = "Label106"
+        '
+        'AgeBox
+        '
+        Me.AgeBox.Location = New System.Drawing.Point(480, 108)
+        Me.AgeBox.Name = "AgeBox"
+        Me.AgeBox.Size = New System.Drawing.Size(46, 22)
+        Me.AgeBox.TabIndex = 17
+        Me.AgeBox.Tag = "Ageing."
+        '
+        'Label105
+        '
+        Me.Label105.AutoSize = True
+        Me.Label105.Location = New System.Drawing.Point(420, 111)
+        Me.Label105.Name = "Label105"
+        '
+        'Label108
+        '
+        Me.Label108.AutoSize = True
+        Me.Label108.Name = "Label108"
+        '
+        'Label110
+        '
+        Me.Label110.AutoSize = True
+        Me.Label110.Location = New System.Drawing.Point(182, 111)
+        Me.Label110.Name = "Label110"
+        '
+        'YearBox
+        '
+        Me.YearBox.Location = New System.Drawing.Point(370, 108)
+        Me.YearBox.Name = "YearBox"
+        Me.YearBox.Size = New System.Drawing.Size(46, 22)
+        Me.YearBox.TabIndex = 18
+        Me.YearBox.Tag = "Year."
+        '
+        'MonBox
+        '
+        Me.MonBox.Location = New System.Drawing.Point(336, 108)
+        Me.MonBox.Name = "MonBox"
+        Me.MonBox.Size = New System.Drawing.Size(30, 22)
+        Me.MonBox.TabIndex = 19
+        Me.MonBox.Tag = "Month."
+        '
+        'DayBox
+        '
+        Me.DayBox.Location = New System.Drawing.Point(302, 108)
+        Me.DayBox.Name = "DayBox"
+        Me.DayBox.Size = New System.Drawing.Size(30, 22)
+        Me.DayBox.TabIndex = 20
+        Me.DayBox.Tag = "Day."
+        '
+        'StaffBox
+        '
+        Me.StaffBox.Location = New System.Drawing.Point(2, 134)
+        Me.StaffBox.Name = "StaffBox"
+        Me.StaffBox.Size = New System.Drawing.Size(36, 22)
+        Me.StaffBox.TabIndex = 21
+        Me.StaffBox.Tag = "Sales person number."
+        '
+        'salespL
+        '
+        Me.salespL.AutoSize = True
+        Me.salespL.Location = New System.Drawing.Point(42, 137)
+        Me.salespL.Name = "salespL"
         '
         'invnumLabel
         '
-        Me.invnumLabel.AutoSize = True
         Me.invnumLabel.Location = New System.Drawing.Point(260, 26)
         Me.invnumLabel.Name = "invnumLabel"
         Me.invnumLabel.Size = New System.Drawing.Size(150, 20)
@@ -853,7 +2413,7 @@ Partial Class InvTopForm
         Me.YesEmailedCk.Location = New System.Drawing.Point(522, 56)
         Me.YesEmailedCk.Name = "YesEmailedCk"
         Me.YesEmailedCk.Size = New System.Drawing.Size(86, 22)
-        Me.YesEmailedCk.TabIndex = 0
+        Me.YesEmailedCk.TabIndex = 22
         Me.YesEmailedCk.Tag = "Ticked when the invoice has been emailed."
         Me.YesEmailedCk.Text = "Emailed"
         Me.YesEmailedCk.UseVisualStyleBackColor = True
@@ -863,7 +2423,7 @@ Partial Class InvTopForm
         Me.YesPrintedCk.Location = New System.Drawing.Point(612, 56)
         Me.YesPrintedCk.Name = "YesPrintedCk"
         Me.YesPrintedCk.Size = New System.Drawing.Size(86, 22)
-        Me.YesPrintedCk.TabIndex = 1
+        Me.YesPrintedCk.TabIndex = 23
         Me.YesPrintedCk.Tag = "Ticked when the invoice has been printed."
         Me.YesPrintedCk.Text = "Printed"
         Me.YesPrintedCk.UseVisualStyleBackColor = True
@@ -938,6 +2498,7 @@ Partial Class InvTopForm
         '
         'ViewButPanel
         '
+        Me.ViewButPanel.Controls.Add(Me.FormExitBut)
         Me.ViewButPanel.Controls.Add(Me.InvDnBut)
         Me.ViewButPanel.Controls.Add(Me.InvUpBut)
         Me.ViewButPanel.Controls.Add(Me.NewBut)
@@ -950,7 +2511,6 @@ Partial Class InvTopForm
         Me.ViewButPanel.Controls.Add(Me.PrnAllBut)
         Me.ViewButPanel.Controls.Add(Me.PrnBut)
         Me.ViewButPanel.Controls.Add(Me.Label134)
-        Me.ViewButPanel.Controls.Add(Me.FormExitBut)
         Me.ViewButPanel.Location = New System.Drawing.Point(725, 223)
         Me.ViewButPanel.Name = "ViewButPanel"
         Me.ViewButPanel.Size = New System.Drawing.Size(283, 306)
@@ -1083,110 +2643,110 @@ Partial Class InvTopForm
         '
         'InvDnBut
         '
-        Me.InvDnBut.Location = New System.Drawing.Point(2, 2)
+        Me.InvDnBut.Location = New System.Drawing.Point(94, 2)
         Me.InvDnBut.Name = "InvDnBut"
         Me.InvDnBut.Size = New System.Drawing.Size(88, 38)
-        Me.InvDnBut.TabIndex = 0
+        Me.InvDnBut.TabIndex = 1
         Me.InvDnBut.Tag = "Show the previous invoice."
         Me.InvDnBut.Text = "<"
         Me.InvDnBut.UseVisualStyleBackColor = True
         '
         'InvUpBut
         '
-        Me.InvUpBut.Location = New System.Drawing.Point(94, 2)
+        Me.InvUpBut.Location = New System.Drawing.Point(186, 2)
         Me.InvUpBut.Name = "InvUpBut"
         Me.InvUpBut.Size = New System.Drawing.Size(88, 38)
-        Me.InvUpBut.TabIndex = 1
+        Me.InvUpBut.TabIndex = 2
         Me.InvUpBut.Tag = "Show the next invoice."
         Me.InvUpBut.Text = ">"
         Me.InvUpBut.UseVisualStyleBackColor = True
         '
         'NewBut
         '
-        Me.NewBut.Location = New System.Drawing.Point(186, 2)
+        Me.NewBut.Location = New System.Drawing.Point(2, 44)
         Me.NewBut.Name = "NewBut"
         Me.NewBut.Size = New System.Drawing.Size(88, 38)
-        Me.NewBut.TabIndex = 2
+        Me.NewBut.TabIndex = 3
         Me.NewBut.Tag = "Start a new invoice."
         Me.NewBut.Text = "New"
         Me.NewBut.UseVisualStyleBackColor = True
         '
         'copyBut
         '
-        Me.copyBut.Location = New System.Drawing.Point(2, 44)
+        Me.copyBut.Location = New System.Drawing.Point(94, 44)
         Me.copyBut.Name = "copyBut"
         Me.copyBut.Size = New System.Drawing.Size(88, 38)
-        Me.copyBut.TabIndex = 3
+        Me.copyBut.TabIndex = 4
         Me.copyBut.Tag = "Copy this invoice to a new one."
         Me.copyBut.Text = "Copy"
         Me.copyBut.UseVisualStyleBackColor = True
         '
         'invDocVBut
         '
-        Me.invDocVBut.Location = New System.Drawing.Point(94, 44)
+        Me.invDocVBut.Location = New System.Drawing.Point(186, 44)
         Me.invDocVBut.Name = "invDocVBut"
         Me.invDocVBut.Size = New System.Drawing.Size(88, 38)
-        Me.invDocVBut.TabIndex = 4
+        Me.invDocVBut.TabIndex = 5
         Me.invDocVBut.Tag = "Open the documents of this invoice."
         Me.invDocVBut.Text = "Docs"
         Me.invDocVBut.UseVisualStyleBackColor = True
         '
         'loadoldBut
         '
-        Me.loadoldBut.Location = New System.Drawing.Point(186, 44)
+        Me.loadoldBut.Location = New System.Drawing.Point(2, 86)
         Me.loadoldBut.Name = "loadoldBut"
         Me.loadoldBut.Size = New System.Drawing.Size(88, 38)
-        Me.loadoldBut.TabIndex = 5
+        Me.loadoldBut.TabIndex = 6
         Me.loadoldBut.Tag = "Load another invoice by number."
         Me.loadoldBut.Text = "Load"
         Me.loadoldBut.UseVisualStyleBackColor = True
         '
         'EmailBut
         '
-        Me.EmailBut.Location = New System.Drawing.Point(2, 86)
+        Me.EmailBut.Location = New System.Drawing.Point(94, 86)
         Me.EmailBut.Name = "EmailBut"
         Me.EmailBut.Size = New System.Drawing.Size(88, 38)
-        Me.EmailBut.TabIndex = 6
+        Me.EmailBut.TabIndex = 7
         Me.EmailBut.Tag = "Email this invoice."
         Me.EmailBut.Text = "Email"
         Me.EmailBut.UseVisualStyleBackColor = True
         '
         'PayInvBut
         '
-        Me.PayInvBut.Location = New System.Drawing.Point(94, 86)
+        Me.PayInvBut.Location = New System.Drawing.Point(186, 86)
         Me.PayInvBut.Name = "PayInvBut"
         Me.PayInvBut.Size = New System.Drawing.Size(88, 38)
-        Me.PayInvBut.TabIndex = 7
+        Me.PayInvBut.TabIndex = 8
         Me.PayInvBut.Tag = "Pay this invoice."
         Me.PayInvBut.Text = "Pay"
         Me.PayInvBut.UseVisualStyleBackColor = True
         '
         'viewTotBut
         '
-        Me.viewTotBut.Location = New System.Drawing.Point(186, 86)
+        Me.viewTotBut.Location = New System.Drawing.Point(2, 128)
         Me.viewTotBut.Name = "viewTotBut"
         Me.viewTotBut.Size = New System.Drawing.Size(88, 38)
-        Me.viewTotBut.TabIndex = 8
+        Me.viewTotBut.TabIndex = 9
         Me.viewTotBut.Tag = "View the invoice totals."
         Me.viewTotBut.Text = "Totals"
         Me.viewTotBut.UseVisualStyleBackColor = True
         '
         'PrnAllBut
         '
-        Me.PrnAllBut.Location = New System.Drawing.Point(2, 128)
+        Me.PrnAllBut.Location = New System.Drawing.Point(94, 128)
         Me.PrnAllBut.Name = "PrnAllBut"
         Me.PrnAllBut.Size = New System.Drawing.Size(88, 38)
-        Me.PrnAllBut.TabIndex = 9
+        Me.PrnAllBut.TabIndex = 10
         Me.PrnAllBut.Tag = "Print all copies of this invoice."
         Me.PrnAllBut.Text = "Print All"
         Me.PrnAllBut.UseVisualStyleBackColor = True
         '
         'PrnBut
         '
-        Me.PrnBut.Location = New System.Drawing.Point(94, 128)
+        Me.PrnBut.Location = New System.Drawing.Point(186, 128)
         Me.PrnBut.Name = "PrnBut"
         Me.PrnBut.Size = New System.Drawing.Size(88, 38)
-        Me.PrnBut.TabIndex = 10
+        Me.PrnBut.TabIndex = 11
         Me.PrnBut.Tag = "Print this invoice."
         Me.PrnBut.Text = "Print"
         Me.PrnBut.UseVisualStyleBackColor = True
@@ -1308,6 +2868,12 @@ Partial Class InvTopForm
         '
         'FindOPTPanel
         '
+        Me.FindOPTPanel.Controls.Add(Me.partnumCk)
+        Me.FindOPTPanel.Controls.Add(Me.descripCk)
+        Me.FindOPTPanel.Controls.Add(Me.catalogCk)
+        Me.FindOPTPanel.Controls.Add(Me.groupCk)
+        Me.FindOPTPanel.Controls.Add(Me.Label91)
+        Me.FindOPTPanel.Controls.Add(Me.noteCk)
         Me.FindOPTPanel.Controls.Add(Me.AskPriceCk)
         Me.FindOPTPanel.Controls.Add(Me.askQutCk)
         Me.FindOPTPanel.Controls.Add(Me.AskDisCk)
@@ -1331,12 +2897,6 @@ Partial Class InvTopForm
         Me.FindOPTPanel.Controls.Add(Me.listfullCk)
         Me.FindOPTPanel.Controls.Add(Me.scanbackCk)
         Me.FindOPTPanel.Controls.Add(Me.picShowCk)
-        Me.FindOPTPanel.Controls.Add(Me.partnumCk)
-        Me.FindOPTPanel.Controls.Add(Me.descripCk)
-        Me.FindOPTPanel.Controls.Add(Me.catalogCk)
-        Me.FindOPTPanel.Controls.Add(Me.groupCk)
-        Me.FindOPTPanel.Controls.Add(Me.Label91)
-        Me.FindOPTPanel.Controls.Add(Me.noteCk)
         Me.FindOPTPanel.Location = New System.Drawing.Point(720, 224)
         Me.FindOPTPanel.Name = "FindOPTPanel"
         Me.FindOPTPanel.Size = New System.Drawing.Size(288, 230)
@@ -1345,30 +2905,30 @@ Partial Class InvTopForm
         '
         'AskPriceCk
         '
-        Me.AskPriceCk.Location = New System.Drawing.Point(2, 2)
+        Me.AskPriceCk.Location = New System.Drawing.Point(192, 24)
         Me.AskPriceCk.Name = "AskPriceCk"
-        Me.AskPriceCk.Size = New System.Drawing.Size(91, 22)
-        Me.AskPriceCk.TabIndex = 0
+        Me.AskPriceCk.Size = New System.Drawing.Size(93, 20)
+        Me.AskPriceCk.TabIndex = 5
         Me.AskPriceCk.Tag = "Ask for the price when a part is added."
         Me.AskPriceCk.Text = "Ask Price"
         Me.AskPriceCk.UseVisualStyleBackColor = True
         '
         'askQutCk
         '
-        Me.askQutCk.Location = New System.Drawing.Point(97, 2)
+        Me.askQutCk.Location = New System.Drawing.Point(2, 46)
         Me.askQutCk.Name = "askQutCk"
-        Me.askQutCk.Size = New System.Drawing.Size(91, 22)
-        Me.askQutCk.TabIndex = 1
+        Me.askQutCk.Size = New System.Drawing.Size(93, 20)
+        Me.askQutCk.TabIndex = 6
         Me.askQutCk.Tag = "Ask for the quantity when a part is added."
         Me.askQutCk.Text = "Ask Qty"
         Me.askQutCk.UseVisualStyleBackColor = True
         '
         'AskDisCk
         '
-        Me.AskDisCk.Location = New System.Drawing.Point(192, 2)
+        Me.AskDisCk.Location = New System.Drawing.Point(97, 46)
         Me.AskDisCk.Name = "AskDisCk"
-        Me.AskDisCk.Size = New System.Drawing.Size(91, 22)
-        Me.AskDisCk.TabIndex = 2
+        Me.AskDisCk.Size = New System.Drawing.Size(93, 20)
+        Me.AskDisCk.TabIndex = 7
         Me.AskDisCk.Tag = "Ask for a discount when a part is added."
         Me.AskDisCk.Text = "Ask Discount"
         Me.AskDisCk.UseVisualStyleBackColor = True
@@ -1380,7 +2940,7 @@ Partial Class InvTopForm
         Me.Panel2.Controls.Add(Me.WholeCk)
         Me.Panel2.Controls.Add(Me.RetailCk)
         Me.Panel2.Controls.Add(Me.rateLabel)
-        Me.Panel2.Location = New System.Drawing.Point(2, 124)
+        Me.Panel2.Location = New System.Drawing.Point(2, 122)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(284, 24)
         Me.Panel2.Tag = "Price level used for parts."
@@ -1469,10 +3029,10 @@ Partial Class InvTopForm
         '
         'SavefindsetBut
         '
-        Me.SavefindsetBut.Location = New System.Drawing.Point(2, 54)
+        Me.SavefindsetBut.Location = New System.Drawing.Point(2, 92)
         Me.SavefindsetBut.Name = "SavefindsetBut"
-        Me.SavefindsetBut.Size = New System.Drawing.Size(91, 22)
-        Me.SavefindsetBut.TabIndex = 3
+        Me.SavefindsetBut.Size = New System.Drawing.Size(90, 26)
+        Me.SavefindsetBut.TabIndex = 8
         Me.SavefindsetBut.Tag = "Save these find settings."
         Me.SavefindsetBut.Text = "Save"
         Me.SavefindsetBut.UseVisualStyleBackColor = True
@@ -1551,7 +3111,7 @@ Partial Class InvTopForm
         Me.loadStockbookBut.Location = New System.Drawing.Point(2, 108)
         Me.loadStockbookBut.Name = "loadStockbookBut"
         Me.loadStockbookBut.Size = New System.Drawing.Size(86, 22)
-        Me.loadStockbookBut.TabIndex = 0
+        Me.loadStockbookBut.TabIndex = 8
         Me.loadStockbookBut.Tag = "Load another stock file."
         Me.loadStockbookBut.Text = "Stock File"
         Me.loadStockbookBut.UseVisualStyleBackColor = True
@@ -1561,7 +3121,7 @@ Partial Class InvTopForm
         Me.ExitStockBut.Location = New System.Drawing.Point(92, 108)
         Me.ExitStockBut.Name = "ExitStockBut"
         Me.ExitStockBut.Size = New System.Drawing.Size(66, 22)
-        Me.ExitStockBut.TabIndex = 1
+        Me.ExitStockBut.TabIndex = 9
         Me.ExitStockBut.Tag = "Close the stock list."
         Me.ExitStockBut.Text = "Exit"
         Me.ExitStockBut.UseVisualStyleBackColor = True
@@ -1569,42 +3129,42 @@ Partial Class InvTopForm
         'Label109
         '
         Me.Label109.AutoSize = True
-        Me.Label109.Location = New System.Drawing.Point(97, 106)
+        Me.Label109.Location = New System.Drawing.Point(97, 158)
         Me.Label109.Name = "Label109"
         Me.Label109.Tag = "Stock on hand."
         '
         'Label114
         '
         Me.Label114.AutoSize = True
-        Me.Label114.Location = New System.Drawing.Point(192, 106)
+        Me.Label114.Location = New System.Drawing.Point(192, 158)
         Me.Label114.Name = "Label114"
         Me.Label114.Tag = "Date of the last sale."
         '
         'Label116
         '
         Me.Label116.AutoSize = True
-        Me.Label116.Location = New System.Drawing.Point(2, 132)
+        Me.Label116.Location = New System.Drawing.Point(2, 184)
         Me.Label116.Name = "Label116"
         Me.Label116.Tag = "Points of the part."
         '
         'Label118
         '
         Me.Label118.AutoSize = True
-        Me.Label118.Location = New System.Drawing.Point(97, 132)
+        Me.Label118.Location = New System.Drawing.Point(97, 184)
         Me.Label118.Name = "Label118"
         Me.Label118.Tag = "Group of the part."
         '
         'Label120
         '
         Me.Label120.AutoSize = True
-        Me.Label120.Location = New System.Drawing.Point(192, 132)
+        Me.Label120.Location = New System.Drawing.Point(192, 184)
         Me.Label120.Name = "Label120"
         Me.Label120.Tag = "Bin of the part."
         '
         'Label138
         '
         Me.Label138.AutoSize = True
-        Me.Label138.Location = New System.Drawing.Point(2, 158)
+        Me.Label138.Location = New System.Drawing.Point(2, 210)
         Me.Label138.Name = "Label138"
         Me.Label138.Tag = "Retail price of the part."
         '
@@ -1613,14 +3173,13 @@ Partial Class InvTopForm
         Me.reloadBut.Location = New System.Drawing.Point(212, 82)
         Me.reloadBut.Name = "reloadBut"
         Me.reloadBut.Size = New System.Drawing.Size(76, 22)
-        Me.reloadBut.TabIndex = 2
+        Me.reloadBut.TabIndex = 10
         Me.reloadBut.Tag = "Reload the stock list."
         Me.reloadBut.Text = "Reload"
         Me.reloadBut.UseVisualStyleBackColor = True
         '
         'TypeLabel
         '
-        Me.TypeLabel.AutoSize = True
         Me.TypeLabel.Location = New System.Drawing.Point(420, 26)
         Me.TypeLabel.Name = "TypeLabel"
         Me.TypeLabel.Size = New System.Drawing.Size(240, 20)
@@ -1690,7 +3249,7 @@ Partial Class InvTopForm
         Me.showPictBut.Location = New System.Drawing.Point(162, 108)
         Me.showPictBut.Name = "showPictBut"
         Me.showPictBut.Size = New System.Drawing.Size(66, 22)
-        Me.showPictBut.TabIndex = 3
+        Me.showPictBut.TabIndex = 11
         Me.showPictBut.Tag = "Show the picture of the selected part."
         Me.showPictBut.Text = "Picture"
         Me.showPictBut.UseVisualStyleBackColor = True
@@ -1815,7 +3374,7 @@ Partial Class InvTopForm
         Me.Button1.Location = New System.Drawing.Point(232, 108)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(66, 22)
-        Me.Button1.TabIndex = 4
+        Me.Button1.TabIndex = 12
         Me.Button1.Tag = "Stock list."
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -2320,30 +3879,30 @@ Partial Class InvTopForm
         '
         'hotkeyCk
         '
-        Me.hotkeyCk.Location = New System.Drawing.Point(97, 158)
+        Me.hotkeyCk.Location = New System.Drawing.Point(192, 46)
         Me.hotkeyCk.Name = "hotkeyCk"
-        Me.hotkeyCk.Size = New System.Drawing.Size(91, 22)
-        Me.hotkeyCk.TabIndex = 4
+        Me.hotkeyCk.Size = New System.Drawing.Size(93, 20)
+        Me.hotkeyCk.TabIndex = 9
         Me.hotkeyCk.Tag = "Show the hot keys with the stock list."
         Me.hotkeyCk.Text = "Hot Keys"
         Me.hotkeyCk.UseVisualStyleBackColor = True
         '
         'listfullCk
         '
-        Me.listfullCk.Location = New System.Drawing.Point(192, 158)
+        Me.listfullCk.Location = New System.Drawing.Point(2, 68)
         Me.listfullCk.Name = "listfullCk"
-        Me.listfullCk.Size = New System.Drawing.Size(91, 22)
-        Me.listfullCk.TabIndex = 5
+        Me.listfullCk.Size = New System.Drawing.Size(93, 20)
+        Me.listfullCk.TabIndex = 10
         Me.listfullCk.Tag = "Enlarge the stock list when the mouse is over it."
         Me.listfullCk.Text = "Full List"
         Me.listfullCk.UseVisualStyleBackColor = True
         '
         'scanbackCk
         '
-        Me.scanbackCk.Location = New System.Drawing.Point(2, 184)
+        Me.scanbackCk.Location = New System.Drawing.Point(97, 68)
         Me.scanbackCk.Name = "scanbackCk"
-        Me.scanbackCk.Size = New System.Drawing.Size(91, 22)
-        Me.scanbackCk.TabIndex = 6
+        Me.scanbackCk.Size = New System.Drawing.Size(93, 20)
+        Me.scanbackCk.TabIndex = 11
         Me.scanbackCk.Tag = "Return to the scan box after each part is added."
         Me.scanbackCk.Text = "Scan Back"
         Me.scanbackCk.UseVisualStyleBackColor = True
@@ -2353,7 +3912,7 @@ Partial Class InvTopForm
         Me.Timebox.Location = New System.Drawing.Point(382, 134)
         Me.Timebox.Name = "Timebox"
         Me.Timebox.Size = New System.Drawing.Size(66, 22)
-        Me.Timebox.TabIndex = 2
+        Me.Timebox.TabIndex = 24
         Me.Timebox.Tag = "Job time."
         '
         'Label155
@@ -2377,11 +3936,11 @@ Partial Class InvTopForm
         '
         'Panel1
         '
+        Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.Label87)
         Me.Panel1.Controls.Add(Me.Label88)
-        Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Location = New System.Drawing.Point(0, 224)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(715, 22)
@@ -2401,7 +3960,7 @@ Partial Class InvTopForm
         Me.TextBox401.Location = New System.Drawing.Point(590, 108)
         Me.TextBox401.Name = "TextBox401"
         Me.TextBox401.Size = New System.Drawing.Size(86, 22)
-        Me.TextBox401.TabIndex = 3
+        Me.TextBox401.TabIndex = 25
         '
         'Label84
         '
@@ -2478,7 +4037,7 @@ Partial Class InvTopForm
         Me.PEditBut.Location = New System.Drawing.Point(2, 134)
         Me.PEditBut.Name = "PEditBut"
         Me.PEditBut.Size = New System.Drawing.Size(76, 22)
-        Me.PEditBut.TabIndex = 5
+        Me.PEditBut.TabIndex = 13
         Me.PEditBut.Text = "Edit Part"
         Me.PEditBut.UseVisualStyleBackColor = True
         '
@@ -2487,7 +4046,7 @@ Partial Class InvTopForm
         Me.PAddBut.Location = New System.Drawing.Point(82, 134)
         Me.PAddBut.Name = "PAddBut"
         Me.PAddBut.Size = New System.Drawing.Size(76, 22)
-        Me.PAddBut.TabIndex = 6
+        Me.PAddBut.TabIndex = 14
         Me.PAddBut.Text = "Add Part"
         Me.PAddBut.UseVisualStyleBackColor = True
         '
@@ -2522,7 +4081,7 @@ Partial Class InvTopForm
         Me.pdaBox.Location = New System.Drawing.Point(502, 134)
         Me.pdaBox.Name = "pdaBox"
         Me.pdaBox.Size = New System.Drawing.Size(86, 22)
-        Me.pdaBox.TabIndex = 4
+        Me.pdaBox.TabIndex = 26
         '
         'jobStatCombo
         '
@@ -2531,7 +4090,7 @@ Partial Class InvTopForm
         Me.jobStatCombo.Location = New System.Drawing.Point(592, 134)
         Me.jobStatCombo.Name = "jobStatCombo"
         Me.jobStatCombo.Size = New System.Drawing.Size(156, 22)
-        Me.jobStatCombo.TabIndex = 5
+        Me.jobStatCombo.TabIndex = 27
         '
         'Label83
         '
@@ -2545,14 +4104,14 @@ Partial Class InvTopForm
         Me.AddressCombo.Location = New System.Drawing.Point(472, 30)
         Me.AddressCombo.Name = "AddressCombo"
         Me.AddressCombo.Size = New System.Drawing.Size(146, 22)
-        Me.AddressCombo.TabIndex = 6
+        Me.AddressCombo.TabIndex = 28
         '
         'serviceBox
         '
         Me.serviceBox.Location = New System.Drawing.Point(192, 134)
         Me.serviceBox.Name = "serviceBox"
         Me.serviceBox.Size = New System.Drawing.Size(36, 22)
-        Me.serviceBox.TabIndex = 7
+        Me.serviceBox.TabIndex = 29
         Me.serviceBox.Tag = "Service person number."
         '
         'serviceLabel
@@ -2563,10 +4122,10 @@ Partial Class InvTopForm
         '
         'picShowCk
         '
-        Me.picShowCk.Location = New System.Drawing.Point(97, 184)
+        Me.picShowCk.Location = New System.Drawing.Point(192, 68)
         Me.picShowCk.Name = "picShowCk"
-        Me.picShowCk.Size = New System.Drawing.Size(91, 22)
-        Me.picShowCk.TabIndex = 7
+        Me.picShowCk.Size = New System.Drawing.Size(93, 20)
+        Me.picShowCk.TabIndex = 12
         Me.picShowCk.Text = "Pictures"
         Me.picShowCk.UseVisualStyleBackColor = True
         '
@@ -2575,7 +4134,7 @@ Partial Class InvTopForm
         Me.contactsBut.Location = New System.Drawing.Point(586, 4)
         Me.contactsBut.Name = "contactsBut"
         Me.contactsBut.Size = New System.Drawing.Size(76, 22)
-        Me.contactsBut.TabIndex = 8
+        Me.contactsBut.TabIndex = 30
         Me.contactsBut.Text = "Contacts"
         Me.contactsBut.UseVisualStyleBackColor = True
         '
@@ -2584,7 +4143,7 @@ Partial Class InvTopForm
         Me.contactNumbox.Location = New System.Drawing.Point(552, 4)
         Me.contactNumbox.Name = "contactNumbox"
         Me.contactNumbox.Size = New System.Drawing.Size(30, 22)
-        Me.contactNumbox.TabIndex = 9
+        Me.contactNumbox.TabIndex = 31
         '
         'Label153
         '
@@ -2632,24 +4191,24 @@ Partial Class InvTopForm
         Me.scrollPanel.Controls.Add(Me.PUpBut)
         Me.scrollPanel.Controls.Add(Me.DnBut)
         Me.scrollPanel.Controls.Add(Me.upBut)
-        Me.scrollPanel.Location = New System.Drawing.Point(170, 130)
+        Me.scrollPanel.Location = New System.Drawing.Point(170, 128)
         Me.scrollPanel.Name = "scrollPanel"
-        Me.scrollPanel.Size = New System.Drawing.Size(100, 36)
+        Me.scrollPanel.Size = New System.Drawing.Size(100, 44)
         '
         'PDnBut
         '
-        Me.PDnBut.Location = New System.Drawing.Point(50, 18)
+        Me.PDnBut.Location = New System.Drawing.Point(50, 22)
         Me.PDnBut.Name = "PDnBut"
-        Me.PDnBut.Size = New System.Drawing.Size(48, 18)
+        Me.PDnBut.Size = New System.Drawing.Size(48, 22)
         Me.PDnBut.TabIndex = 0
         Me.PDnBut.Text = "Pg Dn"
         Me.PDnBut.UseVisualStyleBackColor = True
         '
         'PUpBut
         '
-        Me.PUpBut.Location = New System.Drawing.Point(0, 18)
+        Me.PUpBut.Location = New System.Drawing.Point(0, 22)
         Me.PUpBut.Name = "PUpBut"
-        Me.PUpBut.Size = New System.Drawing.Size(48, 18)
+        Me.PUpBut.Size = New System.Drawing.Size(48, 22)
         Me.PUpBut.TabIndex = 1
         Me.PUpBut.Text = "Pg Up"
         Me.PUpBut.UseVisualStyleBackColor = True
@@ -2658,7 +4217,7 @@ Partial Class InvTopForm
         '
         Me.DnBut.Location = New System.Drawing.Point(50, 0)
         Me.DnBut.Name = "DnBut"
-        Me.DnBut.Size = New System.Drawing.Size(48, 18)
+        Me.DnBut.Size = New System.Drawing.Size(48, 22)
         Me.DnBut.TabIndex = 2
         Me.DnBut.Text = "Down"
         Me.DnBut.UseVisualStyleBackColor = True
@@ -2667,7 +4226,7 @@ Partial Class InvTopForm
         '
         Me.upBut.Location = New System.Drawing.Point(0, 0)
         Me.upBut.Name = "upBut"
-        Me.upBut.Size = New System.Drawing.Size(48, 18)
+        Me.upBut.Size = New System.Drawing.Size(48, 22)
         Me.upBut.TabIndex = 3
         Me.upBut.Text = "Up"
         Me.upBut.UseVisualStyleBackColor = True
@@ -2686,7 +4245,7 @@ Partial Class InvTopForm
         Me.ehrsBox.Location = New System.Drawing.Point(452, 134)
         Me.ehrsBox.Name = "ehrsBox"
         Me.ehrsBox.Size = New System.Drawing.Size(46, 22)
-        Me.ehrsBox.TabIndex = 10
+        Me.ehrsBox.TabIndex = 32
         Me.ehrsBox.Tag = "Estimated hours."
         '
         'Label157
@@ -2699,7 +4258,7 @@ Partial Class InvTopForm
         Me.emailbox.Location = New System.Drawing.Point(622, 30)
         Me.emailbox.Name = "emailbox"
         Me.emailbox.Size = New System.Drawing.Size(66, 22)
-        Me.emailbox.TabIndex = 11
+        Me.emailbox.TabIndex = 33
         Me.emailbox.Tag = "Email address of this invoice."
         Me.emailbox.Text = "Email"
         Me.emailbox.UseVisualStyleBackColor = True
@@ -2709,7 +4268,7 @@ Partial Class InvTopForm
         Me.FileListBox1.Location = New System.Drawing.Point(0, 0)
         Me.FileListBox1.Name = "FileListBox1"
         Me.FileListBox1.Size = New System.Drawing.Size(152, 164)
-        Me.FileListBox1.TabIndex = 7
+        Me.FileListBox1.TabIndex = 15
         Me.FileListBox1.Visible = False
         '
         'FindwebBut
@@ -2717,7 +4276,7 @@ Partial Class InvTopForm
         Me.FindwebBut.Location = New System.Drawing.Point(692, 30)
         Me.FindwebBut.Name = "FindwebBut"
         Me.FindwebBut.Size = New System.Drawing.Size(56, 22)
-        Me.FindwebBut.TabIndex = 12
+        Me.FindwebBut.TabIndex = 34
         Me.FindwebBut.Tag = "Search the web for this customer."
         Me.FindwebBut.Text = "Web"
         Me.FindwebBut.UseVisualStyleBackColor = True
@@ -2727,7 +4286,7 @@ Partial Class InvTopForm
         Me.MapBut1.Location = New System.Drawing.Point(752, 30)
         Me.MapBut1.Name = "MapBut1"
         Me.MapBut1.Size = New System.Drawing.Size(56, 22)
-        Me.MapBut1.TabIndex = 13
+        Me.MapBut1.TabIndex = 35
         Me.MapBut1.Tag = "Show the address on a map."
         Me.MapBut1.Text = "Map"
         Me.MapBut1.UseVisualStyleBackColor = True
@@ -2873,346 +4432,6 @@ Partial Class InvTopForm
         Me.C2Ck.Text = "Royal Blue"
         Me.C2Ck.UseVisualStyleBackColor = True
         '
-        'Label3
-        '
-        Me.Label3.AutoSize = True
-        Me.Label3.Name = "Label3"
-        '
-        'Label2
-        '
-        Me.Label2.AutoSize = True
-        Me.Label2.Name = "Label2"
-        '
-        'Label21
-        '
-        Me.Label21.AutoSize = True
-        Me.Label21.Name = "Label21"
-        '
-        'Label22
-        '
-        Me.Label22.AutoSize = True
-        Me.Label22.Name = "Label22"
-        '
-        'Label23
-        '
-        Me.Label23.AutoSize = True
-        Me.Label23.Name = "Label23"
-        '
-        'Label24
-        '
-        Me.Label24.AutoSize = True
-        Me.Label24.Name = "Label24"
-        '
-        'Label25
-        '
-        Me.Label25.AutoSize = True
-        Me.Label25.Name = "Label25"
-        '
-        'Label26
-        '
-        Me.Label26.AutoSize = True
-        Me.Label26.Name = "Label26"
-        '
-        'Label27
-        '
-        Me.Label27.AutoSize = True
-        Me.Label27.Name = "Label27"
-        '
-        'Label28
-        '
-        Me.Label28.AutoSize = True
-        Me.Label28.Name = "Label28"
-        '
-        'Label29
-        '
-        Me.Label29.AutoSize = True
-        Me.Label29.Name = "Label29"
-        '
-        'Label30
-        '
-        Me.Label30.AutoSize = True
-        Me.Label30.Name = "Label30"
-        '
-        'Label11
-        '
-        Me.Label11.AutoSize = True
-        Me.Label11.Name = "Label11"
-        '
-        'Label12
-        '
-        Me.Label12.AutoSize = True
-        Me.Label12.Name = "Label12"
-        '
-        'Label13
-        '
-        Me.Label13.AutoSize = True
-        Me.Label13.Name = "Label13"
-        '
-        'Label14
-        '
-        Me.Label14.AutoSize = True
-        Me.Label14.Name = "Label14"
-        '
-        'Label15
-        '
-        Me.Label15.AutoSize = True
-        Me.Label15.Name = "Label15"
-        '
-        'Label16
-        '
-        Me.Label16.AutoSize = True
-        Me.Label16.Name = "Label16"
-        '
-        'Label17
-        '
-        Me.Label17.AutoSize = True
-        Me.Label17.Name = "Label17"
-        '
-        'Label18
-        '
-        Me.Label18.AutoSize = True
-        Me.Label18.Name = "Label18"
-        '
-        'Label19
-        '
-        Me.Label19.AutoSize = True
-        Me.Label19.Name = "Label19"
-        '
-        'Label20
-        '
-        Me.Label20.AutoSize = True
-        Me.Label20.Name = "Label20"
-        '
-        'Label10
-        '
-        Me.Label10.AutoSize = True
-        Me.Label10.Name = "Label10"
-        '
-        'Label7
-        '
-        Me.Label7.AutoSize = True
-        Me.Label7.Name = "Label7"
-        '
-        'Label8
-        '
-        Me.Label8.AutoSize = True
-        Me.Label8.Name = "Label8"
-        '
-        'Label9
-        '
-        Me.Label9.AutoSize = True
-        Me.Label9.Name = "Label9"
-        '
-        'Label4
-        '
-        Me.Label4.AutoSize = True
-        Me.Label4.Name = "Label4"
-        '
-        'Label5
-        '
-        Me.Label5.AutoSize = True
-        Me.Label5.Name = "Label5"
-        '
-        'Label6
-        '
-        Me.Label6.AutoSize = True
-        Me.Label6.Name = "Label6"
-        '
-        'Label41
-        '
-        Me.Label41.AutoSize = True
-        Me.Label41.Name = "Label41"
-        '
-        'Label42
-        '
-        Me.Label42.AutoSize = True
-        Me.Label42.Name = "Label42"
-        '
-        'Label43
-        '
-        Me.Label43.AutoSize = True
-        Me.Label43.Name = "Label43"
-        '
-        'Label44
-        '
-        Me.Label44.AutoSize = True
-        Me.Label44.Name = "Label44"
-        '
-        'Label45
-        '
-        Me.Label45.AutoSize = True
-        Me.Label45.Name = "Label45"
-        '
-        'Label46
-        '
-        Me.Label46.AutoSize = True
-        Me.Label46.Name = "Label46"
-        '
-        'Label47
-        '
-        Me.Label47.AutoSize = True
-        Me.Label47.Name = "Label47"
-        '
-        'Label48
-        '
-        Me.Label48.AutoSize = True
-        Me.Label48.Name = "Label48"
-        '
-        'Label49
-        '
-        Me.Label49.AutoSize = True
-        Me.Label49.Name = "Label49"
-        '
-        'Label50
-        '
-        Me.Label50.AutoSize = True
-        Me.Label50.Name = "Label50"
-        '
-        'Label51
-        '
-        Me.Label51.AutoSize = True
-        Me.Label51.Name = "Label51"
-        '
-        'Label52
-        '
-        Me.Label52.AutoSize = True
-        Me.Label52.Name = "Label52"
-        '
-        'Label53
-        '
-        Me.Label53.AutoSize = True
-        Me.Label53.Name = "Label53"
-        '
-        'Label54
-        '
-        Me.Label54.AutoSize = True
-        Me.Label54.Name = "Label54"
-        '
-        'Label55
-        '
-        Me.Label55.AutoSize = True
-        Me.Label55.Name = "Label55"
-        '
-        'Label56
-        '
-        Me.Label56.AutoSize = True
-        Me.Label56.Name = "Label56"
-        '
-        'Label57
-        '
-        Me.Label57.AutoSize = True
-        Me.Label57.Name = "Label57"
-        '
-        'Label58
-        '
-        Me.Label58.AutoSize = True
-        Me.Label58.Name = "Label58"
-        '
-        'Label59
-        '
-        Me.Label59.AutoSize = True
-        Me.Label59.Name = "Label59"
-        '
-        'Label60
-        '
-        Me.Label60.AutoSize = True
-        Me.Label60.Name = "Label60"
-        '
-        'Label61
-        '
-        Me.Label61.AutoSize = True
-        Me.Label61.Name = "Label61"
-        '
-        'Label62
-        '
-        Me.Label62.AutoSize = True
-        Me.Label62.Name = "Label62"
-        '
-        'Label63
-        '
-        Me.Label63.AutoSize = True
-        Me.Label63.Name = "Label63"
-        '
-        'Label64
-        '
-        Me.Label64.AutoSize = True
-        Me.Label64.Name = "Label64"
-        '
-        'Label65
-        '
-        Me.Label65.AutoSize = True
-        Me.Label65.Name = "Label65"
-        '
-        'Label66
-        '
-        Me.Label66.AutoSize = True
-        Me.Label66.Name = "Label66"
-        '
-        'Label67
-        '
-        Me.Label67.AutoSize = True
-        Me.Label67.Name = "Label67"
-        '
-        'Label68
-        '
-        Me.Label68.AutoSize = True
-        Me.Label68.Name = "Label68"
-        '
-        'Label69
-        '
-        Me.Label69.AutoSize = True
-        Me.Label69.Name = "Label69"
-        '
-        'Label70
-        '
-        Me.Label70.AutoSize = True
-        Me.Label70.Name = "Label70"
-        '
-        'Label71
-        '
-        Me.Label71.AutoSize = True
-        Me.Label71.Name = "Label71"
-        '
-        'Label72
-        '
-        Me.Label72.AutoSize = True
-        Me.Label72.Name = "Label72"
-        '
-        'Label73
-        '
-        Me.Label73.AutoSize = True
-        Me.Label73.Name = "Label73"
-        '
-        'Label74
-        '
-        Me.Label74.AutoSize = True
-        Me.Label74.Name = "Label74"
-        '
-        'Label75
-        '
-        Me.Label75.AutoSize = True
-        Me.Label75.Name = "Label75"
-        '
-        'Label76
-        '
-        Me.Label76.AutoSize = True
-        Me.Label76.Name = "Label76"
-        '
-        'Label77
-        '
-        Me.Label77.AutoSize = True
-        Me.Label77.Name = "Label77"
-        '
-        'Label78
-        '
-        Me.Label78.AutoSize = True
-        Me.Label78.Name = "Label78"
-        '
-        'Label79
-        '
-        Me.Label79.AutoSize = True
-        Me.Label79.Name = "Label79"
-        '
         'TaxTotLabel
         '
         Me.TaxTotLabel.AutoSize = True
@@ -3257,268 +4476,6 @@ Partial Class InvTopForm
         Me.colorLable.Location = New System.Drawing.Point(8, 8)
         Me.colorLable.Name = "colorLable"
         '
-        'Label81
-        '
-        Me.Label81.AutoSize = True
-        Me.Label81.Name = "Label81"
-        '
-        'namebox
-        '
-        Me.namebox.Location = New System.Drawing.Point(2, 4)
-        Me.namebox.Name = "namebox"
-        Me.namebox.Size = New System.Drawing.Size(246, 22)
-        Me.namebox.TabIndex = 14
-        Me.namebox.Tag = "Customer name."
-        '
-        'toppanel
-        '
-        Me.toppanel.Controls.Add(Me.invnumLabel)
-        Me.toppanel.Controls.Add(Me.TypeLabel)
-        Me.toppanel.Controls.Add(Me.Label81)
-        Me.toppanel.Controls.Add(Me.topbutpanel)
-        Me.toppanel.Controls.Add(Me.toplabel)
-        Me.toppanel.Controls.Add(Me.Panel3)
-        Me.toppanel.Dock = System.Windows.Forms.DockStyle.Top
-        Me.toppanel.Name = "toppanel"
-        Me.toppanel.Size = New System.Drawing.Size(1008, 50)
-        Me.toppanel.Tag = "Invoices."
-        '
-        'topbutpanel
-        '
-        Me.topbutpanel.Controls.Add(Me.helpBut)
-        Me.topbutpanel.Controls.Add(Me.tmaxbut)
-        Me.topbutpanel.Controls.Add(Me.texitbut)
-        Me.topbutpanel.Controls.Add(Me.Tminbut)
-        Me.topbutpanel.Dock = System.Windows.Forms.DockStyle.Right
-        Me.topbutpanel.Name = "topbutpanel"
-        Me.topbutpanel.Size = New System.Drawing.Size(130, 50)
-        '
-        'helpBut
-        '
-        Me.helpBut.Location = New System.Drawing.Point(2, 10)
-        Me.helpBut.Name = "helpBut"
-        Me.helpBut.Size = New System.Drawing.Size(30, 30)
-        Me.helpBut.TabIndex = 0
-        Me.helpBut.Tag = "Help."
-        Me.helpBut.Text = "?"
-        Me.helpBut.UseVisualStyleBackColor = True
-        '
-        'tmaxbut
-        '
-        Me.tmaxbut.Location = New System.Drawing.Point(66, 10)
-        Me.tmaxbut.Name = "tmaxbut"
-        Me.tmaxbut.Size = New System.Drawing.Size(30, 30)
-        Me.tmaxbut.TabIndex = 1
-        Me.tmaxbut.Tag = "Enlarge or restore the screen."
-        Me.tmaxbut.Text = "[ ]"
-        Me.tmaxbut.UseVisualStyleBackColor = True
-        '
-        'texitbut
-        '
-        Me.texitbut.Location = New System.Drawing.Point(98, 10)
-        Me.texitbut.Name = "texitbut"
-        Me.texitbut.Size = New System.Drawing.Size(30, 30)
-        Me.texitbut.TabIndex = 2
-        Me.texitbut.Tag = "Leave invoices."
-        Me.texitbut.Text = "X"
-        Me.texitbut.UseVisualStyleBackColor = True
-        '
-        'Tminbut
-        '
-        Me.Tminbut.Location = New System.Drawing.Point(34, 10)
-        Me.Tminbut.Name = "Tminbut"
-        Me.Tminbut.Size = New System.Drawing.Size(30, 30)
-        Me.Tminbut.TabIndex = 3
-        Me.Tminbut.Tag = "Minimise the screen."
-        Me.Tminbut.Text = "_"
-        Me.Tminbut.UseVisualStyleBackColor = True
-        '
-        'toplabel
-        '
-        Me.toplabel.AutoSize = True
-        Me.toplabel.Location = New System.Drawing.Point(260, 4)
-        Me.toplabel.Name = "toplabel"
-        Me.toplabel.Size = New System.Drawing.Size(400, 20)
-        Me.toplabel.Tag = "Account of this invoice."
-        '
-        'botpanel
-        '
-        Me.botpanel.Controls.Add(Me.helpbox)
-        Me.botpanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.botpanel.Name = "botpanel"
-        Me.botpanel.Size = New System.Drawing.Size(1008, 44)
-        '
-        'helpbox
-        '
-        Me.helpbox.AutoSize = True
-        Me.helpbox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.helpbox.Name = "helpbox"
-        Me.helpbox.Tag = "Help line."
-        '
-        'Panel3
-        '
-        Me.Panel3.Controls.Add(Me.viewBut)
-        Me.Panel3.Controls.Add(Me.editBut)
-        Me.Panel3.Controls.Add(Me.StockBut)
-        Me.Panel3.Location = New System.Drawing.Point(0, 0)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(250, 50)
-        '
-        'viewBut
-        '
-        Me.viewBut.Location = New System.Drawing.Point(4, 4)
-        Me.viewBut.Name = "viewBut"
-        Me.viewBut.Size = New System.Drawing.Size(76, 42)
-        Me.viewBut.TabIndex = 0
-        Me.viewBut.Tag = "View the invoice."
-        Me.viewBut.Text = "View"
-        Me.viewBut.UseVisualStyleBackColor = True
-        '
-        'editBut
-        '
-        Me.editBut.Location = New System.Drawing.Point(84, 4)
-        Me.editBut.Name = "editBut"
-        Me.editBut.Size = New System.Drawing.Size(76, 42)
-        Me.editBut.TabIndex = 1
-        Me.editBut.Tag = "Edit the invoice."
-        Me.editBut.Text = "Edit"
-        Me.editBut.UseVisualStyleBackColor = True
-        '
-        'StockBut
-        '
-        Me.StockBut.Location = New System.Drawing.Point(164, 4)
-        Me.StockBut.Name = "StockBut"
-        Me.StockBut.Size = New System.Drawing.Size(76, 42)
-        Me.StockBut.TabIndex = 2
-        Me.StockBut.Tag = "Add parts from stock."
-        Me.StockBut.Text = "Stock"
-        Me.StockBut.UseVisualStyleBackColor = True
-        '
-        'EditTopPanel
-        '
-        Me.EditTopPanel.Controls.Add(Me.YesEmailedCk)
-        Me.EditTopPanel.Controls.Add(Me.YesPrintedCk)
-        Me.EditTopPanel.Controls.Add(Me.Timebox)
-        Me.EditTopPanel.Controls.Add(Me.Label155)
-        Me.EditTopPanel.Controls.Add(Me.TextBox401)
-        Me.EditTopPanel.Controls.Add(Me.Label84)
-        Me.EditTopPanel.Controls.Add(Me.Label140)
-        Me.EditTopPanel.Controls.Add(Me.pdaBox)
-        Me.EditTopPanel.Controls.Add(Me.jobStatCombo)
-        Me.EditTopPanel.Controls.Add(Me.Label83)
-        Me.EditTopPanel.Controls.Add(Me.AddressCombo)
-        Me.EditTopPanel.Controls.Add(Me.serviceBox)
-        Me.EditTopPanel.Controls.Add(Me.serviceLabel)
-        Me.EditTopPanel.Controls.Add(Me.contactsBut)
-        Me.EditTopPanel.Controls.Add(Me.contactNumbox)
-        Me.EditTopPanel.Controls.Add(Me.Label153)
-        Me.EditTopPanel.Controls.Add(Me.Label154)
-        Me.EditTopPanel.Controls.Add(Me.Label93)
-        Me.EditTopPanel.Controls.Add(Me.Label89)
-        Me.EditTopPanel.Controls.Add(Me.Label152)
-        Me.EditTopPanel.Controls.Add(Me.Label151)
-        Me.EditTopPanel.Controls.Add(Me.Label143)
-        Me.EditTopPanel.Controls.Add(Me.Label149)
-        Me.EditTopPanel.Controls.Add(Me.ehrsBox)
-        Me.EditTopPanel.Controls.Add(Me.Label157)
-        Me.EditTopPanel.Controls.Add(Me.emailbox)
-        Me.EditTopPanel.Controls.Add(Me.FindwebBut)
-        Me.EditTopPanel.Controls.Add(Me.MapBut1)
-        Me.EditTopPanel.Controls.Add(Me.namebox)
-        Me.EditTopPanel.Controls.Add(Me.StatPanel)
-        Me.EditTopPanel.Controls.Add(Me.Label92)
-        Me.EditTopPanel.Controls.Add(Me.firstBox)
-        Me.EditTopPanel.Controls.Add(Me.contactBox)
-        Me.EditTopPanel.Controls.Add(Me.Label95)
-        Me.EditTopPanel.Controls.Add(Me.PhBox)
-        Me.EditTopPanel.Controls.Add(Me.Label94)
-        Me.EditTopPanel.Controls.Add(Me.CityBox)
-        Me.EditTopPanel.Controls.Add(Me.addBox)
-        Me.EditTopPanel.Controls.Add(Me.PostBox)
-        Me.EditTopPanel.Controls.Add(Me.MobBox)
-        Me.EditTopPanel.Controls.Add(Me.FaxBox)
-        Me.EditTopPanel.Controls.Add(Me.Label97)
-        Me.EditTopPanel.Controls.Add(Me.Label96)
-        Me.EditTopPanel.Controls.Add(Me.JobL)
-        Me.EditTopPanel.Controls.Add(Me.OrdBox)
-        Me.EditTopPanel.Controls.Add(Me.CodeBox)
-        Me.EditTopPanel.Controls.Add(Me.SpareBox)
-        Me.EditTopPanel.Controls.Add(Me.OrderL)
-        Me.EditTopPanel.Controls.Add(Me.SpareL)
-        Me.EditTopPanel.Controls.Add(Me.CodeL)
-        Me.EditTopPanel.Controls.Add(Me.CrDateBox)
-        Me.EditTopPanel.Controls.Add(Me.Label104)
-        Me.EditTopPanel.Controls.Add(Me.ABNBox)
-        Me.EditTopPanel.Controls.Add(Me.Label103)
-        Me.EditTopPanel.Controls.Add(Me.jobBox)
-        Me.EditTopPanel.Controls.Add(Me.RateBox)
-        Me.EditTopPanel.Controls.Add(Me.Label107)
-        Me.EditTopPanel.Controls.Add(Me.TermBox)
-        Me.EditTopPanel.Controls.Add(Me.Label106)
-        Me.EditTopPanel.Controls.Add(Me.AgeBox)
-        Me.EditTopPanel.Controls.Add(Me.Label105)
-        Me.EditTopPanel.Controls.Add(Me.Label108)
-        Me.EditTopPanel.Controls.Add(Me.Label110)
-        Me.EditTopPanel.Controls.Add(Me.YearBox)
-        Me.EditTopPanel.Controls.Add(Me.MonBox)
-        Me.EditTopPanel.Controls.Add(Me.DayBox)
-        Me.EditTopPanel.Controls.Add(Me.StaffBox)
-        Me.EditTopPanel.Controls.Add(Me.salespL)
-        Me.EditTopPanel.Location = New System.Drawing.Point(0, 52)
-        Me.EditTopPanel.Name = "EditTopPanel"
-        Me.EditTopPanel.Size = New System.Drawing.Size(1008, 170)
-        Me.EditTopPanel.Tag = "Customer details of this invoice."
-        '
-        'Label87
-        '
-        Me.Label87.AutoSize = True
-        Me.Label87.Location = New System.Drawing.Point(134, 3)
-        Me.Label87.Name = "Label87"
-        '
-        'Label88
-        '
-        Me.Label88.Location = New System.Drawing.Point(0, 3)
-        Me.Label88.Name = "Label88"
-        Me.Label88.Size = New System.Drawing.Size(12, 16)
-        '
-        'ListSizeSmBut
-        '
-        Me.ListSizeSmBut.Location = New System.Drawing.Point(252, 4)
-        Me.ListSizeSmBut.Name = "ListSizeSmBut"
-        Me.ListSizeSmBut.Size = New System.Drawing.Size(21, 22)
-        Me.ListSizeSmBut.TabIndex = 8
-        Me.ListSizeSmBut.Tag = "Make the stock list smaller."
-        Me.ListSizeSmBut.Text = "-"
-        Me.ListSizeSmBut.UseVisualStyleBackColor = True
-        '
-        'ScanBox
-        '
-        Me.ScanBox.Location = New System.Drawing.Point(2, 4)
-        Me.ScanBox.Name = "ScanBox"
-        Me.ScanBox.Size = New System.Drawing.Size(186, 22)
-        Me.ScanBox.TabIndex = 9
-        Me.ScanBox.Tag = "Type or scan a part to find."
-        '
-        'OkScanBut
-        '
-        Me.OkScanBut.Location = New System.Drawing.Point(192, 4)
-        Me.OkScanBut.Name = "OkScanBut"
-        Me.OkScanBut.Size = New System.Drawing.Size(56, 22)
-        Me.OkScanBut.TabIndex = 10
-        Me.OkScanBut.Tag = "Find or scan the typed part."
-        Me.OkScanBut.Text = "&Search"
-        Me.OkScanBut.UseVisualStyleBackColor = True
-        '
-        'Label85
-        '
-        Me.Label85.AutoSize = True
-        Me.Label85.Name = "Label85"
-        '
-        'Label86
-        '
-        Me.Label86.AutoSize = True
-        Me.Label86.Name = "Label86"
-        '
         'WordRapCk
         '
         Me.WordRapCk.Location = New System.Drawing.Point(2, 268)
@@ -3528,968 +4485,6 @@ Partial Class InvTopForm
         Me.WordRapCk.Tag = "Tick to carry the last word of a full line on to the next line while typing."
         Me.WordRapCk.Text = "Word Wrap"
         Me.WordRapCk.UseVisualStyleBackColor = True
-        '
-        'FindCk
-        '
-        Me.FindCk.Location = New System.Drawing.Point(2, 30)
-        Me.FindCk.Name = "FindCk"
-        Me.FindCk.Size = New System.Drawing.Size(66, 22)
-        Me.FindCk.TabIndex = 11
-        Me.FindCk.Tag = "Find parts by the typed words."
-        Me.FindCk.Text = "Find"
-        Me.FindCk.UseVisualStyleBackColor = True
-        '
-        'ScanCk
-        '
-        Me.ScanCk.Location = New System.Drawing.Point(72, 30)
-        Me.ScanCk.Name = "ScanCk"
-        Me.ScanCk.Size = New System.Drawing.Size(66, 22)
-        Me.ScanCk.TabIndex = 12
-        Me.ScanCk.Tag = "Scan a barcode or part number."
-        Me.ScanCk.Text = "Scan"
-        Me.ScanCk.UseVisualStyleBackColor = True
-        '
-        'PartsList
-        '
-        Me.PartsList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.recnum, Me.Part, Me.des, Me.catalogue, Me.Price})
-        Me.PartsList.FullRowSelect = True
-        Me.PartsList.HideSelection = False
-        Me.PartsList.MultiSelect = False
-        Me.PartsList.View = System.Windows.Forms.View.Details
-        Me.PartsList.VirtualMode = True
-        Me.PartsList.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PartsList.Name = "PartsList"
-        Me.PartsList.TabIndex = 0
-        Me.PartsList.Tag = "Double click or press Enter to add the part."
-        '
-        'recnum
-        '
-        Me.recnum.Text = "Rec"
-        Me.recnum.Width = 50
-        '
-        'Part
-        '
-        Me.Part.Text = "Part Number"
-        Me.Part.Width = 130
-        '
-        'des
-        '
-        Me.des.Text = "Part Description"
-        Me.des.Width = 300
-        '
-        'Price
-        '
-        Me.Price.Text = "Price"
-        Me.Price.Width = 90
-        '
-        'catalogue
-        '
-        Me.catalogue.Text = "Catalogue"
-        Me.catalogue.Width = 110
-        '
-        'ListSizeLgBut
-        '
-        Me.ListSizeLgBut.Location = New System.Drawing.Point(277, 4)
-        Me.ListSizeLgBut.Name = "ListSizeLgBut"
-        Me.ListSizeLgBut.Size = New System.Drawing.Size(21, 22)
-        Me.ListSizeLgBut.TabIndex = 13
-        Me.ListSizeLgBut.Tag = "Make the stock list larger."
-        Me.ListSizeLgBut.Text = "+"
-        Me.ListSizeLgBut.UseVisualStyleBackColor = True
-        '
-        'Label90
-        '
-        Me.Label90.AutoSize = True
-        Me.Label90.Location = New System.Drawing.Point(2, 85)
-        Me.Label90.Name = "Label90"
-        Me.Label90.Tag = "Stock file in use."
-        '
-        'fileBox
-        '
-        Me.fileBox.Location = New System.Drawing.Point(52, 82)
-        Me.fileBox.Name = "fileBox"
-        Me.fileBox.Size = New System.Drawing.Size(156, 22)
-        Me.fileBox.TabIndex = 14
-        Me.fileBox.Tag = "Stock file in use. Click to choose another."
-        '
-        'RefindCK
-        '
-        Me.RefindCK.Location = New System.Drawing.Point(142, 30)
-        Me.RefindCK.Name = "RefindCK"
-        Me.RefindCK.Size = New System.Drawing.Size(76, 22)
-        Me.RefindCK.TabIndex = 15
-        Me.RefindCK.Tag = "Refine the last find."
-        Me.RefindCK.Text = "Refind"
-        Me.RefindCK.UseVisualStyleBackColor = True
-        '
-        'partnumCk
-        '
-        Me.partnumCk.Location = New System.Drawing.Point(192, 184)
-        Me.partnumCk.Name = "partnumCk"
-        Me.partnumCk.Size = New System.Drawing.Size(91, 22)
-        Me.partnumCk.TabIndex = 8
-        Me.partnumCk.Tag = "Find looks in the part number."
-        Me.partnumCk.Text = "Part No."
-        Me.partnumCk.UseVisualStyleBackColor = True
-        '
-        'descripCk
-        '
-        Me.descripCk.Location = New System.Drawing.Point(2, 210)
-        Me.descripCk.Name = "descripCk"
-        Me.descripCk.Size = New System.Drawing.Size(91, 22)
-        Me.descripCk.TabIndex = 9
-        Me.descripCk.Tag = "Find looks in the description."
-        Me.descripCk.Text = "Description"
-        Me.descripCk.UseVisualStyleBackColor = True
-        '
-        'catalogCk
-        '
-        Me.catalogCk.Location = New System.Drawing.Point(97, 210)
-        Me.catalogCk.Name = "catalogCk"
-        Me.catalogCk.Size = New System.Drawing.Size(91, 22)
-        Me.catalogCk.TabIndex = 10
-        Me.catalogCk.Tag = "Find looks in the catalogue number."
-        Me.catalogCk.Text = "Catalogue"
-        Me.catalogCk.UseVisualStyleBackColor = True
-        '
-        'groupCk
-        '
-        Me.groupCk.Location = New System.Drawing.Point(192, 210)
-        Me.groupCk.Name = "groupCk"
-        Me.groupCk.Size = New System.Drawing.Size(91, 22)
-        Me.groupCk.TabIndex = 11
-        Me.groupCk.Tag = "Find looks in the group."
-        Me.groupCk.Text = "Group"
-        Me.groupCk.UseVisualStyleBackColor = True
-        '
-        'Label91
-        '
-        Me.Label91.AutoSize = True
-        Me.Label91.Name = "Label91"
-        '
-        'noteCk
-        '
-        Me.noteCk.Location = New System.Drawing.Point(2, 236)
-        Me.noteCk.Name = "noteCk"
-        Me.noteCk.Size = New System.Drawing.Size(91, 22)
-        Me.noteCk.TabIndex = 12
-        Me.noteCk.Tag = "Find looks in the part notes."
-        Me.noteCk.Text = "Notes"
-        Me.noteCk.UseVisualStyleBackColor = True
-        '
-        'StockPanel
-        '
-        Me.StockPanel.Controls.Add(Me.ScanFindLabel)
-        Me.StockPanel.Controls.Add(Me.Label82)
-        Me.StockPanel.Controls.Add(Me.Label115)
-        Me.StockPanel.Controls.Add(Me.Label113)
-        Me.StockPanel.Controls.Add(Me.Label119)
-        Me.StockPanel.Controls.Add(Me.Label117)
-        Me.StockPanel.Controls.Add(Me.Label141)
-        Me.StockPanel.Controls.Add(Me.loadStockbookBut)
-        Me.StockPanel.Controls.Add(Me.ExitStockBut)
-        Me.StockPanel.Controls.Add(Me.reloadBut)
-        Me.StockPanel.Controls.Add(Me.showPictBut)
-        Me.StockPanel.Controls.Add(Me.Button1)
-        Me.StockPanel.Controls.Add(Me.Panel4)
-        Me.StockPanel.Controls.Add(Me.PEditBut)
-        Me.StockPanel.Controls.Add(Me.PAddBut)
-        Me.StockPanel.Controls.Add(Me.scrollPanel)
-        Me.StockPanel.Controls.Add(Me.FileListBox1)
-        Me.StockPanel.Controls.Add(Me.ListSizeSmBut)
-        Me.StockPanel.Controls.Add(Me.ScanBox)
-        Me.StockPanel.Controls.Add(Me.OkScanBut)
-        Me.StockPanel.Controls.Add(Me.Label85)
-        Me.StockPanel.Controls.Add(Me.Label86)
-        Me.StockPanel.Controls.Add(Me.FindCk)
-        Me.StockPanel.Controls.Add(Me.ScanCk)
-        Me.StockPanel.Controls.Add(Me.ListSizeLgBut)
-        Me.StockPanel.Controls.Add(Me.Label90)
-        Me.StockPanel.Controls.Add(Me.fileBox)
-        Me.StockPanel.Controls.Add(Me.RefindCK)
-        Me.StockPanel.Location = New System.Drawing.Point(0, 52)
-        Me.StockPanel.Name = "StockPanel"
-        Me.StockPanel.Size = New System.Drawing.Size(1008, 170)
-        Me.StockPanel.Tag = "Stock list."
-        Me.StockPanel.Visible = False
-        '
-        'StatPanel
-        '
-        Me.StatPanel.Controls.Add(Me.PaidCk)
-        Me.StatPanel.Controls.Add(Me.InvCk)
-        Me.StatPanel.Controls.Add(Me.BOrderCk)
-        Me.StatPanel.Controls.Add(Me.LaybuyCk)
-        Me.StatPanel.Controls.Add(Me.EstCk)
-        Me.StatPanel.Controls.Add(Me.QuoteCk)
-        Me.StatPanel.Controls.Add(Me.JobCk)
-        Me.StatPanel.Controls.Add(Me.HireCk)
-        Me.StatPanel.Location = New System.Drawing.Point(720, 2)
-        Me.StatPanel.Name = "StatPanel"
-        Me.StatPanel.Size = New System.Drawing.Size(286, 50)
-        '
-        'PaidCk
-        '
-        Me.PaidCk.Location = New System.Drawing.Point(212, 26)
-        Me.PaidCk.Name = "PaidCk"
-        Me.PaidCk.Size = New System.Drawing.Size(68, 22)
-        Me.PaidCk.TabIndex = 0
-        Me.PaidCk.Tag = "Paid."
-        Me.PaidCk.Text = "Paid"
-        Me.PaidCk.UseVisualStyleBackColor = True
-        '
-        'InvCk
-        '
-        Me.InvCk.Location = New System.Drawing.Point(2, 2)
-        Me.InvCk.Name = "InvCk"
-        Me.InvCk.Size = New System.Drawing.Size(68, 22)
-        Me.InvCk.TabIndex = 1
-        Me.InvCk.Tag = "Invoice."
-        Me.InvCk.Text = "Invoice"
-        Me.InvCk.UseVisualStyleBackColor = True
-        '
-        'Label92
-        '
-        Me.Label92.AutoSize = True
-        Me.Label92.Name = "Label92"
-        '
-        'firstBox
-        '
-        Me.firstBox.Location = New System.Drawing.Point(252, 4)
-        Me.firstBox.Name = "firstBox"
-        Me.firstBox.Size = New System.Drawing.Size(146, 22)
-        Me.firstBox.TabIndex = 15
-        Me.firstBox.Tag = "First name."
-        '
-        'contactBox
-        '
-        Me.contactBox.Location = New System.Drawing.Point(402, 4)
-        Me.contactBox.Name = "contactBox"
-        Me.contactBox.Size = New System.Drawing.Size(146, 22)
-        Me.contactBox.TabIndex = 16
-        Me.contactBox.Tag = "Contact."
-        '
-        'BOrderCk
-        '
-        Me.BOrderCk.Location = New System.Drawing.Point(142, 26)
-        Me.BOrderCk.Name = "BOrderCk"
-        Me.BOrderCk.Size = New System.Drawing.Size(68, 22)
-        Me.BOrderCk.TabIndex = 2
-        Me.BOrderCk.Tag = "Back order."
-        Me.BOrderCk.Text = "Back Order"
-        Me.BOrderCk.UseVisualStyleBackColor = True
-        '
-        'LaybuyCk
-        '
-        Me.LaybuyCk.Location = New System.Drawing.Point(2, 26)
-        Me.LaybuyCk.Name = "LaybuyCk"
-        Me.LaybuyCk.Size = New System.Drawing.Size(68, 22)
-        Me.LaybuyCk.TabIndex = 3
-        Me.LaybuyCk.Tag = "Lay by."
-        Me.LaybuyCk.Text = "Lay By"
-        Me.LaybuyCk.UseVisualStyleBackColor = True
-        '
-        'EstCk
-        '
-        Me.EstCk.Location = New System.Drawing.Point(212, 2)
-        Me.EstCk.Name = "EstCk"
-        Me.EstCk.Size = New System.Drawing.Size(68, 22)
-        Me.EstCk.TabIndex = 4
-        Me.EstCk.Tag = "Estimate."
-        Me.EstCk.Text = "Estimate"
-        Me.EstCk.UseVisualStyleBackColor = True
-        '
-        'QuoteCk
-        '
-        Me.QuoteCk.Location = New System.Drawing.Point(72, 2)
-        Me.QuoteCk.Name = "QuoteCk"
-        Me.QuoteCk.Size = New System.Drawing.Size(68, 22)
-        Me.QuoteCk.TabIndex = 5
-        Me.QuoteCk.Tag = "Quote."
-        Me.QuoteCk.Text = "Quote"
-        Me.QuoteCk.UseVisualStyleBackColor = True
-        '
-        'JobCk
-        '
-        Me.JobCk.Location = New System.Drawing.Point(142, 2)
-        Me.JobCk.Name = "JobCk"
-        Me.JobCk.Size = New System.Drawing.Size(68, 22)
-        Me.JobCk.TabIndex = 6
-        Me.JobCk.Tag = "Job card."
-        Me.JobCk.Text = "Job"
-        Me.JobCk.UseVisualStyleBackColor = True
-        '
-        'HireCk
-        '
-        Me.HireCk.Location = New System.Drawing.Point(72, 26)
-        Me.HireCk.Name = "HireCk"
-        Me.HireCk.Size = New System.Drawing.Size(68, 22)
-        Me.HireCk.TabIndex = 7
-        Me.HireCk.Tag = "Hire."
-        Me.HireCk.Text = "Hire"
-        Me.HireCk.UseVisualStyleBackColor = True
-        '
-        'Label95
-        '
-        Me.Label95.AutoSize = True
-        Me.Label95.Name = "Label95"
-        '
-        'PhBox
-        '
-        Me.PhBox.Location = New System.Drawing.Point(2, 56)
-        Me.PhBox.Name = "PhBox"
-        Me.PhBox.Size = New System.Drawing.Size(126, 22)
-        Me.PhBox.TabIndex = 17
-        Me.PhBox.Tag = "Phone."
-        '
-        'Label94
-        '
-        Me.Label94.AutoSize = True
-        Me.Label94.Name = "Label94"
-        '
-        'CityBox
-        '
-        Me.CityBox.Location = New System.Drawing.Point(252, 30)
-        Me.CityBox.Name = "CityBox"
-        Me.CityBox.Size = New System.Drawing.Size(146, 22)
-        Me.CityBox.TabIndex = 18
-        Me.CityBox.Tag = "City."
-        '
-        'addBox
-        '
-        Me.addBox.Location = New System.Drawing.Point(2, 30)
-        Me.addBox.Name = "addBox"
-        Me.addBox.Size = New System.Drawing.Size(246, 22)
-        Me.addBox.TabIndex = 19
-        Me.addBox.Tag = "Address."
-        '
-        'PostBox
-        '
-        Me.PostBox.Location = New System.Drawing.Point(402, 30)
-        Me.PostBox.Name = "PostBox"
-        Me.PostBox.Size = New System.Drawing.Size(66, 22)
-        Me.PostBox.TabIndex = 20
-        Me.PostBox.Tag = "Post code."
-        '
-        'MobBox
-        '
-        Me.MobBox.Location = New System.Drawing.Point(262, 56)
-        Me.MobBox.Name = "MobBox"
-        Me.MobBox.Size = New System.Drawing.Size(126, 22)
-        Me.MobBox.TabIndex = 21
-        Me.MobBox.Tag = "Mobile."
-        '
-        'FaxBox
-        '
-        Me.FaxBox.Location = New System.Drawing.Point(132, 56)
-        Me.FaxBox.Name = "FaxBox"
-        Me.FaxBox.Size = New System.Drawing.Size(126, 22)
-        Me.FaxBox.TabIndex = 22
-        Me.FaxBox.Tag = "Fax."
-        '
-        'Label97
-        '
-        Me.Label97.AutoSize = True
-        Me.Label97.Name = "Label97"
-        '
-        'Label96
-        '
-        Me.Label96.AutoSize = True
-        Me.Label96.Name = "Label96"
-        '
-        'JobL
-        '
-        Me.JobL.AutoSize = True
-        Me.JobL.Location = New System.Drawing.Point(172, 85)
-        Me.JobL.Name = "JobL"
-        '
-        'OrdBox
-        '
-        Me.OrdBox.Location = New System.Drawing.Point(62, 82)
-        Me.OrdBox.Name = "OrdBox"
-        Me.OrdBox.Size = New System.Drawing.Size(106, 22)
-        Me.OrdBox.TabIndex = 23
-        Me.OrdBox.Tag = "Order number."
-        '
-        'CodeBox
-        '
-        Me.CodeBox.Location = New System.Drawing.Point(402, 82)
-        Me.CodeBox.Name = "CodeBox"
-        Me.CodeBox.Size = New System.Drawing.Size(106, 22)
-        Me.CodeBox.TabIndex = 24
-        Me.CodeBox.Tag = "Code."
-        '
-        'SpareBox
-        '
-        Me.SpareBox.Location = New System.Drawing.Point(572, 82)
-        Me.SpareBox.Name = "SpareBox"
-        Me.SpareBox.Size = New System.Drawing.Size(196, 22)
-        Me.SpareBox.TabIndex = 25
-        Me.SpareBox.Tag = "Spare."
-        '
-        'OrderL
-        '
-        Me.OrderL.AutoSize = True
-        Me.OrderL.Location = New System.Drawing.Point(2, 85)
-        Me.OrderL.Name = "OrderL"
-        '
-        'SpareL
-        '
-        Me.SpareL.AutoSize = True
-        Me.SpareL.Location = New System.Drawing.Point(512, 85)
-        Me.SpareL.Name = "SpareL"
-        '
-        'CodeL
-        '
-        Me.CodeL.AutoSize = True
-        Me.CodeL.Location = New System.Drawing.Point(342, 85)
-        Me.CodeL.Name = "CodeL"
-        '
-        'CrDateBox
-        '
-        Me.CrDateBox.Location = New System.Drawing.Point(92, 108)
-        Me.CrDateBox.Name = "CrDateBox"
-        Me.CrDateBox.Size = New System.Drawing.Size(86, 22)
-        Me.CrDateBox.TabIndex = 26
-        Me.CrDateBox.Tag = "Created date DD-MM-YYYY."
-        '
-        'Label104
-        '
-        Me.Label104.AutoSize = True
-        Me.Label104.Location = New System.Drawing.Point(2, 111)
-        Me.Label104.Name = "Label104"
-        '
-        'ABNBox
-        '
-        Me.ABNBox.Location = New System.Drawing.Point(392, 56)
-        Me.ABNBox.Name = "ABNBox"
-        Me.ABNBox.Size = New System.Drawing.Size(126, 22)
-        Me.ABNBox.TabIndex = 27
-        Me.ABNBox.Tag = "Tax number."
-        '
-        'Label103
-        '
-        Me.Label103.AutoSize = True
-        Me.Label103.Name = "Label103"
-        '
-        'jobBox
-        '
-        Me.jobBox.Location = New System.Drawing.Point(232, 82)
-        Me.jobBox.Name = "jobBox"
-        Me.jobBox.Size = New System.Drawing.Size(106, 22)
-        Me.jobBox.TabIndex = 28
-        Me.jobBox.Tag = "Job number."
-        '
-        'RateBox
-        '
-        Me.RateBox.Location = New System.Drawing.Point(730, 108)
-        Me.RateBox.Name = "RateBox"
-        Me.RateBox.Size = New System.Drawing.Size(46, 22)
-        Me.RateBox.TabIndex = 29
-        Me.RateBox.Tag = "Rate."
-        '
-        'Label107
-        '
-        Me.Label107.AutoSize = True
-        Me.Label107.Name = "Label107"
-        '
-        'TermBox
-        '
-        Me.TermBox.Location = New System.Drawing.Point(680, 108)
-        Me.TermBox.Name = "TermBox"
-        Me.TermBox.Size = New System.Drawing.Size(46, 22)
-        Me.TermBox.TabIndex = 30
-        Me.TermBox.Tag = "Terms in days."
-        '
-        'Label106
-        '
-        Me.Label106.AutoSize = True
-        Me.Label106.Name = "Label106"
-        '
-        'AgeBox
-        '
-        Me.AgeBox.Location = New System.Drawing.Point(480, 108)
-        Me.AgeBox.Name = "AgeBox"
-        Me.AgeBox.Size = New System.Drawing.Size(46, 22)
-        Me.AgeBox.TabIndex = 31
-        Me.AgeBox.Tag = "Ageing."
-        '
-        'Label105
-        '
-        Me.Label105.AutoSize = True
-        Me.Label105.Location = New System.Drawing.Point(420, 111)
-        Me.Label105.Name = "Label105"
-        '
-        'Label108
-        '
-        Me.Label108.AutoSize = True
-        Me.Label108.Name = "Label108"
-        '
-        'Label110
-        '
-        Me.Label110.AutoSize = True
-        Me.Label110.Location = New System.Drawing.Point(182, 111)
-        Me.Label110.Name = "Label110"
-        '
-        'YearBox
-        '
-        Me.YearBox.Location = New System.Drawing.Point(370, 108)
-        Me.YearBox.Name = "YearBox"
-        Me.YearBox.Size = New System.Drawing.Size(46, 22)
-        Me.YearBox.TabIndex = 32
-        Me.YearBox.Tag = "Year."
-        '
-        'MonBox
-        '
-        Me.MonBox.Location = New System.Drawing.Point(336, 108)
-        Me.MonBox.Name = "MonBox"
-        Me.MonBox.Size = New System.Drawing.Size(30, 22)
-        Me.MonBox.TabIndex = 33
-        Me.MonBox.Tag = "Month."
-        '
-        'DayBox
-        '
-        Me.DayBox.Location = New System.Drawing.Point(302, 108)
-        Me.DayBox.Name = "DayBox"
-        Me.DayBox.Size = New System.Drawing.Size(30, 22)
-        Me.DayBox.TabIndex = 34
-        Me.DayBox.Tag = "Day."
-        '
-        'StaffBox
-        '
-        Me.StaffBox.Location = New System.Drawing.Point(2, 134)
-        Me.StaffBox.Name = "StaffBox"
-        Me.StaffBox.Size = New System.Drawing.Size(36, 22)
-        Me.StaffBox.TabIndex = 35
-        Me.StaffBox.Tag = "Sales person number."
-        '
-        'salespL
-        '
-        Me.salespL.AutoSize = True
-        Me.salespL.Location = New System.Drawing.Point(42, 137)
-        Me.salespL.Name = "salespL"
-        '
-        'invBotPanel
-        '
-        Me.invBotPanel.Controls.Add(Me.TextBox307)
-        Me.invBotPanel.Controls.Add(Me.TextBox308)
-        Me.invBotPanel.Controls.Add(Me.TextBox309)
-        Me.invBotPanel.Controls.Add(Me.TextBox310)
-        Me.invBotPanel.Controls.Add(Me.TextBox311)
-        Me.invBotPanel.Controls.Add(Me.TextBox312)
-        Me.invBotPanel.Controls.Add(Me.TextBox313)
-        Me.invBotPanel.Controls.Add(Me.TextBox314)
-        Me.invBotPanel.Controls.Add(Me.TextBox315)
-        Me.invBotPanel.Controls.Add(Me.TextBox316)
-        Me.invBotPanel.Controls.Add(Me.TextBox317)
-        Me.invBotPanel.Controls.Add(Me.TextBox318)
-        Me.invBotPanel.Controls.Add(Me.TextBox319)
-        Me.invBotPanel.Controls.Add(Me.TextBox320)
-        Me.invBotPanel.Controls.Add(Me.TextBox224)
-        Me.invBotPanel.Controls.Add(Me.TextBox225)
-        Me.invBotPanel.Controls.Add(Me.TextBox226)
-        Me.invBotPanel.Controls.Add(Me.TextBox227)
-        Me.invBotPanel.Controls.Add(Me.TextBox228)
-        Me.invBotPanel.Controls.Add(Me.TextBox229)
-        Me.invBotPanel.Controls.Add(Me.TextBox230)
-        Me.invBotPanel.Controls.Add(Me.TextBox231)
-        Me.invBotPanel.Controls.Add(Me.TextBox232)
-        Me.invBotPanel.Controls.Add(Me.TextBox233)
-        Me.invBotPanel.Controls.Add(Me.TextBox234)
-        Me.invBotPanel.Controls.Add(Me.TextBox235)
-        Me.invBotPanel.Controls.Add(Me.TextBox236)
-        Me.invBotPanel.Controls.Add(Me.TextBox237)
-        Me.invBotPanel.Controls.Add(Me.TextBox238)
-        Me.invBotPanel.Controls.Add(Me.TextBox239)
-        Me.invBotPanel.Controls.Add(Me.TextBox240)
-        Me.invBotPanel.Controls.Add(Me.TextBox221)
-        Me.invBotPanel.Controls.Add(Me.TextBox222)
-        Me.invBotPanel.Controls.Add(Me.TextBox223)
-        Me.invBotPanel.Controls.Add(Me.TextBox141)
-        Me.invBotPanel.Controls.Add(Me.TextBox142)
-        Me.invBotPanel.Controls.Add(Me.TextBox143)
-        Me.invBotPanel.Controls.Add(Me.TextBox144)
-        Me.invBotPanel.Controls.Add(Me.TextBox145)
-        Me.invBotPanel.Controls.Add(Me.TextBox146)
-        Me.invBotPanel.Controls.Add(Me.TextBox147)
-        Me.invBotPanel.Controls.Add(Me.TextBox148)
-        Me.invBotPanel.Controls.Add(Me.TextBox149)
-        Me.invBotPanel.Controls.Add(Me.TextBox150)
-        Me.invBotPanel.Controls.Add(Me.TextBox335)
-        Me.invBotPanel.Controls.Add(Me.TextBox336)
-        Me.invBotPanel.Controls.Add(Me.TextBox337)
-        Me.invBotPanel.Controls.Add(Me.TextBox338)
-        Me.invBotPanel.Controls.Add(Me.TextBox339)
-        Me.invBotPanel.Controls.Add(Me.TextBox340)
-        Me.invBotPanel.Controls.Add(Me.TextBox242)
-        Me.invBotPanel.Controls.Add(Me.TextBox243)
-        Me.invBotPanel.Controls.Add(Me.TextBox244)
-        Me.invBotPanel.Controls.Add(Me.TextBox245)
-        Me.invBotPanel.Controls.Add(Me.TextBox246)
-        Me.invBotPanel.Controls.Add(Me.TextBox247)
-        Me.invBotPanel.Controls.Add(Me.TextBox248)
-        Me.invBotPanel.Controls.Add(Me.TextBox249)
-        Me.invBotPanel.Controls.Add(Me.TextBox250)
-        Me.invBotPanel.Controls.Add(Me.TextBox251)
-        Me.invBotPanel.Controls.Add(Me.TextBox252)
-        Me.invBotPanel.Controls.Add(Me.TextBox253)
-        Me.invBotPanel.Controls.Add(Me.TextBox254)
-        Me.invBotPanel.Controls.Add(Me.TextBox255)
-        Me.invBotPanel.Controls.Add(Me.TextBox256)
-        Me.invBotPanel.Controls.Add(Me.TextBox4)
-        Me.invBotPanel.Controls.Add(Me.TextBox3)
-        Me.invBotPanel.Controls.Add(Me.TextBox2)
-        Me.invBotPanel.Controls.Add(Me.TextBox162)
-        Me.invBotPanel.Controls.Add(Me.TextBox163)
-        Me.invBotPanel.Controls.Add(Me.TextBox164)
-        Me.invBotPanel.Controls.Add(Me.TextBox165)
-        Me.invBotPanel.Controls.Add(Me.TextBox166)
-        Me.invBotPanel.Controls.Add(Me.TextBox167)
-        Me.invBotPanel.Controls.Add(Me.TextBox168)
-        Me.invBotPanel.Controls.Add(Me.TextBox169)
-        Me.invBotPanel.Controls.Add(Me.TextBox170)
-        Me.invBotPanel.Controls.Add(Me.TextBox171)
-        Me.invBotPanel.Controls.Add(Me.TextBox172)
-        Me.invBotPanel.Controls.Add(Me.TextBox173)
-        Me.invBotPanel.Controls.Add(Me.TextBox174)
-        Me.invBotPanel.Controls.Add(Me.TextBox175)
-        Me.invBotPanel.Controls.Add(Me.TextBox176)
-        Me.invBotPanel.Controls.Add(Me.TextBox177)
-        Me.invBotPanel.Controls.Add(Me.TextBox178)
-        Me.invBotPanel.Controls.Add(Me.TextBox179)
-        Me.invBotPanel.Controls.Add(Me.TextBox180)
-        Me.invBotPanel.Controls.Add(Me.TextBox92)
-        Me.invBotPanel.Controls.Add(Me.marktag)
-        Me.invBotPanel.Controls.Add(Me.TextBox37)
-        Me.invBotPanel.Controls.Add(Me.TextBox38)
-        Me.invBotPanel.Controls.Add(Me.TextBox39)
-        Me.invBotPanel.Controls.Add(Me.TextBox385)
-        Me.invBotPanel.Controls.Add(Me.TextBox386)
-        Me.invBotPanel.Controls.Add(Me.TextBox387)
-        Me.invBotPanel.Controls.Add(Me.TextBox388)
-        Me.invBotPanel.Controls.Add(Me.TextBox389)
-        Me.invBotPanel.Controls.Add(Me.TextBox390)
-        Me.invBotPanel.Controls.Add(Me.TextBox391)
-        Me.invBotPanel.Controls.Add(Me.TextBox392)
-        Me.invBotPanel.Controls.Add(Me.TextBox393)
-        Me.invBotPanel.Controls.Add(Me.TextBox394)
-        Me.invBotPanel.Controls.Add(Me.TextBox395)
-        Me.invBotPanel.Controls.Add(Me.TextBox396)
-        Me.invBotPanel.Controls.Add(Me.TextBox397)
-        Me.invBotPanel.Controls.Add(Me.TextBox398)
-        Me.invBotPanel.Controls.Add(Me.TextBox399)
-        Me.invBotPanel.Controls.Add(Me.TextBox400)
-        Me.invBotPanel.Controls.Add(Me.TextBox301)
-        Me.invBotPanel.Controls.Add(Me.TextBox302)
-        Me.invBotPanel.Controls.Add(Me.TextBox303)
-        Me.invBotPanel.Controls.Add(Me.TextBox304)
-        Me.invBotPanel.Controls.Add(Me.TextBox305)
-        Me.invBotPanel.Controls.Add(Me.TextBox306)
-        Me.invBotPanel.Controls.Add(Me.TextBox5)
-        Me.invBotPanel.Controls.Add(Me.TextBox6)
-        Me.invBotPanel.Controls.Add(Me.TextBox7)
-        Me.invBotPanel.Controls.Add(Me.TextBox8)
-        Me.invBotPanel.Controls.Add(Me.TextBox9)
-        Me.invBotPanel.Controls.Add(Me.TextBox10)
-        Me.invBotPanel.Controls.Add(Me.TextBox11)
-        Me.invBotPanel.Controls.Add(Me.TextBox12)
-        Me.invBotPanel.Controls.Add(Me.TextBox13)
-        Me.invBotPanel.Controls.Add(Me.TextBox14)
-        Me.invBotPanel.Controls.Add(Me.TextBox15)
-        Me.invBotPanel.Controls.Add(Me.TextBox16)
-        Me.invBotPanel.Controls.Add(Me.TextBox17)
-        Me.invBotPanel.Controls.Add(Me.TextBox18)
-        Me.invBotPanel.Controls.Add(Me.TextBox19)
-        Me.invBotPanel.Controls.Add(Me.TextBox20)
-        Me.invBotPanel.Controls.Add(Me.TextBox41)
-        Me.invBotPanel.Controls.Add(Me.TextBox42)
-        Me.invBotPanel.Controls.Add(Me.TextBox43)
-        Me.invBotPanel.Controls.Add(Me.TextBox44)
-        Me.invBotPanel.Controls.Add(Me.TextBox45)
-        Me.invBotPanel.Controls.Add(Me.TextBox46)
-        Me.invBotPanel.Controls.Add(Me.TextBox47)
-        Me.invBotPanel.Controls.Add(Me.TextBox48)
-        Me.invBotPanel.Controls.Add(Me.TextBox49)
-        Me.invBotPanel.Controls.Add(Me.TextBox50)
-        Me.invBotPanel.Controls.Add(Me.TextBox51)
-        Me.invBotPanel.Controls.Add(Me.TextBox52)
-        Me.invBotPanel.Controls.Add(Me.TextBox53)
-        Me.invBotPanel.Controls.Add(Me.TextBox54)
-        Me.invBotPanel.Controls.Add(Me.TextBox55)
-        Me.invBotPanel.Controls.Add(Me.TextBox56)
-        Me.invBotPanel.Controls.Add(Me.TextBox57)
-        Me.invBotPanel.Controls.Add(Me.TextBox58)
-        Me.invBotPanel.Controls.Add(Me.TextBox59)
-        Me.invBotPanel.Controls.Add(Me.TextBox60)
-        Me.invBotPanel.Controls.Add(Me.TextBox61)
-        Me.invBotPanel.Controls.Add(Me.TextBox62)
-        Me.invBotPanel.Controls.Add(Me.TextBox63)
-        Me.invBotPanel.Controls.Add(Me.TextBox64)
-        Me.invBotPanel.Controls.Add(Me.TextBox65)
-        Me.invBotPanel.Controls.Add(Me.TextBox66)
-        Me.invBotPanel.Controls.Add(Me.TextBox67)
-        Me.invBotPanel.Controls.Add(Me.TextBox68)
-        Me.invBotPanel.Controls.Add(Me.TextBox69)
-        Me.invBotPanel.Controls.Add(Me.TextBox70)
-        Me.invBotPanel.Controls.Add(Me.TextBox71)
-        Me.invBotPanel.Controls.Add(Me.TextBox72)
-        Me.invBotPanel.Controls.Add(Me.TextBox73)
-        Me.invBotPanel.Controls.Add(Me.TextBox74)
-        Me.invBotPanel.Controls.Add(Me.TextBox75)
-        Me.invBotPanel.Controls.Add(Me.TextBox76)
-        Me.invBotPanel.Controls.Add(Me.TextBox77)
-        Me.invBotPanel.Controls.Add(Me.TextBox78)
-        Me.invBotPanel.Controls.Add(Me.TextBox79)
-        Me.invBotPanel.Controls.Add(Me.TextBox80)
-        Me.invBotPanel.Controls.Add(Me.TextBox82)
-        Me.invBotPanel.Controls.Add(Me.TextBox83)
-        Me.invBotPanel.Controls.Add(Me.TextBox84)
-        Me.invBotPanel.Controls.Add(Me.TextBox85)
-        Me.invBotPanel.Controls.Add(Me.TextBox86)
-        Me.invBotPanel.Controls.Add(Me.TextBox87)
-        Me.invBotPanel.Controls.Add(Me.TextBox88)
-        Me.invBotPanel.Controls.Add(Me.TextBox89)
-        Me.invBotPanel.Controls.Add(Me.TextBox90)
-        Me.invBotPanel.Controls.Add(Me.TextBox91)
-        Me.invBotPanel.Controls.Add(Me.TextBox93)
-        Me.invBotPanel.Controls.Add(Me.TextBox94)
-        Me.invBotPanel.Controls.Add(Me.TextBox95)
-        Me.invBotPanel.Controls.Add(Me.TextBox96)
-        Me.invBotPanel.Controls.Add(Me.TextBox97)
-        Me.invBotPanel.Controls.Add(Me.TextBox98)
-        Me.invBotPanel.Controls.Add(Me.TextBox99)
-        Me.invBotPanel.Controls.Add(Me.TextBox100)
-        Me.invBotPanel.Controls.Add(Me.TextBox101)
-        Me.invBotPanel.Controls.Add(Me.TextBox102)
-        Me.invBotPanel.Controls.Add(Me.TextBox103)
-        Me.invBotPanel.Controls.Add(Me.TextBox104)
-        Me.invBotPanel.Controls.Add(Me.TextBox105)
-        Me.invBotPanel.Controls.Add(Me.TextBox106)
-        Me.invBotPanel.Controls.Add(Me.TextBox107)
-        Me.invBotPanel.Controls.Add(Me.TextBox108)
-        Me.invBotPanel.Controls.Add(Me.TextBox109)
-        Me.invBotPanel.Controls.Add(Me.TextBox110)
-        Me.invBotPanel.Controls.Add(Me.TextBox111)
-        Me.invBotPanel.Controls.Add(Me.TextBox112)
-        Me.invBotPanel.Controls.Add(Me.TextBox113)
-        Me.invBotPanel.Controls.Add(Me.TextBox114)
-        Me.invBotPanel.Controls.Add(Me.TextBox115)
-        Me.invBotPanel.Controls.Add(Me.TextBox116)
-        Me.invBotPanel.Controls.Add(Me.TextBox117)
-        Me.invBotPanel.Controls.Add(Me.TextBox118)
-        Me.invBotPanel.Controls.Add(Me.TextBox119)
-        Me.invBotPanel.Controls.Add(Me.TextBox120)
-        Me.invBotPanel.Controls.Add(Me.TextBox121)
-        Me.invBotPanel.Controls.Add(Me.TextBox122)
-        Me.invBotPanel.Controls.Add(Me.TextBox123)
-        Me.invBotPanel.Controls.Add(Me.TextBox124)
-        Me.invBotPanel.Controls.Add(Me.TextBox125)
-        Me.invBotPanel.Controls.Add(Me.TextBox126)
-        Me.invBotPanel.Controls.Add(Me.TextBox127)
-        Me.invBotPanel.Controls.Add(Me.TextBox128)
-        Me.invBotPanel.Controls.Add(Me.TextBox129)
-        Me.invBotPanel.Controls.Add(Me.TextBox130)
-        Me.invBotPanel.Controls.Add(Me.TextBox131)
-        Me.invBotPanel.Controls.Add(Me.TextBox132)
-        Me.invBotPanel.Controls.Add(Me.TextBox133)
-        Me.invBotPanel.Controls.Add(Me.TextBox134)
-        Me.invBotPanel.Controls.Add(Me.TextBox135)
-        Me.invBotPanel.Controls.Add(Me.TextBox136)
-        Me.invBotPanel.Controls.Add(Me.TextBox137)
-        Me.invBotPanel.Controls.Add(Me.TextBox138)
-        Me.invBotPanel.Controls.Add(Me.TextBox139)
-        Me.invBotPanel.Controls.Add(Me.TextBox140)
-        Me.invBotPanel.Controls.Add(Me.TextBox151)
-        Me.invBotPanel.Controls.Add(Me.TextBox152)
-        Me.invBotPanel.Controls.Add(Me.TextBox153)
-        Me.invBotPanel.Controls.Add(Me.TextBox154)
-        Me.invBotPanel.Controls.Add(Me.TextBox155)
-        Me.invBotPanel.Controls.Add(Me.TextBox156)
-        Me.invBotPanel.Controls.Add(Me.TextBox157)
-        Me.invBotPanel.Controls.Add(Me.TextBox158)
-        Me.invBotPanel.Controls.Add(Me.TextBox159)
-        Me.invBotPanel.Controls.Add(Me.TextBox160)
-        Me.invBotPanel.Controls.Add(Me.TextBox161)
-        Me.invBotPanel.Controls.Add(Me.TextBox181)
-        Me.invBotPanel.Controls.Add(Me.TextBox182)
-        Me.invBotPanel.Controls.Add(Me.TextBox183)
-        Me.invBotPanel.Controls.Add(Me.TextBox184)
-        Me.invBotPanel.Controls.Add(Me.TextBox185)
-        Me.invBotPanel.Controls.Add(Me.TextBox186)
-        Me.invBotPanel.Controls.Add(Me.TextBox187)
-        Me.invBotPanel.Controls.Add(Me.TextBox188)
-        Me.invBotPanel.Controls.Add(Me.TextBox189)
-        Me.invBotPanel.Controls.Add(Me.TextBox190)
-        Me.invBotPanel.Controls.Add(Me.TextBox191)
-        Me.invBotPanel.Controls.Add(Me.TextBox192)
-        Me.invBotPanel.Controls.Add(Me.TextBox193)
-        Me.invBotPanel.Controls.Add(Me.TextBox194)
-        Me.invBotPanel.Controls.Add(Me.TextBox195)
-        Me.invBotPanel.Controls.Add(Me.TextBox196)
-        Me.invBotPanel.Controls.Add(Me.TextBox197)
-        Me.invBotPanel.Controls.Add(Me.TextBox198)
-        Me.invBotPanel.Controls.Add(Me.TextBox199)
-        Me.invBotPanel.Controls.Add(Me.TextBox200)
-        Me.invBotPanel.Controls.Add(Me.TextBox201)
-        Me.invBotPanel.Controls.Add(Me.TextBox202)
-        Me.invBotPanel.Controls.Add(Me.TextBox257)
-        Me.invBotPanel.Controls.Add(Me.TextBox258)
-        Me.invBotPanel.Controls.Add(Me.TextBox259)
-        Me.invBotPanel.Controls.Add(Me.TextBox260)
-        Me.invBotPanel.Controls.Add(Me.TextBox322)
-        Me.invBotPanel.Controls.Add(Me.TextBox323)
-        Me.invBotPanel.Controls.Add(Me.TextBox324)
-        Me.invBotPanel.Controls.Add(Me.TextBox325)
-        Me.invBotPanel.Controls.Add(Me.TextBox326)
-        Me.invBotPanel.Controls.Add(Me.TextBox327)
-        Me.invBotPanel.Controls.Add(Me.TextBox328)
-        Me.invBotPanel.Controls.Add(Me.TextBox329)
-        Me.invBotPanel.Controls.Add(Me.TextBox330)
-        Me.invBotPanel.Controls.Add(Me.TextBox331)
-        Me.invBotPanel.Controls.Add(Me.TextBox332)
-        Me.invBotPanel.Controls.Add(Me.TextBox333)
-        Me.invBotPanel.Controls.Add(Me.TextBox334)
-        Me.invBotPanel.Controls.Add(Me.TextBox203)
-        Me.invBotPanel.Controls.Add(Me.TextBox204)
-        Me.invBotPanel.Controls.Add(Me.TextBox205)
-        Me.invBotPanel.Controls.Add(Me.TextBox206)
-        Me.invBotPanel.Controls.Add(Me.TextBox207)
-        Me.invBotPanel.Controls.Add(Me.TextBox208)
-        Me.invBotPanel.Controls.Add(Me.TextBox209)
-        Me.invBotPanel.Controls.Add(Me.TextBox210)
-        Me.invBotPanel.Controls.Add(Me.TextBox211)
-        Me.invBotPanel.Controls.Add(Me.TextBox212)
-        Me.invBotPanel.Controls.Add(Me.TextBox213)
-        Me.invBotPanel.Controls.Add(Me.TextBox214)
-        Me.invBotPanel.Controls.Add(Me.TextBox215)
-        Me.invBotPanel.Controls.Add(Me.TextBox216)
-        Me.invBotPanel.Controls.Add(Me.TextBox217)
-        Me.invBotPanel.Controls.Add(Me.TextBox218)
-        Me.invBotPanel.Controls.Add(Me.TextBox219)
-        Me.invBotPanel.Controls.Add(Me.TextBox220)
-        Me.invBotPanel.Controls.Add(Me.TextBox241)
-        Me.invBotPanel.Controls.Add(Me.TextBox261)
-        Me.invBotPanel.Controls.Add(Me.TextBox262)
-        Me.invBotPanel.Controls.Add(Me.TextBox263)
-        Me.invBotPanel.Controls.Add(Me.TextBox264)
-        Me.invBotPanel.Controls.Add(Me.TextBox265)
-        Me.invBotPanel.Controls.Add(Me.TextBox266)
-        Me.invBotPanel.Controls.Add(Me.TextBox267)
-        Me.invBotPanel.Controls.Add(Me.TextBox268)
-        Me.invBotPanel.Controls.Add(Me.TextBox269)
-        Me.invBotPanel.Controls.Add(Me.TextBox270)
-        Me.invBotPanel.Controls.Add(Me.TextBox271)
-        Me.invBotPanel.Controls.Add(Me.TextBox272)
-        Me.invBotPanel.Controls.Add(Me.TextBox273)
-        Me.invBotPanel.Controls.Add(Me.TextBox274)
-        Me.invBotPanel.Controls.Add(Me.TextBox275)
-        Me.invBotPanel.Controls.Add(Me.TextBox276)
-        Me.invBotPanel.Controls.Add(Me.TextBox277)
-        Me.invBotPanel.Controls.Add(Me.TextBox278)
-        Me.invBotPanel.Controls.Add(Me.TextBox279)
-        Me.invBotPanel.Controls.Add(Me.TextBox280)
-        Me.invBotPanel.Controls.Add(Me.TextBox281)
-        Me.invBotPanel.Controls.Add(Me.TextBox282)
-        Me.invBotPanel.Controls.Add(Me.TextBox283)
-        Me.invBotPanel.Controls.Add(Me.TextBox284)
-        Me.invBotPanel.Controls.Add(Me.TextBox285)
-        Me.invBotPanel.Controls.Add(Me.TextBox286)
-        Me.invBotPanel.Controls.Add(Me.TextBox287)
-        Me.invBotPanel.Controls.Add(Me.TextBox288)
-        Me.invBotPanel.Controls.Add(Me.TextBox289)
-        Me.invBotPanel.Controls.Add(Me.TextBox290)
-        Me.invBotPanel.Controls.Add(Me.TextBox291)
-        Me.invBotPanel.Controls.Add(Me.TextBox292)
-        Me.invBotPanel.Controls.Add(Me.TextBox293)
-        Me.invBotPanel.Controls.Add(Me.TextBox294)
-        Me.invBotPanel.Controls.Add(Me.TextBox295)
-        Me.invBotPanel.Controls.Add(Me.TextBox296)
-        Me.invBotPanel.Controls.Add(Me.TextBox297)
-        Me.invBotPanel.Controls.Add(Me.TextBox298)
-        Me.invBotPanel.Controls.Add(Me.TextBox299)
-        Me.invBotPanel.Controls.Add(Me.TextBox300)
-        Me.invBotPanel.Controls.Add(Me.TextBox321)
-        Me.invBotPanel.Controls.Add(Me.TextBox361)
-        Me.invBotPanel.Controls.Add(Me.TextBox362)
-        Me.invBotPanel.Controls.Add(Me.TextBox363)
-        Me.invBotPanel.Controls.Add(Me.TextBox364)
-        Me.invBotPanel.Controls.Add(Me.TextBox365)
-        Me.invBotPanel.Controls.Add(Me.TextBox366)
-        Me.invBotPanel.Controls.Add(Me.TextBox367)
-        Me.invBotPanel.Controls.Add(Me.TextBox368)
-        Me.invBotPanel.Controls.Add(Me.TextBox369)
-        Me.invBotPanel.Controls.Add(Me.TextBox370)
-        Me.invBotPanel.Controls.Add(Me.TextBox371)
-        Me.invBotPanel.Controls.Add(Me.TextBox372)
-        Me.invBotPanel.Controls.Add(Me.TextBox373)
-        Me.invBotPanel.Controls.Add(Me.TextBox374)
-        Me.invBotPanel.Controls.Add(Me.TextBox375)
-        Me.invBotPanel.Controls.Add(Me.TextBox376)
-        Me.invBotPanel.Controls.Add(Me.TextBox377)
-        Me.invBotPanel.Controls.Add(Me.TextBox378)
-        Me.invBotPanel.Controls.Add(Me.TextBox379)
-        Me.invBotPanel.Controls.Add(Me.TextBox380)
-        Me.invBotPanel.Controls.Add(Me.TextBox341)
-        Me.invBotPanel.Controls.Add(Me.TextBox342)
-        Me.invBotPanel.Controls.Add(Me.TextBox343)
-        Me.invBotPanel.Controls.Add(Me.TextBox344)
-        Me.invBotPanel.Controls.Add(Me.TextBox345)
-        Me.invBotPanel.Controls.Add(Me.TextBox346)
-        Me.invBotPanel.Controls.Add(Me.TextBox347)
-        Me.invBotPanel.Controls.Add(Me.TextBox348)
-        Me.invBotPanel.Controls.Add(Me.TextBox349)
-        Me.invBotPanel.Controls.Add(Me.TextBox350)
-        Me.invBotPanel.Controls.Add(Me.TextBox351)
-        Me.invBotPanel.Controls.Add(Me.TextBox352)
-        Me.invBotPanel.Controls.Add(Me.TextBox353)
-        Me.invBotPanel.Controls.Add(Me.TextBox354)
-        Me.invBotPanel.Controls.Add(Me.TextBox355)
-        Me.invBotPanel.Controls.Add(Me.TextBox356)
-        Me.invBotPanel.Controls.Add(Me.TextBox357)
-        Me.invBotPanel.Controls.Add(Me.TextBox358)
-        Me.invBotPanel.Controls.Add(Me.TextBox359)
-        Me.invBotPanel.Controls.Add(Me.TextBox360)
-        Me.invBotPanel.Controls.Add(Me.TextBox381)
-        Me.invBotPanel.Controls.Add(Me.TextBox382)
-        Me.invBotPanel.Controls.Add(Me.TextBox383)
-        Me.invBotPanel.Controls.Add(Me.TextBox384)
-        Me.invBotPanel.Controls.Add(Me.TextBox1)
-        Me.invBotPanel.Controls.Add(Me.TextBox81)
-        Me.invBotPanel.Controls.Add(Me.TextBox40)
-        Me.invBotPanel.Controls.Add(Me.TextBox21)
-        Me.invBotPanel.Controls.Add(Me.TextBox22)
-        Me.invBotPanel.Controls.Add(Me.TextBox23)
-        Me.invBotPanel.Controls.Add(Me.TextBox24)
-        Me.invBotPanel.Controls.Add(Me.TextBox25)
-        Me.invBotPanel.Controls.Add(Me.TextBox26)
-        Me.invBotPanel.Controls.Add(Me.TextBox27)
-        Me.invBotPanel.Controls.Add(Me.TextBox28)
-        Me.invBotPanel.Controls.Add(Me.TextBox29)
-        Me.invBotPanel.Controls.Add(Me.TextBox30)
-        Me.invBotPanel.Controls.Add(Me.TextBox31)
-        Me.invBotPanel.Controls.Add(Me.TextBox32)
-        Me.invBotPanel.Controls.Add(Me.TextBox33)
-        Me.invBotPanel.Controls.Add(Me.TextBox34)
-        Me.invBotPanel.Controls.Add(Me.TextBox35)
-        Me.invBotPanel.Controls.Add(Me.TextBox36)
-        Me.invBotPanel.AutoScroll = True
-        Me.invBotPanel.Location = New System.Drawing.Point(0, 248)
-        Me.invBotPanel.Name = "invBotPanel"
-        Me.invBotPanel.Size = New System.Drawing.Size(715, 404)
-        '
-        'FormExitBut
-        '
-        Me.FormExitBut.Location = New System.Drawing.Point(186, 128)
-        Me.FormExitBut.Name = "FormExitBut"
-        Me.FormExitBut.Size = New System.Drawing.Size(88, 38)
-        Me.FormExitBut.TabIndex = 11
-        Me.FormExitBut.Tag = "Leave invoices."
-        Me.FormExitBut.Text = "Exit"
-        Me.FormExitBut.UseVisualStyleBackColor = True
-        '
-        'Label1
-        '
-        Me.Label1.AutoSize = True
-        Me.Label1.Name = "Label1"
         '
         'TextBox1
         '
@@ -7786,21 +7781,6 @@ Partial Class InvTopForm
         Me.KeyPreview = True
         Me.Name = "InvTopForm"
         Me.Tag = "Invoices."
-        Me.invBotPanel.ResumeLayout(False)
-        Me.invBotPanel.PerformLayout()
-        Me.StatPanel.ResumeLayout(False)
-        Me.StatPanel.PerformLayout()
-        Me.StockPanel.ResumeLayout(False)
-        Me.StockPanel.PerformLayout()
-        Me.PartsList.ResumeLayout(False)
-        Me.EditTopPanel.ResumeLayout(False)
-        Me.EditTopPanel.PerformLayout()
-        Me.Panel3.ResumeLayout(False)
-        Me.botpanel.ResumeLayout(False)
-        Me.botpanel.PerformLayout()
-        Me.topbutpanel.ResumeLayout(False)
-        Me.toppanel.ResumeLayout(False)
-        Me.toppanel.PerformLayout()
         Me.colPanel.ResumeLayout(False)
         Me.colPanel.PerformLayout()
         Me.scrollPanel.ResumeLayout(False)
@@ -7831,6 +7811,20 @@ Partial Class InvTopForm
         Me.EditButPanel.PerformLayout()
         Me.TotalsPanel.ResumeLayout(False)
         Me.TotalsPanel.PerformLayout()
+        Me.StatPanel.ResumeLayout(False)
+        Me.StatPanel.PerformLayout()
+        Me.StockPanel.ResumeLayout(False)
+        Me.StockPanel.PerformLayout()
+        Me.EditTopPanel.ResumeLayout(False)
+        Me.EditTopPanel.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.botpanel.ResumeLayout(False)
+        Me.botpanel.PerformLayout()
+        Me.topbutpanel.ResumeLayout(False)
+        Me.toppanel.ResumeLayout(False)
+        Me.toppanel.PerformLayout()
+        Me.invBotPanel.ResumeLayout(False)
+        Me.invBotPanel.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub

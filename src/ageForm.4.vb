@@ -172,11 +172,11 @@ CK:
             Dim G As PrintGraphicsWrapper
             G = New PrintGraphicsWrapper(R)
             R.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            If I = 1 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
             If I = 2 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
-            If I = 3 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPG
-            If I = 4 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
-            If I = 5 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            If I = 3 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            If I = 4 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPG
+            If I = 5 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
             R.SilentMode = False
             R.ShowPropertiesDialog = True
             ' From here on errors are ignored, including the one Kill raises when the folder holds

@@ -109,7 +109,7 @@ Partial Public Class custInputForm
         Me.MemoCk = New System.Windows.Forms.CheckBox()
         Me.memoMailBut = New System.Windows.Forms.Button()
         Me.memoBox = New System.Windows.Forms.TextBox()
-        Me.C1Spell1 = New C1.Win.C1Spell.C1Spell()
+        Me.C1Spell1 = New C1.Win.C1Spell.C1Spell(Me.components)
         Me.BackgroundWorker3 = New System.ComponentModel.BackgroundWorker()
         Me.topPanel.SuspendLayout()
         Me.topbutpanel.SuspendLayout()

@@ -1093,14 +1093,14 @@ Module invModule
         ''' <summary>
         ''' 2560 characters is 20 InvLine records of 128 characters each.
         ''' </summary>
-        <VBFixedString(2560)> Dim line0() As InvLine
+        <VBFixedArray(19)> Dim line0() As InvLine
     End Structure
 
     Public Structure ivbot2
         ''' <summary>
         ''' 7680 characters is 60 InvLine records of 128 characters each.
         ''' </summary>
-        <VBFixedString(7680)> Dim line0() As InvLine
+        <VBFixedArray(59)> Dim line0() As InvLine
     End Structure
 
     Public Structure strivbot1
@@ -1162,7 +1162,7 @@ Module invModule
         ''' <summary>
         ''' 624 characters is 13 salerec records of 48 characters each (four 12-character fields).
         ''' </summary>
-        <VBFixedString(624)> Dim salesmonth0() As salerec
+        <VBFixedArray(12)> Dim salesmonth0() As salerec
     End Structure
     Public salefileRec0 As salefile
     Public saleLn As Int32 = 624
@@ -1172,7 +1172,7 @@ Module invModule
         ''' 750 characters is 5 contactline records of 150 characters each. getInvoiceContactF reads
         ''' entries 0 to 4.
         ''' </summary>
-        <VBFixedString(750)> Dim cLine0() As contactline
+        <VBFixedArray(4)> Dim cLine0() As contactline
     End Structure
     Public contactaray0 As caray
 

@@ -370,7 +370,7 @@ Partial Class listForm
         Me.newIvBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.newIvBut.Location = New System.Drawing.Point(6, 5)
         Me.newIvBut.Name = "newIvBut"
-        Me.newIvBut.Size = New System.Drawing.Size(76, 63)
+        Me.newIvBut.Size = New System.Drawing.Size(68, 63)
         Me.newIvBut.TabIndex = 0
         Me.newIvBut.Tag = "Click to Show the Customer list and or Start a New Invoice."
         Me.newIvBut.Text = "&New"
@@ -386,9 +386,9 @@ Partial Class listForm
         Me.copyIvBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.copyIvBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.copyIvBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.copyIvBut.Location = New System.Drawing.Point(86, 5)
+        Me.copyIvBut.Location = New System.Drawing.Point(76, 5)
         Me.copyIvBut.Name = "copyIvBut"
-        Me.copyIvBut.Size = New System.Drawing.Size(76, 63)
+        Me.copyIvBut.Size = New System.Drawing.Size(68, 63)
         Me.copyIvBut.TabIndex = 1
         Me.copyIvBut.Tag = "Click to Copy the Invoice Highlighted to a New Invoice."
         Me.copyIvBut.Text = "Cop&y"
@@ -404,9 +404,9 @@ Partial Class listForm
         Me.delInvBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.delInvBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.delInvBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.delInvBut.Location = New System.Drawing.Point(166, 5)
+        Me.delInvBut.Location = New System.Drawing.Point(146, 5)
         Me.delInvBut.Name = "delInvBut"
-        Me.delInvBut.Size = New System.Drawing.Size(76, 63)
+        Me.delInvBut.Size = New System.Drawing.Size(68, 63)
         Me.delInvBut.TabIndex = 2
         Me.delInvBut.Tag = "Click to Delete the Invoice Highlighted."
         Me.delInvBut.Text = "&Delete"
@@ -422,9 +422,9 @@ Partial Class listForm
         Me.AllActBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.AllActBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.AllActBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.AllActBut.Location = New System.Drawing.Point(246, 5)
+        Me.AllActBut.Location = New System.Drawing.Point(216, 5)
         Me.AllActBut.Name = "AllActBut"
-        Me.AllActBut.Size = New System.Drawing.Size(76, 63)
+        Me.AllActBut.Size = New System.Drawing.Size(68, 63)
         Me.AllActBut.TabIndex = 3
         Me.AllActBut.Tag = "Click to List Invoices for All Accounts."
         Me.AllActBut.Text = "&All Accounts"
@@ -440,9 +440,9 @@ Partial Class listForm
         Me.OneActBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.OneActBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.OneActBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.OneActBut.Location = New System.Drawing.Point(326, 5)
+        Me.OneActBut.Location = New System.Drawing.Point(286, 5)
         Me.OneActBut.Name = "OneActBut"
-        Me.OneActBut.Size = New System.Drawing.Size(76, 63)
+        Me.OneActBut.Size = New System.Drawing.Size(68, 63)
         Me.OneActBut.TabIndex = 4
         Me.OneActBut.Tag = "Click to pick an Account and List its Invoices."
         Me.OneActBut.Text = "&One Account"
@@ -458,9 +458,9 @@ Partial Class listForm
         Me.cashbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.cashbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cashbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.cashbut.Location = New System.Drawing.Point(406, 5)
+        Me.cashbut.Location = New System.Drawing.Point(356, 5)
         Me.cashbut.Name = "cashbut"
-        Me.cashbut.Size = New System.Drawing.Size(76, 63)
+        Me.cashbut.Size = New System.Drawing.Size(68, 63)
         Me.cashbut.TabIndex = 5
         Me.cashbut.Tag = "Click to List Invoices for Cash Accounts."
         Me.cashbut.Text = "&Cash Accounts"
@@ -476,9 +476,9 @@ Partial Class listForm
         Me.PayBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.PayBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.PayBut.Location = New System.Drawing.Point(486, 5)
+        Me.PayBut.Location = New System.Drawing.Point(426, 5)
         Me.PayBut.Name = "PayBut"
-        Me.PayBut.Size = New System.Drawing.Size(76, 63)
+        Me.PayBut.Size = New System.Drawing.Size(68, 63)
         Me.PayBut.TabIndex = 6
         Me.PayBut.Tag = "Click to Pay the Invoice Highlighted."
         Me.PayBut.Text = "&Pay"
@@ -494,9 +494,9 @@ Partial Class listForm
         Me.salesbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.salesbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.salesbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.salesbut.Location = New System.Drawing.Point(566, 5)
+        Me.salesbut.Location = New System.Drawing.Point(496, 5)
         Me.salesbut.Name = "salesbut"
-        Me.salesbut.Size = New System.Drawing.Size(76, 63)
+        Me.salesbut.Size = New System.Drawing.Size(68, 63)
         Me.salesbut.TabIndex = 7
         Me.salesbut.Tag = "Click to show the Sales Report of the Invoices listed or selected."
         Me.salesbut.Text = "Sa&les"
@@ -512,9 +512,9 @@ Partial Class listForm
         Me.printBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.printBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.printBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.printBut.Location = New System.Drawing.Point(646, 5)
+        Me.printBut.Location = New System.Drawing.Point(566, 5)
         Me.printBut.Name = "printBut"
-        Me.printBut.Size = New System.Drawing.Size(76, 63)
+        Me.printBut.Size = New System.Drawing.Size(68, 63)
         Me.printBut.TabIndex = 8
         Me.printBut.Tag = "Click to print all or selected items as listed by the way the list is sorted."
         Me.printBut.Text = "P&rint List"
@@ -530,9 +530,9 @@ Partial Class listForm
         Me.printEmailSelbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.printEmailSelbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.printEmailSelbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.printEmailSelbut.Location = New System.Drawing.Point(726, 5)
+        Me.printEmailSelbut.Location = New System.Drawing.Point(636, 5)
         Me.printEmailSelbut.Name = "printEmailSelbut"
-        Me.printEmailSelbut.Size = New System.Drawing.Size(76, 63)
+        Me.printEmailSelbut.Size = New System.Drawing.Size(68, 63)
         Me.printEmailSelbut.TabIndex = 9
         Me.printEmailSelbut.Tag = "Click to Print or Email the selected Invoices."
         Me.printEmailSelbut.Text = "Print / E&mail"
@@ -548,9 +548,9 @@ Partial Class listForm
         Me.showbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.showbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.showbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.showbut.Location = New System.Drawing.Point(806, 5)
+        Me.showbut.Location = New System.Drawing.Point(706, 5)
         Me.showbut.Name = "showbut"
-        Me.showbut.Size = New System.Drawing.Size(76, 63)
+        Me.showbut.Size = New System.Drawing.Size(68, 63)
         Me.showbut.TabIndex = 10
         Me.showbut.Tag = "Click to Show the Invoice Highlighted and or Edit."
         Me.showbut.Text = "&Show"
@@ -566,9 +566,9 @@ Partial Class listForm
         Me.exitbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.exitbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.exitbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.exitbut.Location = New System.Drawing.Point(886, 5)
+        Me.exitbut.Location = New System.Drawing.Point(776, 5)
         Me.exitbut.Name = "exitbut"
-        Me.exitbut.Size = New System.Drawing.Size(76, 63)
+        Me.exitbut.Size = New System.Drawing.Size(68, 63)
         Me.exitbut.TabIndex = 11
         Me.exitbut.Tag = "Click to exit Invoice list."
         Me.exitbut.Text = "E&xit"
@@ -578,7 +578,7 @@ Partial Class listForm
         'Label3
         '
         Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label3.Location = New System.Drawing.Point(970, 5)
+        Me.Label3.Location = New System.Drawing.Point(850, 5)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(2, 63)
         Me.Label3.TabIndex = 12
@@ -586,7 +586,7 @@ Partial Class listForm
         'Label13
         '
         Me.Label13.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label13.Location = New System.Drawing.Point(976, 5)
+        Me.Label13.Location = New System.Drawing.Point(856, 5)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(2, 63)
         Me.Label13.TabIndex = 13
@@ -600,7 +600,7 @@ Partial Class listForm
         Me.chokbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.chokbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chokbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.chokbut.Location = New System.Drawing.Point(982, 5)
+        Me.chokbut.Location = New System.Drawing.Point(862, 5)
         Me.chokbut.Name = "chokbut"
         Me.chokbut.Size = New System.Drawing.Size(40, 63)
         Me.chokbut.TabIndex = 14
@@ -618,7 +618,7 @@ Partial Class listForm
         Me.exitchbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.exitchbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.exitchbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.exitchbut.Location = New System.Drawing.Point(1026, 5)
+        Me.exitchbut.Location = New System.Drawing.Point(906, 5)
         Me.exitchbut.Name = "exitchbut"
         Me.exitchbut.Size = New System.Drawing.Size(40, 63)
         Me.exitchbut.TabIndex = 15
@@ -653,9 +653,9 @@ Partial Class listForm
         'Label5
         '
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(6, 6)
+        Me.Label5.Location = New System.Drawing.Point(4, 6)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(90, 16)
+        Me.Label5.Size = New System.Drawing.Size(84, 16)
         Me.Label5.TabIndex = 0
         Me.Label5.Text = "Not Paid"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -665,9 +665,9 @@ Partial Class listForm
         Me.NotPaidLabel.BackColor = System.Drawing.Color.Lavender
         Me.NotPaidLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.NotPaidLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.NotPaidLabel.Location = New System.Drawing.Point(6, 24)
+        Me.NotPaidLabel.Location = New System.Drawing.Point(4, 24)
         Me.NotPaidLabel.Name = "NotPaidLabel"
-        Me.NotPaidLabel.Size = New System.Drawing.Size(90, 22)
+        Me.NotPaidLabel.Size = New System.Drawing.Size(84, 22)
         Me.NotPaidLabel.TabIndex = 1
         Me.NotPaidLabel.Tag = "Total Not Paid of the Invoices listed, or of those selected after Selected Totals."
         Me.NotPaidLabel.Text = "$0.00"
@@ -676,9 +676,9 @@ Partial Class listForm
         'Label6
         '
         Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label6.Location = New System.Drawing.Point(100, 6)
+        Me.Label6.Location = New System.Drawing.Point(88, 6)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(90, 16)
+        Me.Label6.Size = New System.Drawing.Size(84, 16)
         Me.Label6.TabIndex = 2
         Me.Label6.Text = "Paid"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -688,9 +688,9 @@ Partial Class listForm
         Me.PaidLabel.BackColor = System.Drawing.Color.Lavender
         Me.PaidLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.PaidLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PaidLabel.Location = New System.Drawing.Point(100, 24)
+        Me.PaidLabel.Location = New System.Drawing.Point(88, 24)
         Me.PaidLabel.Name = "PaidLabel"
-        Me.PaidLabel.Size = New System.Drawing.Size(90, 22)
+        Me.PaidLabel.Size = New System.Drawing.Size(84, 22)
         Me.PaidLabel.TabIndex = 3
         Me.PaidLabel.Tag = "Total Paid of the Invoices listed, or of those selected after Selected Totals."
         Me.PaidLabel.Text = "$0.00"
@@ -699,9 +699,9 @@ Partial Class listForm
         'Label7
         '
         Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.Location = New System.Drawing.Point(194, 6)
+        Me.Label7.Location = New System.Drawing.Point(172, 6)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(90, 16)
+        Me.Label7.Size = New System.Drawing.Size(84, 16)
         Me.Label7.TabIndex = 4
         Me.Label7.Text = "Total"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -711,9 +711,9 @@ Partial Class listForm
         Me.totLabel.BackColor = System.Drawing.Color.Lavender
         Me.totLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.totLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.totLabel.Location = New System.Drawing.Point(194, 24)
+        Me.totLabel.Location = New System.Drawing.Point(172, 24)
         Me.totLabel.Name = "totLabel"
-        Me.totLabel.Size = New System.Drawing.Size(90, 22)
+        Me.totLabel.Size = New System.Drawing.Size(84, 22)
         Me.totLabel.TabIndex = 5
         Me.totLabel.Tag = "Total of the Invoices listed, or of those selected after Selected Totals."
         Me.totLabel.Text = "$0.00"
@@ -728,9 +728,9 @@ Partial Class listForm
         Me.taggedbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.taggedbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.taggedbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.taggedbut.Location = New System.Drawing.Point(290, 4)
+        Me.taggedbut.Location = New System.Drawing.Point(260, 4)
         Me.taggedbut.Name = "taggedbut"
-        Me.taggedbut.Size = New System.Drawing.Size(70, 26)
+        Me.taggedbut.Size = New System.Drawing.Size(60, 26)
         Me.taggedbut.TabIndex = 6
         Me.taggedbut.Tag = "Click to Total only the selected Invoices."
         Me.taggedbut.Text = "Selected"
@@ -746,9 +746,9 @@ Partial Class listForm
         Me.nottagbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.nottagbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nottagbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.nottagbut.Location = New System.Drawing.Point(290, 32)
+        Me.nottagbut.Location = New System.Drawing.Point(260, 32)
         Me.nottagbut.Name = "nottagbut"
-        Me.nottagbut.Size = New System.Drawing.Size(70, 26)
+        Me.nottagbut.Size = New System.Drawing.Size(60, 26)
         Me.nottagbut.TabIndex = 7
         Me.nottagbut.Tag = "Click to Total all the Invoices listed."
         Me.nottagbut.Text = "All"
@@ -758,9 +758,9 @@ Partial Class listForm
         'Label16
         '
         Me.Label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label16.Location = New System.Drawing.Point(366, 8)
+        Me.Label16.Location = New System.Drawing.Point(324, 8)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(40, 18)
+        Me.Label16.Size = New System.Drawing.Size(35, 18)
         Me.Label16.TabIndex = 8
         Me.Label16.Text = "Ph."
         '
@@ -769,9 +769,9 @@ Partial Class listForm
         Me.PHBox.BackColor = System.Drawing.Color.White
         Me.PHBox.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.PHBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PHBox.Location = New System.Drawing.Point(406, 6)
+        Me.PHBox.Location = New System.Drawing.Point(360, 6)
         Me.PHBox.Name = "PHBox"
-        Me.PHBox.Size = New System.Drawing.Size(130, 22)
+        Me.PHBox.Size = New System.Drawing.Size(110, 22)
         Me.PHBox.TabIndex = 9
         Me.PHBox.Tag = "Double Click to Dial Number."
         Me.PHBox.Text = ""
@@ -779,9 +779,9 @@ Partial Class listForm
         'Label19
         '
         Me.Label19.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label19.Location = New System.Drawing.Point(366, 36)
+        Me.Label19.Location = New System.Drawing.Point(324, 36)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(40, 18)
+        Me.Label19.Size = New System.Drawing.Size(35, 18)
         Me.Label19.TabIndex = 10
         Me.Label19.Text = "Mob."
         '
@@ -790,9 +790,9 @@ Partial Class listForm
         Me.Mobbox.BackColor = System.Drawing.Color.White
         Me.Mobbox.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Mobbox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Mobbox.Location = New System.Drawing.Point(406, 34)
+        Me.Mobbox.Location = New System.Drawing.Point(360, 34)
         Me.Mobbox.Name = "Mobbox"
-        Me.Mobbox.Size = New System.Drawing.Size(130, 22)
+        Me.Mobbox.Size = New System.Drawing.Size(110, 22)
         Me.Mobbox.TabIndex = 11
         Me.Mobbox.Tag = "Double Click to Dial Number."
         Me.Mobbox.Text = ""
@@ -809,9 +809,9 @@ Partial Class listForm
         Me.Panel4.Controls.Add(Me.npaidBut)
         Me.Panel4.Controls.Add(Me.AllBut)
         Me.Panel4.Controls.Add(Me.Label14)
-        Me.Panel4.Location = New System.Drawing.Point(544, 2)
+        Me.Panel4.Location = New System.Drawing.Point(476, 2)
         Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(460, 58)
+        Me.Panel4.Size = New System.Drawing.Size(376, 58)
         Me.Panel4.TabIndex = 12
         '
         'Label14
@@ -835,7 +835,7 @@ Partial Class listForm
         Me.AllBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.AllBut.Location = New System.Drawing.Point(54, 2)
         Me.AllBut.Name = "AllBut"
-        Me.AllBut.Size = New System.Drawing.Size(98, 25)
+        Me.AllBut.Size = New System.Drawing.Size(78, 25)
         Me.AllBut.TabIndex = 1
         Me.AllBut.Tag = "Click to List All Invoices of the books chosen."
         Me.AllBut.Text = "All"
@@ -850,9 +850,9 @@ Partial Class listForm
         Me.npaidBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.npaidBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.npaidBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.npaidBut.Location = New System.Drawing.Point(154, 2)
+        Me.npaidBut.Location = New System.Drawing.Point(134, 2)
         Me.npaidBut.Name = "npaidBut"
-        Me.npaidBut.Size = New System.Drawing.Size(98, 25)
+        Me.npaidBut.Size = New System.Drawing.Size(78, 25)
         Me.npaidBut.TabIndex = 2
         Me.npaidBut.Tag = "Click to List the Not Paid Invoices of the books chosen."
         Me.npaidBut.Text = "Not Paid"
@@ -867,9 +867,9 @@ Partial Class listForm
         Me.paidBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.paidBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.paidBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.paidBut.Location = New System.Drawing.Point(254, 2)
+        Me.paidBut.Location = New System.Drawing.Point(214, 2)
         Me.paidBut.Name = "paidBut"
-        Me.paidBut.Size = New System.Drawing.Size(98, 25)
+        Me.paidBut.Size = New System.Drawing.Size(78, 25)
         Me.paidBut.TabIndex = 3
         Me.paidBut.Tag = "Click to List the Paid Invoices of the books chosen."
         Me.paidBut.Text = "Paid"
@@ -884,9 +884,9 @@ Partial Class listForm
         Me.qkLaybuyBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.qkLaybuyBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.qkLaybuyBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.qkLaybuyBut.Location = New System.Drawing.Point(354, 2)
+        Me.qkLaybuyBut.Location = New System.Drawing.Point(294, 2)
         Me.qkLaybuyBut.Name = "qkLaybuyBut"
-        Me.qkLaybuyBut.Size = New System.Drawing.Size(98, 25)
+        Me.qkLaybuyBut.Size = New System.Drawing.Size(78, 25)
         Me.qkLaybuyBut.TabIndex = 4
         Me.qkLaybuyBut.Text = "Laybys"
         Me.qkLaybuyBut.UseVisualStyleBackColor = False
@@ -902,7 +902,7 @@ Partial Class listForm
         Me.QHireBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.QHireBut.Location = New System.Drawing.Point(54, 29)
         Me.QHireBut.Name = "QHireBut"
-        Me.QHireBut.Size = New System.Drawing.Size(98, 25)
+        Me.QHireBut.Size = New System.Drawing.Size(78, 25)
         Me.QHireBut.TabIndex = 5
         Me.QHireBut.Text = "Hire"
         Me.QHireBut.UseVisualStyleBackColor = False
@@ -916,9 +916,9 @@ Partial Class listForm
         Me.QBackordBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.QBackordBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.QBackordBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.QBackordBut.Location = New System.Drawing.Point(154, 29)
+        Me.QBackordBut.Location = New System.Drawing.Point(134, 29)
         Me.QBackordBut.Name = "QBackordBut"
-        Me.QBackordBut.Size = New System.Drawing.Size(98, 25)
+        Me.QBackordBut.Size = New System.Drawing.Size(78, 25)
         Me.QBackordBut.TabIndex = 6
         Me.QBackordBut.Text = "Backorders"
         Me.QBackordBut.UseVisualStyleBackColor = False
@@ -932,9 +932,9 @@ Partial Class listForm
         Me.QQuoteBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.QQuoteBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.QQuoteBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.QQuoteBut.Location = New System.Drawing.Point(254, 29)
+        Me.QQuoteBut.Location = New System.Drawing.Point(214, 29)
         Me.QQuoteBut.Name = "QQuoteBut"
-        Me.QQuoteBut.Size = New System.Drawing.Size(98, 25)
+        Me.QQuoteBut.Size = New System.Drawing.Size(78, 25)
         Me.QQuoteBut.TabIndex = 7
         Me.QQuoteBut.Text = "Quotes"
         Me.QQuoteBut.UseVisualStyleBackColor = False
@@ -948,9 +948,9 @@ Partial Class listForm
         Me.QJobsBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.QJobsBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.QJobsBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.QJobsBut.Location = New System.Drawing.Point(354, 29)
+        Me.QJobsBut.Location = New System.Drawing.Point(294, 29)
         Me.QJobsBut.Name = "QJobsBut"
-        Me.QJobsBut.Size = New System.Drawing.Size(98, 25)
+        Me.QJobsBut.Size = New System.Drawing.Size(78, 25)
         Me.QJobsBut.TabIndex = 8
         Me.QJobsBut.Text = "Jobs"
         Me.QJobsBut.UseVisualStyleBackColor = False
@@ -1867,10 +1867,10 @@ Partial Class listForm
         Me.Controls.Add(Me.C1BarCode1)
         Me.Controls.Add(Me.LoadingLabel)
         Me.Controls.Add(Me.emailsendlable)
-        Me.Controls.Add(Me.howToLabel)
-        Me.Controls.Add(Me.PriEmlPanel)
-        Me.Controls.Add(Me.openSBarBut)
         Me.Controls.Add(Me.newIvListPanel)
+        Me.Controls.Add(Me.PriEmlPanel)
+        Me.Controls.Add(Me.howToLabel)
+        Me.Controls.Add(Me.openSBarBut)
         Me.Controls.Add(Me.Listall)
         Me.Controls.Add(Me.scrollPanel)
         Me.Controls.Add(Me.toppanel)

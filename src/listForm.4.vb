@@ -236,10 +236,10 @@ Partial Public Class listForm
             Dim expWrap As PrintGraphicsWrapper
             expWrap = New PrintGraphicsWrapper(export)
             export.LicenseKey = "YOUR-LICENSE-KEY"
-146:        If I = 1 Then export.SelectedFormat = DocumentFormats.dfDoc
+146:        If I = 1 Then export.SelectedFormat = DocumentFormats.dfPDF
 147:        If I = 2 Then export.SelectedFormat = DocumentFormats.dfHtml
-148:        If I = 3 Then export.SelectedFormat = DocumentFormats.dfImage
-149:        If I = 4 Then export.SelectedFormat = DocumentFormats.dfPDF
+148:        If I = 3 Then export.SelectedFormat = DocumentFormats.dfDoc
+149:        If I = 4 Then export.SelectedFormat = DocumentFormats.dfImage
 150:        If I = 5 Then export.SelectedFormat = DocumentFormats.dfXls
 
 152:        export.SilentMode = False

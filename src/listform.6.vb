@@ -274,9 +274,7 @@ FinishedPageError:
 
         PrintImage(e, LogoImage, Val(Trim(HEAD0(17).LeftPos0)), Val(Trim(HEAD0(17).TopPos0)),
                    Val(Trim(HEAD0(17).width0)), Val(Trim(HEAD0(17).height0)))
-        ' J is not declared here, so this loop changes the same J that PrinttotListLine compares
-        ' with 1. The loop leaves it at 9.
-        For J = 1 To 8
+        For J As Integer = 1 To 8
             PFontName = Trim(HEAD0(J).fontname0)
             PFontSize = Val(Trim(HEAD0(J).sizenum0))
             ' A missing or non-numeric size gives 0, so 8 is used instead.

@@ -30,12 +30,11 @@ Partial Module rwmod
         ByVal custrecnum As Integer, ByVal bot1 As Integer, ByVal bot2 As Integer, ByVal printedOnly As Integer, ByVal listOpt As Integer)
         Dim rec As InvTop
         Dim endi As Integer
-        Dim fnum As Integer = OpenBook(pre & "invtop.iv3", endi)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(pre & "invtop.iv3", endi)
         find = UCase(Trim(find))
         For r As Integer = 1 To endi
             If IvArayEndi >= UBound(IvAray0) Then Exit For
-            FileGet(fnum, rec, r)
+            rec = book(r)
             If InStr("NLHBJQEP", rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If stattype <> "" And InStr(stattype, rec.Stat0) = 0 Then Continue For
             If paytype = 1 And InStr("NLHBJ", rec.Stat0) = 0 Then Continue For
@@ -63,7 +62,6 @@ Partial Module rwmod
             IvAray0(IvArayEndi) = rec
             AddListTotals(rec)
         Next
-        FileClose(fnum)
     End Sub
 
     ''' <summary>
@@ -77,14 +75,13 @@ Partial Module rwmod
         ByVal serviceman As Integer, ByVal days As Integer, ByVal jstat As Integer, ByVal jclass As Integer)
         Dim rec As InvTop
         Dim endi As Integer
-        Dim fnum As Integer = OpenBook(pre & "invtop.iv3", endi)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(pre & "invtop.iv3", endi)
         find = UCase(Trim(find))
         Dim today As String = Format(Now, "yyyyMMdd")
         Dim tomorrow As String = Format(Now.AddDays(1), "yyyyMMdd")
         For r As Integer = 1 To endi
             If jobArayEndi >= UBound(jobAray0) Then Exit For
-            FileGet(fnum, rec, r)
+            rec = book(r)
             If InStr("NLHBJQEP", rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If InStr(types, rec.Stat0) = 0 Then Continue For
             If serviceman > 0 And Val(rec.ServiceMan0) <> serviceman Then Continue For
@@ -102,7 +99,6 @@ Partial Module rwmod
             rec.ArayRecNum0 = jobArayEndi.ToString.PadLeft(5)
             jobAray0(jobArayEndi) = rec
         Next
-        FileClose(fnum)
     End Sub
 
     ''' <summary>
@@ -121,8 +117,7 @@ Partial Module rwmod
         Dim endi As Integer
         Dim allPoints As Decimal
         invTotArayEndi = 0
-        Dim fnum As Integer = OpenBook(pre & "invtop.iv3", endi)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(pre & "invtop.iv3", endi)
         find = UCase(Trim(find))
         If fromNum < 1 Then fromNum = 1
         If toNum > endi Then toNum = endi
@@ -131,7 +126,7 @@ Partial Module rwmod
         If backOrdOpt = 1 Then stats = stats & "B"
         For r As Integer = fromNum To toNum
             If invTotArayEndi >= UBound(invtotaray0) Then Exit For
-            FileGet(fnum, rec, r)
+            rec = book(r)
             If InStr(stats, rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If salesman > 0 And Val(rec.Staff0) <> salesman Then Continue For
             If serviceman > 0 And Val(rec.ServiceMan0) <> serviceman Then Continue For
@@ -184,7 +179,6 @@ Partial Module rwmod
                 .actnum0 = rec.Actnum0
             End With
         Next
-        FileClose(fnum)
 
         ' Entry 0 holds the grand totals that the printed lists end with.
         With invtotaray0(0)
@@ -246,10 +240,9 @@ Partial Module rwmod
             End With
         Next
 
-        Dim fnum As Integer = OpenBook(pre & fileName, H)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(pre & fileName, H)
         For r As Integer = 1 To H
-            FileGet(fnum, rec, r)
+            rec = book(r)
             Dim age As String = AgeOf(rec)
             If age = "" Or age = "P" Then Continue For
             Dim n As Integer = CInt(Val(rec.Actnum0))
@@ -265,7 +258,6 @@ Partial Module rwmod
                 If old > .daysAge Then .daysAge = old
             End With
         Next
-        FileClose(fnum)
     End Sub
 
     ''' <summary>
@@ -275,11 +267,10 @@ Partial Module rwmod
     ''' </summary>
     Public Sub LoadInvoicesForStatement(ByVal pre As String, ByVal fileName As String, ByRef H As Integer, ByVal ln As Integer)
         Dim rec As InvTop
-        Dim fnum As Integer = OpenBook(pre & fileName, H)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(pre & fileName, H)
         For r As Integer = 1 To H
             If stateEndi >= UBound(invStatementAray0) Then Exit For
-            FileGet(fnum, rec, r)
+            rec = book(r)
             If Val(rec.Actnum0) <> custrecnum Then Continue For
             Dim age As String = AgeOf(rec)
             If age = "" Then Continue For
@@ -288,7 +279,6 @@ Partial Module rwmod
             invStatementAray0(stateEndi).SIvNum0 = r.ToString.PadLeft(5)
             invStatementAray0(stateEndi).SIvAge0 = age
         Next
-        FileClose(fnum)
     End Sub
 
     ''' <summary>
@@ -299,10 +289,9 @@ Partial Module rwmod
     ''' </summary>
     Public Sub LOADInvDueTotals(ByVal fileName As String, ByRef endi As Integer, ByVal account As Integer, ByVal ln As Integer)
         Dim rec As InvTop
-        Dim fnum As Integer = OpenBook(fileName, endi)
-        If fnum = 0 Then Exit Sub
+        Dim book() As InvTop = ReadBook(fileName, endi)
         For r As Integer = 1 To endi
-            FileGet(fnum, rec, r)
+            rec = book(r)
             If InStr("NLH", rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If Val(rec.Actnum0) <> account And Not (Val(CompSetup0.allacttotals0) <> 0 And Val(rec.LinkedActnum0) = account) Then Continue For
             Dim bal As Decimal = CDec(Val(rec.invTotal0)) - CDec(Val(rec.PartPaid0))
@@ -315,7 +304,6 @@ Partial Module rwmod
                 Duecnt += 1
             End If
         Next
-        FileClose(fnum)
     End Sub
 
     ''' <summary>
@@ -392,9 +380,23 @@ Partial Module rwmod
         Return fn
     End Function
 
-    ''' <summary>Opens an invoice book (invtop file) under NetPath, see OpenExisting.</summary>
-    Private Function OpenBook(ByVal name As String, ByRef endi As Integer) As Integer
-        Return OpenExisting(name, IvTopLn, endi)
+    ''' <summary>
+    ''' All the records of an invoice book (invtop file under NetPath), read at once so the book is
+    ''' not held open while the caller reads other files; entry r is record r. endi receives the
+    ''' record count (0 when the book is missing).
+    ''' </summary>
+    Private Function ReadBook(ByVal name As String, ByRef endi As Integer) As InvTop()
+        Dim fn As Integer = OpenExisting(name, IvTopLn, endi)
+        Dim book(endi) As InvTop
+        If fn = 0 Then Return book
+        Try
+            For r As Integer = 1 To endi
+                FileGet(fn, book(r), r)
+            Next
+        Finally
+            FileClose(fn)
+        End Try
+        Return book
     End Function
 
     ''' <summary>The top fields a find looks in, joined in capitals.</summary>

@@ -51,7 +51,7 @@ openerror:
 
     ''' <summary>
     ''' The number of records in an open file. FilePut writes only the structure's own width, so
-    ''' the last record can be shorter than ln: a part record still counts.
+    ''' the last record can be shorter than ln (a customer is 575 of custln's 576) and still counts.
     ''' </summary>
     Public Function RecCount(ByVal fn As Integer, ByVal ln As Integer) As Integer
         Return CInt((LOF(fn) + ln - 1) \ ln)
@@ -66,7 +66,7 @@ openerror:
     ''' receives the record count (type 0 only counts).
     ''' </summary>
     Public Sub loadone(ByVal filename As String, Optional ByRef endi As Integer = 0, Optional ByVal recnum As Integer = 0, Optional ByVal typ As Integer = 0, Optional ByVal ln As Integer = 0)
-        GetRec(NetPath & filename, endi, recnum, typ, ln)
+        GetRec(NetPath & filename, endi, recnum, typ, ln, False)
     End Sub
 
     ''' <summary>
@@ -74,24 +74,28 @@ openerror:
     ''' the record count.
     ''' </summary>
     Public Sub saveone(ByVal filename As String, Optional ByRef endi As Integer = 0, Optional ByVal recnum As Integer = 0, Optional ByVal typ As Integer = 0, Optional ByVal ln As Integer = 0)
-        PutRec(NetPath & filename, endi, recnum, typ, ln)
+        PutRec(NetPath & filename, endi, recnum, typ, ln, False)
     End Sub
 
     ''' <summary>
     ''' loadone on a path taken as given: 2 Util.fil, 4 a user record, 30 the licence record.
     ''' </summary>
     Public Sub loadNoPath(ByVal filename As String, Optional ByRef endi As Integer = 0, Optional ByVal recnum As Integer = 0, Optional ByVal typ As Integer = 0, Optional ByVal ln As Integer = 0)
-        GetRec(filename, endi, recnum, typ, ln)
+        GetRec(filename, endi, recnum, typ, ln, True)
     End Sub
 
     ''' <summary>
     ''' saveone on a path taken as given: 2 Util.fil, 4 a user record, 30 the licence record.
     ''' </summary>
     Public Sub saveNoPath(ByVal filename As String, Optional ByRef endi As Integer = 0, Optional ByVal recnum As Integer = 0, Optional ByVal typ As Integer = 0, Optional ByVal ln As Integer = 0)
-        PutRec(filename, endi, recnum, typ, ln)
+        PutRec(filename, endi, recnum, typ, ln, True)
     End Sub
 
-    Private Sub GetRec(ByVal path As String, ByRef endi As Integer, ByVal recnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
+    ''' <summary>
+    ''' Type 30 is the supplier record in the data folder and the licence record on a path given
+    ''' as is (nopath).
+    ''' </summary>
+    Private Sub GetRec(ByVal path As String, ByRef endi As Integer, ByVal recnum As Integer, ByVal typ As Integer, ByVal ln As Integer, ByVal nopath As Boolean)
         Dim fn As Integer = OpenRecFile(path, ln)
         If fn = 0 Then endi = 0 : Exit Sub
         On Error GoTo geterror
@@ -111,12 +115,11 @@ openerror:
             Case 14 : FileGet(fn, custbank0, recnum)
             Case 20 : FileGet(fn, IvTopRec0, recnum)
             Case 23 : FileGet(fn, linkpartrec0, recnum)
-            Case 24 : FileGet(fn, salefileRec0, recnum)
             Case 25 : FileGet(fn, Buildrec0, recnum)
             Case 26 : FileGet(fn, pinSetup0, recnum)
             Case 27 : FileGet(fn, PhSetup0, recnum)
             Case 30
-                If path.EndsWith("sysb3x.dll") Then FileGet(fn, pupfile0, recnum) Else FileGet(fn, suppRec0, recnum)
+                If nopath Then FileGet(fn, pupfile0, recnum) Else FileGet(fn, suppRec0, recnum)
             Case 31 : FileGet(fn, strivbot10, recnum)
             Case 32 : FileGet(fn, rcb0, recnum)
         End Select
@@ -127,7 +130,7 @@ geterror:
         MsgBox(path & Str(recnum) & " Record could not be read. " & Err.Description)
     End Sub
 
-    Private Sub PutRec(ByVal path As String, ByRef endi As Integer, ByVal recnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
+    Private Sub PutRec(ByVal path As String, ByRef endi As Integer, ByVal recnum As Integer, ByVal typ As Integer, ByVal ln As Integer, ByVal nopath As Boolean)
         Dim fn As Integer = OpenRecFile(path, ln)
         If fn = 0 Then endi = 0 : Exit Sub
         On Error GoTo puterror
@@ -149,7 +152,7 @@ geterror:
             Case 25 : FilePut(fn, hotkey0(recnum), recnum)
             Case 26 : FilePut(fn, pinSetup0, recnum)
             Case 27 : FilePut(fn, PhSetup0, recnum)
-            Case 30 : FilePut(fn, pupfile0, recnum)
+            Case 30 : If nopath Then FilePut(fn, pupfile0, recnum)
             Case 32 : FilePut(fn, rcb0, recnum)
         End Select
         endi = RecCount(fn, ln)
@@ -348,9 +351,9 @@ geterror:
     Public Sub loadfiletext(ByVal filename As String, ByRef text As String, ByVal typ As Integer)
         Dim path As String = NetPath & filename
         If typ = 0 Then
-            If IO.File.Exists(path) Then text = IO.File.ReadAllText(path, Text.Encoding.Default) Else text = ""
+            If IO.File.Exists(path) Then text = IO.File.ReadAllText(path, System.Text.Encoding.Default) Else text = ""
         Else
-            IO.File.WriteAllText(path, text, Text.Encoding.Default)
+            IO.File.WriteAllText(path, text, System.Text.Encoding.Default)
         End If
     End Sub
 
@@ -485,12 +488,12 @@ puterror:
     Public Sub loadInvoice(ByVal pre As String, ByVal num As Integer)
         Dim n As Integer = 0
         Dim i As Integer
-        GetRec(NetPath & pre & "invtop.iv3", n, num, 20, IvTopLn)
-        If Not ReadBot(NetPath & pre & "invbot.iv4", IvbotLn, num, IvBot10) Then ReDim IvBot10.line0(19)
+        GetRec(NetPath & pre & "invtop.iv3", n, num, 20, IvTopLn, False)
+        BotFile(NetPath & pre & "invbot.iv4", num, 1, False)
         For i = 1 To 20
             ivlist0(i) = IvBot10.line0(i - 1)
         Next
-        If Val(IvTopRec0.Page2recnum0) > 0 AndAlso ReadBot(NetPath & pre & Page2File, Ivbot2Ln, CInt(Val(IvTopRec0.Page2recnum0)), IvBot20) Then
+        If Val(IvTopRec0.Page2recnum0) > 0 AndAlso BotFile(NetPath & pre & Page2File, CInt(Val(IvTopRec0.Page2recnum0)), 2, False) Then
             For i = 21 To 80
                 ivlist0(i) = IvBot20.line0(i - 21)
             Next
@@ -503,19 +506,6 @@ puterror:
             IvListOrig0(i) = ivlist0(i)
         Next
     End Sub
-
-    Private Function ReadBot(Of T)(ByVal path As String, ByVal ln As Integer, ByVal recnum As Integer, ByRef bot As T) As Boolean
-        Dim fn As Integer = OpenRecFile(path, ln)
-        If fn = 0 Then Return False
-        On Error GoTo geterror
-        FileGet(fn, bot, recnum)
-        FileClose(fn)
-        Return True
-geterror:
-        FileClose(fn)
-        MsgBox(path & Str(recnum) & " Record could not be read. " & Err.Description)
-        Return False
-    End Function
 
     ''' <summary>
     ''' Writes ivlist0(1..80) and IvTopRec0 as invoice num of book pre. Lines 21 to 80 go to the
@@ -534,32 +524,40 @@ geterror:
             IvBot20.line0(i - 21) = ivlist0(i)
         Next
         If Val(IvTopRec0.Page2recnum0) > 0 Or Val(IvTopRec0.PageLen0) > 20 Then
-            Dim path As String = NetPath & pre & Page2File
-            Dim fn As Integer = OpenRecFile(path, Ivbot2Ln)
-            If fn <> 0 Then
-                On Error GoTo puterror
-                If Val(IvTopRec0.Page2recnum0) < 1 Then IvTopRec0.Page2recnum0 = Format(RecCount(fn, Ivbot2Ln) + 1, "00000")
-                FilePut(fn, IvBot20, CInt(Val(IvTopRec0.Page2recnum0)))
-                FileClose(fn)
-                On Error GoTo 0
-            End If
+            BotFile(NetPath & pre & Page2File, CInt(Val(IvTopRec0.Page2recnum0)), 2, True)
         End If
         IvTopRec0.recordnum0 = Format(num, "00000")
-        PutRec(NetPath & pre & "invtop.iv3", n, num, 20, IvTopLn)
-        Dim bfn As Integer = OpenRecFile(NetPath & pre & "invbot.iv4", IvbotLn)
-        If bfn = 0 Then Exit Sub
-        On Error GoTo boterror
-        FilePut(bfn, IvBot10, num)
-        FileClose(bfn)
-        Exit Sub
-puterror:
-        FileClose(fn)
-        MsgBox(pre & Page2File & " Invoice page 2 could not be saved. " & Err.Description)
-        Resume Next
-boterror:
-        FileClose(bfn)
-        MsgBox(pre & "invbot.iv4" & Str(num) & " Invoice lines could not be saved. " & Err.Description)
+        PutRec(NetPath & pre & "invtop.iv3", n, num, 20, IvTopLn, False)
+        BotFile(NetPath & pre & "invbot.iv4", num, 1, True)
     End Sub
+
+    ''' <summary>
+    ''' Reads or writes (save) an invoice's lines: page 1 is IvBot10 (20 lines), page 2 IvBot20
+    ''' (60 lines). Writing page 2 with no record yet appends one and sets
+    ''' IvTopRec0.Page2recnum0. False when the file could not be read or written.
+    ''' </summary>
+    Private Function BotFile(ByVal path As String, ByVal recnum As Integer, ByVal page As Integer, ByVal save As Boolean) As Boolean
+        Dim ln As Integer = IvbotLn
+        If page = 2 Then ln = Ivbot2Ln
+        Dim fn As Integer = OpenRecFile(path, ln)
+        If fn = 0 Then Return False
+        On Error GoTo boterror
+        If save Then
+            If page = 2 And recnum < 1 Then
+                recnum = RecCount(fn, ln) + 1
+                IvTopRec0.Page2recnum0 = Format(recnum, "00000")
+            End If
+            If page = 1 Then FilePut(fn, IvBot10, recnum) Else FilePut(fn, IvBot20, recnum)
+        Else
+            If page = 1 Then FileGet(fn, IvBot10, recnum) Else FileGet(fn, IvBot20, recnum)
+        End If
+        FileClose(fn)
+        Return True
+boterror:
+        FileClose(fn)
+        MsgBox(path & Str(recnum) & " Invoice lines could not be " & If(save, "saved. ", "read. ") & Err.Description)
+        Return False
+    End Function
 
 #End Region
 
@@ -571,8 +569,8 @@ boterror:
     ''' top).
     ''' </summary>
     Public Sub ArraySort(ByVal aray As Array, ByVal key As Integer, ByVal first As Integer, ByVal last As Integer)
-        If last <= first Then Exit Sub
         SortIndex = key
+        If last <= first Then Exit Sub
         Dim keys(aray.Length - 1) As String
         Dim i As Integer
         For i = first To last

@@ -608,11 +608,11 @@ Public Class salesForm
             Dim RareGraphicsExport As New Graphics
             Dim RareGraphicsExport0 As Printing.PrintGraphicsWrapper = New Printing.PrintGraphicsWrapper(RareGraphicsExport)
             RareGraphicsExport.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Word
+            If I = 1 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Pdf
             If I = 2 Then RareGraphicsExport.SelectedFormat = DocumentFormats.HTML
-            If I = 3 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Jpeg
-            If I = 4 Then RareGraphicsExport.SelectedFormat = DocumentFormats.XML
-            If I = 5 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Pdf
+            If I = 3 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Word
+            If I = 4 Then RareGraphicsExport.SelectedFormat = DocumentFormats.Jpeg
+            If I = 5 Then RareGraphicsExport.SelectedFormat = DocumentFormats.EXCEL
             RareGraphicsExport.SilentMode = False
             RareGraphicsExport.ShowPropertiesDialog = True
 

@@ -73,10 +73,10 @@ Partial Public Class viewform
         Dim exportX As New Graphics
         Dim GraphicsWrapper As New PrintGraphicsWrapper(exportX)
         exportX.LicenseKey = "YOUR-LICENSE-KEY"
-        If I = 1 Then exportX.SelectedFormat = DocumentFormats.DOC
+        If I = 1 Then exportX.SelectedFormat = DocumentFormats.PDF
         If I = 2 Then exportX.SelectedFormat = DocumentFormats.HTML
-        If I = 3 Then exportX.SelectedFormat = DocumentFormats.IMAGE
-        If I = 4 Then exportX.SelectedFormat = DocumentFormats.XML
+        If I = 3 Then exportX.SelectedFormat = DocumentFormats.DOC
+        If I = 4 Then exportX.SelectedFormat = DocumentFormats.IMAGE
         If I = 5 Then exportX.SelectedFormat = DocumentFormats.EXCEL
         exportX.SilentMode = False : exportX.ShowPropertiesDialog = True
         ' From here on any runtime error, including Kill finding no files, moves on to the next

@@ -47,19 +47,11 @@ Namespace RareFind.DigitalDocumentCreation
     Public Class ImageProperties
     End Class
 
-    ''' <summary>What every format's properties have. Setting Nothing (an empty designer resource) keeps the default.</summary>
+    ''' <summary>What every format's properties have. Setting Save (or HTML's Pages, Navigator, StyleSheet) to Nothing, as an empty designer resource does, keeps the default.</summary>
     Public Class Main
-        Private _page As New PageInfo
         Private _save As New SaveProperties
 
         Public Property PageProperties As PageInfo
-            Get
-                Return _page
-            End Get
-            Set(value As PageInfo)
-                If value IsNot Nothing Then _page = value
-            End Set
-        End Property
 
         Public Property Save As SaveProperties
             Get
@@ -120,7 +112,8 @@ Namespace RareFind.DigitalDocumentCreation
         ''' <summary>Writes the pages to the selected format's Save.FileName.</summary>
         Public Sub EndDoc()
             Dim props As Main = FormatProperties()
-            Dim file As String = props.Save.FileName
+            ' The program writes Windows paths; on other systems their backslashes are folder separators.
+            Dim file As String = props.Save.FileName.Replace("\"c, IO.Path.DirectorySeparatorChar)
             Dim folder As String = IO.Path.GetDirectoryName(file)
             If folder <> "" Then IO.Directory.CreateDirectory(folder)
             Select Case SelectedFormat
@@ -150,7 +143,7 @@ Namespace RareFind.DigitalDocumentCreation
         End Sub
 
         Public Sub DrawString(ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal x As Single, ByVal y As Single)
-            Add(New DrawOp With {.Kind = OpKind.Text, .Text = s, .Font = CType(font.Clone(), Font), .Color = ColorOf(brush), .X = x, .Y = y})
+            Add(New DrawOp With {.Kind = OpKind.Text, .Text = If(s, ""), .Font = CType(font.Clone(), Font), .Color = ColorOf(brush), .X = x, .Y = y})
         End Sub
 
         Public Function MeasureString(ByVal s As String, ByVal font As Font) As SizeF
@@ -331,7 +324,7 @@ Namespace RareFind.DigitalDocumentCreation
         ' HTML: each page a box of the page's size with the texts, boxes and lines placed as on the page;
         ' pictures are saved as PNG files in HTMLProperties.ImageFolder (or beside the file).
         Sub WriteHtml(ByVal pages As List(Of List(Of DrawOp)), ByVal file As String, ByVal props As HTMLDocument.HTMLFormat)
-            Dim imageFolder As String = If(props.ImageFolder <> "", props.ImageFolder, IO.Path.GetDirectoryName(file))
+            Dim imageFolder As String = If(props.ImageFolder <> "", props.ImageFolder.Replace("\"c, IO.Path.DirectorySeparatorChar), IO.Path.GetDirectoryName(file))
             If imageFolder <> "" Then IO.Directory.CreateDirectory(imageFolder)
             Dim baseName As String = IO.Path.GetFileNameWithoutExtension(file)
             Dim pictures As Integer = 0
@@ -488,32 +481,10 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class DOCFormat
             Inherits Main
-            Private _info As New DocumentProperties, _image As New ImageProperties, _accuracy As New DocOutputAccuracy
             Public Property GraphicDataInBinary As Boolean
             Public Property DocumentInfo As DocumentProperties
-                Get
-                    Return _info
-                End Get
-                Set(value As DocumentProperties)
-                    If value IsNot Nothing Then _info = value
-                End Set
-            End Property
             Public Property Image As ImageProperties
-                Get
-                    Return _image
-                End Get
-                Set(value As ImageProperties)
-                    If value IsNot Nothing Then _image = value
-                End Set
-            End Property
             Public Property OutputAccuracy As DocOutputAccuracy
-                Get
-                    Return _accuracy
-                End Get
-                Set(value As DocOutputAccuracy)
-                    If value IsNot Nothing Then _accuracy = value
-                End Set
-            End Property
         End Class
     End Namespace
 
@@ -527,31 +498,9 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class ExcelFormat
             Inherits Main
-            Private _cells As New CellProperties, _objects As New ObjectProperties, _sheets As New SheetProperties
             Public Property Cells As CellProperties
-                Get
-                    Return _cells
-                End Get
-                Set(value As CellProperties)
-                    If value IsNot Nothing Then _cells = value
-                End Set
-            End Property
             Public Property Objects As ObjectProperties
-                Get
-                    Return _objects
-                End Get
-                Set(value As ObjectProperties)
-                    If value IsNot Nothing Then _objects = value
-                End Set
-            End Property
             Public Property Sheets As SheetProperties
-                Get
-                    Return _sheets
-                End Get
-                Set(value As SheetProperties)
-                    If value IsNot Nothing Then _sheets = value
-                End Set
-            End Property
         End Class
     End Namespace
 
@@ -574,34 +523,12 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class HTMLFormat
             Inherits Main
-            Private _info As New DocumentProperties, _image As New ImageProperties, _script As New HTMLJavaScript
             Private _navigator As New HTMLPageNavigation, _pages As New HTMLPages, _style As New HTMLStyleSheet
             Public Property GenerateIndexPage As Boolean
             Public Property ImageFolder As String = ""
             Public Property DocumentInfo As DocumentProperties
-                Get
-                    Return _info
-                End Get
-                Set(value As DocumentProperties)
-                    If value IsNot Nothing Then _info = value
-                End Set
-            End Property
             Public Property Image As ImageProperties
-                Get
-                    Return _image
-                End Get
-                Set(value As ImageProperties)
-                    If value IsNot Nothing Then _image = value
-                End Set
-            End Property
             Public Property JavaScript As HTMLJavaScript
-                Get
-                    Return _script
-                End Get
-                Set(value As HTMLJavaScript)
-                    If value IsNot Nothing Then _script = value
-                End Set
-            End Property
             Public Property Navigator As HTMLPageNavigation
                 Get
                     Return _navigator
@@ -635,15 +562,7 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class ImageFormat
             Inherits Main
-            Private _attributes As New ImageProperties
             Public Property ImageAttributes As ImageProperties
-                Get
-                    Return _attributes
-                End Get
-                Set(value As ImageProperties)
-                    If value IsNot Nothing Then _attributes = value
-                End Set
-            End Property
         End Class
     End Namespace
 
@@ -661,64 +580,13 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class PDFFormat
             Inherits Main
-            Private _compression As New PDFCompression, _info As New DocumentProperties, _security As New PDFDocumentSecurity
-            Private _embedding As New PDFFontEmbedding, _image As New ImageProperties, _slides As New PDFSlideShow, _viewer As New PDFViewerPreferences
             Public Property Compression As PDFCompression
-                Get
-                    Return _compression
-                End Get
-                Set(value As PDFCompression)
-                    If value IsNot Nothing Then _compression = value
-                End Set
-            End Property
             Public Property DocumentInfo As DocumentProperties
-                Get
-                    Return _info
-                End Get
-                Set(value As DocumentProperties)
-                    If value IsNot Nothing Then _info = value
-                End Set
-            End Property
             Public Property DocumentSecurity As PDFDocumentSecurity
-                Get
-                    Return _security
-                End Get
-                Set(value As PDFDocumentSecurity)
-                    If value IsNot Nothing Then _security = value
-                End Set
-            End Property
             Public Property FontEmbedding As PDFFontEmbedding
-                Get
-                    Return _embedding
-                End Get
-                Set(value As PDFFontEmbedding)
-                    If value IsNot Nothing Then _embedding = value
-                End Set
-            End Property
             Public Property Image As ImageProperties
-                Get
-                    Return _image
-                End Get
-                Set(value As ImageProperties)
-                    If value IsNot Nothing Then _image = value
-                End Set
-            End Property
             Public Property SlideShow As PDFSlideShow
-                Get
-                    Return _slides
-                End Get
-                Set(value As PDFSlideShow)
-                    If value IsNot Nothing Then _slides = value
-                End Set
-            End Property
             Public Property ViewerPreferences As PDFViewerPreferences
-                Get
-                    Return _viewer
-                End Get
-                Set(value As PDFViewerPreferences)
-                    If value IsNot Nothing Then _viewer = value
-                End Set
-            End Property
         End Class
     End Namespace
 
@@ -728,15 +596,7 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Class XMLFormat
             Inherits Main
-            Private _settings As New XMLProperties
             Public Property XMLSettings As XMLProperties
-                Get
-                    Return _settings
-                End Get
-                Set(value As XMLProperties)
-                    If value IsNot Nothing Then _settings = value
-                End Set
-            End Property
         End Class
     End Namespace
 

@@ -52,6 +52,7 @@ Namespace Microsoft.Office.Interop.Outlook
 
         Public Function Add(ByVal source As Object, Optional ByVal type As Object = Nothing,
                             Optional ByVal position As Object = Nothing, Optional ByVal displayName As Object = Nothing) As Object
+            If Not IO.File.Exists(CStr(source)) Then Throw New IO.FileNotFoundException("Cannot find this file.", CStr(source))
             Files.Add(CStr(source))
             Return Nothing
         End Function

@@ -63,6 +63,28 @@ Public Class RwmodListsTests
     End Sub
 
     <Fact>
+    Public Sub InvList_FindInLines_OnlyWhenAskedFor_KeepsInvoiceInMemory()
+        TestEnv.Fresh()
+        MakeInvoice(2, "N", 10D, 0D, 2)
+        MakeInvoice(1, "N", 10D, 0D, 2)
+        ivlist0(22).partname0 = "WIDGET".PadRight(45)
+        IvTopRec0.PageLen0 = "22"
+        saveInvoice("A", 1)
+        IvTopRec0.name0 = "Being edited".PadRight(40)
+        ReDim IvAray0(50000)
+
+        Dim found As New List(Of Integer)
+        For Each bots As Integer() In {New Integer() {0, 0}, New Integer() {1, 0}, New Integer() {1, 1}}
+            IvArayEndi = 0
+            LOADInvListFile("A", IvArayEndi, "widget", 0, 0, 0, "", 0, bots(0), bots(1), 0, 1)
+            found.Add(IvArayEndi)
+        Next
+
+        Assert.Equal({0, 0, 1}, found.ToArray())
+        Assert.Equal("Being edited", Trim(IvTopRec0.name0))
+    End Sub
+
+    <Fact>
     Public Sub JobList_Today_KeepsOnlyTodaysJobs()
         TestEnv.Fresh()
         MakeInvoice(1, "J", 10D, 0D, 2, 0)

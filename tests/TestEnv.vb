@@ -24,7 +24,8 @@ Public Module TestEnv
         ReDim IvBot10.line0(19)
         ReDim IvBot20.line0(59)
         computer = "1"
-        LoadNetPath(DataDir)
+        ' LoadNetPath closes the folder with "\" (the program's separator, "/" under MONO_IOMAP).
+        LoadNetPath(DataDir.TrimEnd("/"c))
     End Sub
 
     Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
@@ -39,6 +40,13 @@ Public Module TestEnv
                 Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
                 If box IsNot Nothing Then box.Text = InputReply
                 f.AcceptButton.PerformClick()
+                Exit For
+            End If
+            ' The program's own input box: utilform's input panel (rwmod.inputboxf).
+            Dim u = TryCast(f, utilform)
+            If u IsNot Nothing AndAlso u.Visible AndAlso u.inputPanel.Visible Then
+                u.TextBox.Text = InputReply
+                u.okBut.PerformClick()
                 Exit For
             End If
         Next

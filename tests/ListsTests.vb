@@ -1,0 +1,291 @@
+' The invoice list screen (listForm) with its sales report (salesForm) and export, the part screen
+' (partInputForm), the category list (catsuppform) and the print preview's export (viewform).
+Public Class ListsTests
+
+    ''' <summary>A line of an invoice: part, quantity and sell price (tax 10%, cost half the sell).</summary>
+    Private Shared Function Line(part As String, qty As Decimal, sell As Decimal) As InvLine
+        Dim l As New InvLine
+        cleanInvline(l)
+        l.partnum0 = part.PadRight(15)
+        l.partname0 = ("Part " & part).PadRight(45)
+        l.Qty0 = qty.ToString.PadRight(6)
+        l.Sell0 = Format(sell, "0.00").PadRight(10)
+        l.cost0 = Format(sell / 2, "0.00").PadRight(10)
+        l.tax0 = "10  "
+        l.TaxBeforMarkup0 = "0"
+        Return l
+    End Function
+
+    ''' <summary>Writes invoice pre(num) of today through saveInvoice, with the lines given.</summary>
+    Private Shared Sub MakeInvoice(pre As String, num As Integer, stat As String, total As Decimal, paid As Decimal, ParamArray lines() As InvLine)
+        loaddate()
+        cleanInvTop(IvTopRec0)
+        IvTopRec0.IPre0 = pre
+        IvTopRec0.Stat0 = stat
+        IvTopRec0.Page2recnum0 = "0"
+        IvTopRec0.PageLen0 = lines.Length.ToString
+        IvTopRec0.Actnum0 = "00002"
+        IvTopRec0.name0 = "Cust".PadRight(40)
+        IvTopRec0.invTotal0 = Format(total, "0.00")
+        IvTopRec0.PartPaid0 = Format(paid, "0.00")
+        IvTopRec0.IDay0 = Format(Today.Day, "00")
+        IvTopRec0.IMonth0 = Format(Today.Month, "00")
+        IvTopRec0.IYear0 = Format(Today.Year, "0000")
+        IvTopRec0.crdate0 = Format(Today, "yyyyMMdd")
+        For i As Integer = 0 To 80
+            cleanInvline(ivlist0(i))
+        Next
+        For i As Integer = 0 To lines.Length - 1
+            ivlist0(i + 1) = lines(i)
+        Next
+        saveInvoice(pre, num)
+    End Sub
+
+    ''' <summary>Runs a Private handler of a form as its button does, with that button as sender.</summary>
+    Private Shared Sub Run(f As Object, name As String, Optional sender As Object = Nothing)
+        Dim m = f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        m.Invoke(f, If(m.GetParameters().Length = 0, Nothing, New Object() {If(sender, f), EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>The list screen shown for the books given, as the start leaves the settings.</summary>
+    Private Shared Function OpenList(books As String) As listForm
+        CompSetup0.ivprefix0 = "A"
+        CompSetup0.ivprelist0 = books
+        CompSetup0.listbooktype0 = "2"     ' the books entered
+        custrecnum = 0
+        InvNumber = 0
+        IvArayEndi = 0
+        Dim f As New listForm()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' While it lives, answers the print/export dialog (utilform) as a person choosing Export and
+    ''' then the PDF button.
+    ''' </summary>
+    Private Shared Function ChoosePdfExport() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    Dim u = TryCast(f, utilform)
+                    If u Is Nothing OrElse Not u.Visible Then Continue For
+                    If u.formatPanel.Visible Then
+                        Run(u, "pdfbut_Click", u.pdfbut)
+                    ElseIf u.PrintPanel.Visible Then
+                        Run(u, "Exportbut_Click", u.Exportbut)
+                    End If
+                    Exit For
+                Next
+            End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function ExportFile(name As String) As String
+        Return NetPath & "documents\computer" & computer & "\" & name
+    End Function
+
+    <Fact>
+    Public Sub NotPaidListHoldsOnlyTheUnpaidInvoicesOfTheChosenBooks()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "P", 50D, 0D)
+        MakeInvoice("A", 3, "Q", 40D, 0D)
+        MakeInvoice("B", 1, "L", 30D, 10D)
+        MakeInvoice("C", 1, "N", 70D, 0D)
+        Dim f = OpenList("AB")
+        Assert.Equal("AB", f.bookBox.Text)
+
+        f.npaidBut_Click(f.npaidBut, EventArgs.Empty)
+
+        Assert.Equal(2, IvArayEndi)
+        Dim listed = Enumerable.Range(1, 2).Select(Function(i) IvAray0(i).IPre0 & Val(IvAray0(i).recordnum0) & IvAray0(i).Stat0).OrderBy(Function(s) s).ToArray()
+        Assert.Equal({"A1N", "B1L"}, listed)
+        Assert.Equal(120D, listNPaid)
+        Assert.Equal(Format(120D, "currency"), f.NotPaidLabel.Text)
+        Assert.Equal(2, f.Listall.VirtualListSize)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SalesReportOfTwoListedInvoicesTotalsTheirLines()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 25.5D, 0D, Line("P1", 2, 10D), Line("P2", 1, 5.5D))
+        MakeInvoice("A", 2, "P", 30D, 0D, Line("P3", 3, 10D))
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Assert.Equal(2, IvArayEndi)
+
+        Run(f, "salesbut_Click", f.salesbut)
+
+        Dim s = Application.OpenForms.OfType(Of salesForm)().Single()
+        Assert.Equal(3, saleslistendi)
+        Assert.Equal(55.5D, SlistTot)
+        Assert.Equal(Format(55.5D, "currency"), s.totLabel.Text)
+        s.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SalesReportOfAnEmptyListSaysSoAndShowsNothing()
+        TestEnv.Fresh()
+        Dim f = OpenList("A")
+
+        Run(f, "salesbut_Click", f.salesbut)
+
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("No Items In List"))
+        Assert.Empty(Application.OpenForms.OfType(Of salesForm)())
+        Assert.True(f.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ListExportedToPdfLeavesTheFile()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "N", 20D, 0D)
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Dim clicker = ChoosePdfExport()
+
+        Run(f, "printBut_Click", f.printBut)
+
+        clicker.Dispose()
+        Assert.True(IO.File.Exists(ExportFile("Page.PDF")))
+        Assert.False(IO.File.Exists(ExportFile("page.DOC")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PreviewExportOfATotalsListEnds()
+        TestEnv.Fresh()
+        ReDim invtotaray0(1)
+        invTotArayEndi = 0
+        viewtype = 8
+        doctype = 8
+        Dim v As New viewform()
+        Dim clicker = ChoosePdfExport()
+
+        Run(v, "pdfbut_Click", v.pdfbut)
+
+        clicker.Dispose()
+        Assert.Equal(0, pageNum)
+        Assert.True(IO.File.Exists(ExportFile("Page.PDF")))
+        v.Dispose()
+    End Sub
+
+    ''' <summary>The part screen opened for a new part of Stock.Pbr, as the parts list opens it.</summary>
+    Private Shared Function OpenNewPart() As partInputForm
+        CompSetup0.Isoundoff0 = "1"
+        FILENAME = "Stock"
+        taxyear = Today.Year.ToString
+        partnew = 1
+        setToQut = 0
+        partarayENDI = 0
+        temparayENDI = 0
+        ReDim part0(10)
+        ReDim parttemp0(10)
+        clearpart(partrec0)
+        Dim f As New partInputForm()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PartAddedIsSavedWithTheSellPriceItsMarkupGives()
+        TestEnv.Fresh()
+        Dim f = OpenNewPart()
+        f.PartBox.Text = "w1"
+        f.Desbox.Text = "widget"
+        f.Pricebox.Text = "10"
+        f.Taxbox.Text = "10"
+        f.Stockbox.Text = "5"
+        f.RetailPerBox.Text = "50"
+        Run(f, "RetailPerBox_Leave", f.RetailPerBox)
+
+        Run(f, "okbut_Click", f.okbut)
+
+        Assert.False(f.Visible)
+        partrec0 = New Partrec
+        Dim endi As Integer
+        loadone("Stock.Pbr", endi, 1, 1, 448)
+        Assert.Equal(1, endi)
+        Assert.Equal("W1", Trim(partrec0.partnum0))
+        ' cost 10 + 50% = 15, + 10% tax = 16.50
+        Assert.Equal(16.5, Val(partrec0.Retail0))
+        Assert.Equal(5.0, Val(partrec0.Stock0))
+        Assert.True(IO.File.Exists(NetPath & "Stock" & taxyear & ".Pbs"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewCostWithMarkupKeptRecalculatesTheSellPrice()
+        TestEnv.Fresh()
+        Dim f = OpenNewPart()
+        f.PartBox.Text = "W1"
+        f.Pricebox.Text = "10"
+        f.Taxbox.Text = "10"
+        f.Stockbox.Text = "5"
+        f.RetailPerBox.Text = "50"
+        Run(f, "RetailPerBox_Leave", f.RetailPerBox)
+        Run(f, "Pricebox_Enter", f.Pricebox)
+        f.Pricebox.Text = "20"
+        TestEnv.Answer = DialogResult.No   ' do not keep the sell prices
+
+        Run(f, "Pricebox_Leave", f.Pricebox)
+
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("keep sell prices"))
+        Assert.Equal(33.0, Val(f.Retailbox.Text))
+        Assert.Equal(50.0, Val(f.RetailPerBox.Text))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PartWithoutNumberIsNotSaved()
+        TestEnv.Fresh()
+        Dim f = OpenNewPart()
+        f.Desbox.Text = "widget"
+
+        Run(f, "okbut_Click", f.okbut)
+
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("No Part Number"))
+        Assert.False(IO.File.Exists(NetPath & "Stock.Pbr"))
+        Assert.True(f.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CategoryListReturnsTheCategoryPicked()
+        TestEnv.Fresh()
+        Dim names As New Dictionary(Of Integer, String) From {{101, "Tools"}, {102, "Paint"}, {103, "Garden"}}
+        Dim n As Integer = FreeFile()
+        FileOpen(n, NetPath & "catnames.fil", OpenMode.Random, OpenAccess.Write, OpenShare.Shared, catln)
+        For r As Integer = 1 To 150
+            Dim c As New catarray
+            c.catrec0 = r.ToString
+            c.catnam0 = If(names.ContainsKey(r), names(r), "XXX")
+            FilePut(n, c, r)
+        Next
+        FileClose(n)
+        catlistType = 1
+        catnum = 0
+        Dim f As New catsuppform()
+        f.Show()
+        Application.DoEvents()
+        ' Sorted by name, the first row is Garden, record 103.
+        f.GetType().GetMethod("listcats_ColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.listcats, New ColumnClickEventArgs(1)})
+
+        f.listcats.Items(0).Focused = True
+        Run(f, "okbut_Click", f.okbut)
+
+        Assert.Equal("Garden", f.listcats.Items(0).SubItems(1).Text)
+        Assert.Equal(103, catnum)
+        Assert.False(f.Visible)
+        f.Close()
+    End Sub
+
+End Class
