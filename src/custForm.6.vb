@@ -145,16 +145,16 @@ Partial Public Class custForm
             'A licence key enables all properties dialogs in the drop down menu.
             ddgExport.LicenseKey = "YOUR-LICENSE-KEY"
             If I = 1 Then
-                ddgExport.SelectedFormat = DocumentFormats.DOC
+                ddgExport.SelectedFormat = DocumentFormats.pdf
             End If
             If I = 2 Then
                 ddgExport.SelectedFormat = DocumentFormats.HTML
             End If
             If I = 3 Then
-                ddgExport.SelectedFormat = DocumentFormats.Image
+                ddgExport.SelectedFormat = DocumentFormats.DOC
             End If
             If I = 4 Then
-                ddgExport.SelectedFormat = DocumentFormats.pdf
+                ddgExport.SelectedFormat = DocumentFormats.Image
             End If
             If I = 5 Then
                 ddgExport.SelectedFormat = DocumentFormats.XLS

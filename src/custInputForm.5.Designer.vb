@@ -129,7 +129,7 @@ Partial Public Class custInputForm
         Me.topPanel.Location = New System.Drawing.Point(0, 0)
         Me.topPanel.Name = "topPanel"
         Me.topPanel.Size = New System.Drawing.Size(836, 42)
-        Me.topPanel.TabIndex = 0
+        Me.topPanel.TabIndex = 2
         '
         'topLabel
         '
@@ -335,7 +335,7 @@ Partial Public Class custInputForm
         Me.mainpanel.Location = New System.Drawing.Point(0, 42)
         Me.mainpanel.Name = "mainpanel"
         Me.mainpanel.Size = New System.Drawing.Size(836, 533)
-        Me.mainpanel.TabIndex = 2
+        Me.mainpanel.TabIndex = 0
         '
         'Notepanel
         '
@@ -346,7 +346,7 @@ Partial Public Class custInputForm
         Me.Notepanel.Location = New System.Drawing.Point(535, 8)
         Me.Notepanel.Name = "Notepanel"
         Me.Notepanel.Size = New System.Drawing.Size(289, 237)
-        Me.Notepanel.TabIndex = 0
+        Me.Notepanel.TabIndex = 73
         '
         'Label22
         '
@@ -395,7 +395,7 @@ Partial Public Class custInputForm
         Me.Label1.Location = New System.Drawing.Point(10, 13)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(95, 20)
-        Me.Label1.TabIndex = 1
+        Me.Label1.TabIndex = 0
         Me.Label1.Text = "Name"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -404,7 +404,7 @@ Partial Public Class custInputForm
         Me.namebox.Location = New System.Drawing.Point(108, 10)
         Me.namebox.Name = "namebox"
         Me.namebox.Size = New System.Drawing.Size(414, 20)
-        Me.namebox.TabIndex = 2
+        Me.namebox.TabIndex = 1
         Me.namebox.Tag = "Customer or business name."
         '
         'Label2
@@ -412,7 +412,7 @@ Partial Public Class custInputForm
         Me.Label2.Location = New System.Drawing.Point(10, 39)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(95, 20)
-        Me.Label2.TabIndex = 3
+        Me.Label2.TabIndex = 2
         Me.Label2.Text = "First"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -421,7 +421,7 @@ Partial Public Class custInputForm
         Me.Firstbox.Location = New System.Drawing.Point(108, 36)
         Me.Firstbox.Name = "Firstbox"
         Me.Firstbox.Size = New System.Drawing.Size(414, 20)
-        Me.Firstbox.TabIndex = 4
+        Me.Firstbox.TabIndex = 3
         Me.Firstbox.Tag = "First name."
         '
         'Contactlabel
@@ -429,7 +429,7 @@ Partial Public Class custInputForm
         Me.Contactlabel.Location = New System.Drawing.Point(10, 65)
         Me.Contactlabel.Name = "Contactlabel"
         Me.Contactlabel.Size = New System.Drawing.Size(95, 20)
-        Me.Contactlabel.TabIndex = 5
+        Me.Contactlabel.TabIndex = 4
         Me.Contactlabel.Tag = "Click to see all the contacts for this customer."
         Me.Contactlabel.Text = "Contact"
         Me.Contactlabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -439,7 +439,7 @@ Partial Public Class custInputForm
         Me.contactNumbox.Location = New System.Drawing.Point(108, 62)
         Me.contactNumbox.Name = "contactNumbox"
         Me.contactNumbox.Size = New System.Drawing.Size(30, 20)
-        Me.contactNumbox.TabIndex = 6
+        Me.contactNumbox.TabIndex = 5
         Me.contactNumbox.Tag = "Contact number, 1 to 5."
         '
         'Contactbox
@@ -447,7 +447,7 @@ Partial Public Class custInputForm
         Me.Contactbox.Location = New System.Drawing.Point(142, 62)
         Me.Contactbox.Name = "Contactbox"
         Me.Contactbox.Size = New System.Drawing.Size(300, 20)
-        Me.Contactbox.TabIndex = 7
+        Me.Contactbox.TabIndex = 6
         Me.Contactbox.Tag = "Contact name."
         '
         'contactsBut
@@ -455,7 +455,7 @@ Partial Public Class custInputForm
         Me.contactsBut.Location = New System.Drawing.Point(446, 60)
         Me.contactsBut.Name = "contactsBut"
         Me.contactsBut.Size = New System.Drawing.Size(76, 24)
-        Me.contactsBut.TabIndex = 8
+        Me.contactsBut.TabIndex = 7
         Me.contactsBut.Tag = "Open the contacts for this customer."
         Me.contactsBut.Text = "Contacts"
         Me.contactsBut.UseVisualStyleBackColor = true
@@ -465,7 +465,7 @@ Partial Public Class custInputForm
         Me.Label7.Location = New System.Drawing.Point(10, 91)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(95, 20)
-        Me.Label7.TabIndex = 9
+        Me.Label7.TabIndex = 8
         Me.Label7.Text = "Address"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -474,7 +474,7 @@ Partial Public Class custInputForm
         Me.Addressbox1.Location = New System.Drawing.Point(108, 88)
         Me.Addressbox1.Name = "Addressbox1"
         Me.Addressbox1.Size = New System.Drawing.Size(380, 20)
-        Me.Addressbox1.TabIndex = 10
+        Me.Addressbox1.TabIndex = 9
         Me.Addressbox1.Tag = "Address."
         '
         'MapBut1
@@ -482,7 +482,7 @@ Partial Public Class custInputForm
         Me.MapBut1.Location = New System.Drawing.Point(492, 86)
         Me.MapBut1.Name = "MapBut1"
         Me.MapBut1.Size = New System.Drawing.Size(30, 24)
-        Me.MapBut1.TabIndex = 11
+        Me.MapBut1.TabIndex = 10
         Me.MapBut1.Tag = "Show this address on a map."
         Me.MapBut1.Text = "Map"
         Me.MapBut1.UseVisualStyleBackColor = true
@@ -492,7 +492,7 @@ Partial Public Class custInputForm
         Me.Label8.Location = New System.Drawing.Point(10, 117)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(95, 20)
-        Me.Label8.TabIndex = 12
+        Me.Label8.TabIndex = 11
         Me.Label8.Text = "City"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -501,7 +501,7 @@ Partial Public Class custInputForm
         Me.citybox1.Location = New System.Drawing.Point(108, 114)
         Me.citybox1.Name = "citybox1"
         Me.citybox1.Size = New System.Drawing.Size(180, 20)
-        Me.citybox1.TabIndex = 13
+        Me.citybox1.TabIndex = 12
         Me.citybox1.Tag = "City."
         '
         'Label9
@@ -509,7 +509,7 @@ Partial Public Class custInputForm
         Me.Label9.Location = New System.Drawing.Point(300, 117)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(80, 20)
-        Me.Label9.TabIndex = 14
+        Me.Label9.TabIndex = 13
         Me.Label9.Text = "Postcode"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -518,7 +518,7 @@ Partial Public Class custInputForm
         Me.Pcodebox1.Location = New System.Drawing.Point(382, 114)
         Me.Pcodebox1.Name = "Pcodebox1"
         Me.Pcodebox1.Size = New System.Drawing.Size(140, 20)
-        Me.Pcodebox1.TabIndex = 15
+        Me.Pcodebox1.TabIndex = 14
         Me.Pcodebox1.Tag = "Postcode."
         '
         'Panel2
@@ -530,7 +530,7 @@ Partial Public Class custInputForm
         Me.Panel2.Location = New System.Drawing.Point(10, 138)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(512, 26)
-        Me.Panel2.TabIndex = 16
+        Me.Panel2.TabIndex = 15
         '
         'Label5
         '
@@ -576,7 +576,7 @@ Partial Public Class custInputForm
         Me.Label25.Location = New System.Drawing.Point(10, 169)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(95, 20)
-        Me.Label25.TabIndex = 17
+        Me.Label25.TabIndex = 16
         Me.Label25.Text = "Address 2"
         Me.Label25.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -585,7 +585,7 @@ Partial Public Class custInputForm
         Me.AddressBox2.Location = New System.Drawing.Point(108, 166)
         Me.AddressBox2.Name = "AddressBox2"
         Me.AddressBox2.Size = New System.Drawing.Size(380, 20)
-        Me.AddressBox2.TabIndex = 18
+        Me.AddressBox2.TabIndex = 17
         Me.AddressBox2.Tag = "Second address."
         '
         'MapBut2
@@ -593,7 +593,7 @@ Partial Public Class custInputForm
         Me.MapBut2.Location = New System.Drawing.Point(492, 164)
         Me.MapBut2.Name = "MapBut2"
         Me.MapBut2.Size = New System.Drawing.Size(30, 24)
-        Me.MapBut2.TabIndex = 19
+        Me.MapBut2.TabIndex = 18
         Me.MapBut2.Tag = "Show the second address on a map."
         Me.MapBut2.Text = "Map"
         Me.MapBut2.UseVisualStyleBackColor = true
@@ -603,7 +603,7 @@ Partial Public Class custInputForm
         Me.Label23.Location = New System.Drawing.Point(10, 195)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(95, 20)
-        Me.Label23.TabIndex = 20
+        Me.Label23.TabIndex = 19
         Me.Label23.Text = "City"
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -612,7 +612,7 @@ Partial Public Class custInputForm
         Me.cityBox2.Location = New System.Drawing.Point(108, 192)
         Me.cityBox2.Name = "cityBox2"
         Me.cityBox2.Size = New System.Drawing.Size(180, 20)
-        Me.cityBox2.TabIndex = 21
+        Me.cityBox2.TabIndex = 20
         Me.cityBox2.Tag = "City of the second address."
         '
         'Label4
@@ -620,7 +620,7 @@ Partial Public Class custInputForm
         Me.Label4.Location = New System.Drawing.Point(300, 195)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(80, 20)
-        Me.Label4.TabIndex = 22
+        Me.Label4.TabIndex = 21
         Me.Label4.Text = "Postcode"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -629,7 +629,7 @@ Partial Public Class custInputForm
         Me.PcodeBox2.Location = New System.Drawing.Point(382, 192)
         Me.PcodeBox2.Name = "PcodeBox2"
         Me.PcodeBox2.Size = New System.Drawing.Size(140, 20)
-        Me.PcodeBox2.TabIndex = 23
+        Me.PcodeBox2.TabIndex = 22
         Me.PcodeBox2.Tag = "Postcode of the second address."
         '
         'Label10
@@ -637,7 +637,7 @@ Partial Public Class custInputForm
         Me.Label10.Location = New System.Drawing.Point(10, 221)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(95, 20)
-        Me.Label10.TabIndex = 24
+        Me.Label10.TabIndex = 23
         Me.Label10.Text = "Phone"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -646,7 +646,7 @@ Partial Public Class custInputForm
         Me.phbox.Location = New System.Drawing.Point(108, 218)
         Me.phbox.Name = "phbox"
         Me.phbox.Size = New System.Drawing.Size(180, 20)
-        Me.phbox.TabIndex = 25
+        Me.phbox.TabIndex = 24
         Me.phbox.Tag = "Phone number. Double click to dial."
         '
         'Label12
@@ -654,7 +654,7 @@ Partial Public Class custInputForm
         Me.Label12.Location = New System.Drawing.Point(300, 221)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(80, 20)
-        Me.Label12.TabIndex = 26
+        Me.Label12.TabIndex = 25
         Me.Label12.Text = "Fax"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -663,7 +663,7 @@ Partial Public Class custInputForm
         Me.Faxbox.Location = New System.Drawing.Point(382, 218)
         Me.Faxbox.Name = "Faxbox"
         Me.Faxbox.Size = New System.Drawing.Size(140, 20)
-        Me.Faxbox.TabIndex = 27
+        Me.Faxbox.TabIndex = 26
         Me.Faxbox.Tag = "Fax number."
         '
         'Label26
@@ -671,7 +671,7 @@ Partial Public Class custInputForm
         Me.Label26.Location = New System.Drawing.Point(10, 247)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(95, 20)
-        Me.Label26.TabIndex = 28
+        Me.Label26.TabIndex = 27
         Me.Label26.Text = "Mobile"
         Me.Label26.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -680,7 +680,7 @@ Partial Public Class custInputForm
         Me.mobBox.Location = New System.Drawing.Point(108, 244)
         Me.mobBox.Name = "mobBox"
         Me.mobBox.Size = New System.Drawing.Size(180, 20)
-        Me.mobBox.TabIndex = 29
+        Me.mobBox.TabIndex = 28
         Me.mobBox.Tag = "Mobile number. Double click to dial."
         '
         'findBut
@@ -688,7 +688,7 @@ Partial Public Class custInputForm
         Me.findBut.Location = New System.Drawing.Point(300, 242)
         Me.findBut.Name = "findBut"
         Me.findBut.Size = New System.Drawing.Size(222, 24)
-        Me.findBut.TabIndex = 30
+        Me.findBut.TabIndex = 29
         Me.findBut.Tag = "Search the web for this customer."
         Me.findBut.Text = "Find on web"
         Me.findBut.UseVisualStyleBackColor = true
@@ -698,7 +698,7 @@ Partial Public Class custInputForm
         Me.Label27.Location = New System.Drawing.Point(10, 273)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(95, 20)
-        Me.Label27.TabIndex = 31
+        Me.Label27.TabIndex = 30
         Me.Label27.Text = "Email"
         Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -707,7 +707,7 @@ Partial Public Class custInputForm
         Me.EmailBox.Location = New System.Drawing.Point(108, 270)
         Me.EmailBox.Name = "EmailBox"
         Me.EmailBox.Size = New System.Drawing.Size(330, 20)
-        Me.EmailBox.TabIndex = 32
+        Me.EmailBox.TabIndex = 31
         Me.EmailBox.Tag = "Email address."
         '
         'Emailbut
@@ -715,7 +715,7 @@ Partial Public Class custInputForm
         Me.Emailbut.Location = New System.Drawing.Point(442, 268)
         Me.Emailbut.Name = "Emailbut"
         Me.Emailbut.Size = New System.Drawing.Size(80, 24)
-        Me.Emailbut.TabIndex = 33
+        Me.Emailbut.TabIndex = 32
         Me.Emailbut.Tag = "Save and email this customer."
         Me.Emailbut.Text = "Email"
         Me.Emailbut.UseVisualStyleBackColor = true
@@ -725,7 +725,7 @@ Partial Public Class custInputForm
         Me.Label13.Location = New System.Drawing.Point(10, 299)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(95, 20)
-        Me.Label13.TabIndex = 34
+        Me.Label13.TabIndex = 33
         Me.Label13.Text = "Tax No."
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -734,7 +734,7 @@ Partial Public Class custInputForm
         Me.taxbox.Location = New System.Drawing.Point(108, 296)
         Me.taxbox.Name = "taxbox"
         Me.taxbox.Size = New System.Drawing.Size(180, 20)
-        Me.taxbox.TabIndex = 35
+        Me.taxbox.TabIndex = 34
         Me.taxbox.Tag = "Tax number."
         '
         'Label14
@@ -742,7 +742,7 @@ Partial Public Class custInputForm
         Me.Label14.Location = New System.Drawing.Point(300, 299)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(80, 20)
-        Me.Label14.TabIndex = 36
+        Me.Label14.TabIndex = 35
         Me.Label14.Text = "Terms"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -751,7 +751,7 @@ Partial Public Class custInputForm
         Me.Termsbox.Location = New System.Drawing.Point(382, 296)
         Me.Termsbox.Name = "Termsbox"
         Me.Termsbox.Size = New System.Drawing.Size(40, 20)
-        Me.Termsbox.TabIndex = 37
+        Me.Termsbox.TabIndex = 36
         Me.Termsbox.Tag = "Days to pay."
         '
         'Label28
@@ -759,7 +759,7 @@ Partial Public Class custInputForm
         Me.Label28.Location = New System.Drawing.Point(426, 299)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(50, 20)
-        Me.Label28.TabIndex = 38
+        Me.Label28.TabIndex = 37
         Me.Label28.Text = "M/D"
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -768,7 +768,7 @@ Partial Public Class custInputForm
         Me.MDBox.Location = New System.Drawing.Point(480, 296)
         Me.MDBox.Name = "MDBox"
         Me.MDBox.Size = New System.Drawing.Size(42, 20)
-        Me.MDBox.TabIndex = 39
+        Me.MDBox.TabIndex = 38
         Me.MDBox.Tag = "M = from the end of the month, D = from the invoice date."
         '
         'Label20
@@ -776,7 +776,7 @@ Partial Public Class custInputForm
         Me.Label20.Location = New System.Drawing.Point(10, 325)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(95, 20)
-        Me.Label20.TabIndex = 40
+        Me.Label20.TabIndex = 39
         Me.Label20.Text = "Acct Opened"
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -785,7 +785,7 @@ Partial Public Class custInputForm
         Me.acctbox.Location = New System.Drawing.Point(108, 322)
         Me.acctbox.Name = "acctbox"
         Me.acctbox.Size = New System.Drawing.Size(130, 20)
-        Me.acctbox.TabIndex = 41
+        Me.acctbox.TabIndex = 40
         Me.acctbox.Tag = "Date the account was opened."
         '
         'todaybut
@@ -793,7 +793,7 @@ Partial Public Class custInputForm
         Me.todaybut.Location = New System.Drawing.Point(242, 320)
         Me.todaybut.Name = "todaybut"
         Me.todaybut.Size = New System.Drawing.Size(46, 24)
-        Me.todaybut.TabIndex = 42
+        Me.todaybut.TabIndex = 41
         Me.todaybut.Tag = "Put in today's date."
         Me.todaybut.Text = "Today"
         Me.todaybut.UseVisualStyleBackColor = true
@@ -803,7 +803,7 @@ Partial Public Class custInputForm
         Me.Label15.Location = New System.Drawing.Point(300, 325)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(80, 20)
-        Me.Label15.TabIndex = 43
+        Me.Label15.TabIndex = 42
         Me.Label15.Text = "Credit Limit"
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -812,7 +812,7 @@ Partial Public Class custInputForm
         Me.CreditBox.Location = New System.Drawing.Point(382, 322)
         Me.CreditBox.Name = "CreditBox"
         Me.CreditBox.Size = New System.Drawing.Size(140, 20)
-        Me.CreditBox.TabIndex = 44
+        Me.CreditBox.TabIndex = 43
         Me.CreditBox.Tag = "Credit limit for this customer. 0 = no limit."
         '
         'Label19
@@ -820,7 +820,7 @@ Partial Public Class custInputForm
         Me.Label19.Location = New System.Drawing.Point(10, 351)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(95, 20)
-        Me.Label19.TabIndex = 45
+        Me.Label19.TabIndex = 44
         Me.Label19.Text = "Last Date"
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -829,7 +829,7 @@ Partial Public Class custInputForm
         Me.LastDatebox.Location = New System.Drawing.Point(108, 348)
         Me.LastDatebox.Name = "LastDatebox"
         Me.LastDatebox.Size = New System.Drawing.Size(130, 20)
-        Me.LastDatebox.TabIndex = 46
+        Me.LastDatebox.TabIndex = 45
         Me.LastDatebox.Tag = "Date of the last invoice."
         '
         'nowbut
@@ -837,7 +837,7 @@ Partial Public Class custInputForm
         Me.nowbut.Location = New System.Drawing.Point(242, 346)
         Me.nowbut.Name = "nowbut"
         Me.nowbut.Size = New System.Drawing.Size(46, 24)
-        Me.nowbut.TabIndex = 47
+        Me.nowbut.TabIndex = 46
         Me.nowbut.Tag = "Put in today's date."
         Me.nowbut.Text = "Now"
         Me.nowbut.UseVisualStyleBackColor = true
@@ -847,7 +847,7 @@ Partial Public Class custInputForm
         Me.Label18.Location = New System.Drawing.Point(300, 351)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(80, 20)
-        Me.Label18.TabIndex = 48
+        Me.Label18.TabIndex = 47
         Me.Label18.Text = "Last Invoice"
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -856,7 +856,7 @@ Partial Public Class custInputForm
         Me.LastINVbox.Location = New System.Drawing.Point(382, 348)
         Me.LastINVbox.Name = "LastINVbox"
         Me.LastINVbox.Size = New System.Drawing.Size(80, 20)
-        Me.LastINVbox.TabIndex = 49
+        Me.LastINVbox.TabIndex = 48
         Me.LastINVbox.Tag = "Last invoice number."
         '
         'LastInvBut
@@ -864,7 +864,7 @@ Partial Public Class custInputForm
         Me.LastInvBut.Location = New System.Drawing.Point(466, 346)
         Me.LastInvBut.Name = "LastInvBut"
         Me.LastInvBut.Size = New System.Drawing.Size(56, 24)
-        Me.LastInvBut.TabIndex = 50
+        Me.LastInvBut.TabIndex = 49
         Me.LastInvBut.Tag = "Open the last invoice."
         Me.LastInvBut.Text = "Open"
         Me.LastInvBut.UseVisualStyleBackColor = true
@@ -874,7 +874,7 @@ Partial Public Class custInputForm
         Me.Label17.Location = New System.Drawing.Point(10, 377)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(95, 20)
-        Me.Label17.TabIndex = 51
+        Me.Label17.TabIndex = 50
         Me.Label17.Text = "Link Acct"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -883,7 +883,7 @@ Partial Public Class custInputForm
         Me.LinkBox.Location = New System.Drawing.Point(108, 374)
         Me.LinkBox.Name = "LinkBox"
         Me.LinkBox.Size = New System.Drawing.Size(180, 20)
-        Me.LinkBox.TabIndex = 52
+        Me.LinkBox.TabIndex = 51
         Me.LinkBox.Tag = "Account number this account is linked to. 0 = none."
         '
         'Label29
@@ -891,7 +891,7 @@ Partial Public Class custInputForm
         Me.Label29.Location = New System.Drawing.Point(300, 377)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(80, 20)
-        Me.Label29.TabIndex = 53
+        Me.Label29.TabIndex = 52
         Me.Label29.Text = "Rate"
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -900,7 +900,7 @@ Partial Public Class custInputForm
         Me.RateBox.Location = New System.Drawing.Point(382, 374)
         Me.RateBox.Name = "RateBox"
         Me.RateBox.Size = New System.Drawing.Size(140, 20)
-        Me.RateBox.TabIndex = 54
+        Me.RateBox.TabIndex = 53
         Me.RateBox.Tag = "Price rate: R, W, B or T."
         '
         'Codelabel
@@ -908,7 +908,7 @@ Partial Public Class custInputForm
         Me.Codelabel.Location = New System.Drawing.Point(10, 403)
         Me.Codelabel.Name = "Codelabel"
         Me.Codelabel.Size = New System.Drawing.Size(95, 20)
-        Me.Codelabel.TabIndex = 55
+        Me.Codelabel.TabIndex = 54
         Me.Codelabel.Text = "Code"
         Me.Codelabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -917,7 +917,7 @@ Partial Public Class custInputForm
         Me.CodeBox.Location = New System.Drawing.Point(108, 400)
         Me.CodeBox.Name = "CodeBox"
         Me.CodeBox.Size = New System.Drawing.Size(180, 20)
-        Me.CodeBox.TabIndex = 56
+        Me.CodeBox.TabIndex = 55
         Me.CodeBox.Tag = "Code for this customer."
         '
         'SpareLabel
@@ -925,7 +925,7 @@ Partial Public Class custInputForm
         Me.SpareLabel.Location = New System.Drawing.Point(300, 403)
         Me.SpareLabel.Name = "SpareLabel"
         Me.SpareLabel.Size = New System.Drawing.Size(80, 20)
-        Me.SpareLabel.TabIndex = 57
+        Me.SpareLabel.TabIndex = 56
         Me.SpareLabel.Text = "Spare"
         Me.SpareLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -934,7 +934,7 @@ Partial Public Class custInputForm
         Me.SpareBox.Location = New System.Drawing.Point(382, 400)
         Me.SpareBox.Name = "SpareBox"
         Me.SpareBox.Size = New System.Drawing.Size(140, 20)
-        Me.SpareBox.TabIndex = 58
+        Me.SpareBox.TabIndex = 57
         Me.SpareBox.Tag = "Spare field."
         '
         'Label3
@@ -942,7 +942,7 @@ Partial Public Class custInputForm
         Me.Label3.Location = New System.Drawing.Point(10, 429)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(95, 20)
-        Me.Label3.TabIndex = 59
+        Me.Label3.TabIndex = 58
         Me.Label3.Text = "Points Y/N"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -951,7 +951,7 @@ Partial Public Class custInputForm
         Me.KpointsBox.Location = New System.Drawing.Point(108, 426)
         Me.KpointsBox.Name = "KpointsBox"
         Me.KpointsBox.Size = New System.Drawing.Size(180, 20)
-        Me.KpointsBox.TabIndex = 60
+        Me.KpointsBox.TabIndex = 59
         Me.KpointsBox.Tag = "Y to keep points for this customer."
         '
         'Label16
@@ -959,7 +959,7 @@ Partial Public Class custInputForm
         Me.Label16.Location = New System.Drawing.Point(300, 429)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(80, 20)
-        Me.Label16.TabIndex = 61
+        Me.Label16.TabIndex = 60
         Me.Label16.Text = "Points Bal"
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -968,7 +968,7 @@ Partial Public Class custInputForm
         Me.PointBALBox.Location = New System.Drawing.Point(382, 426)
         Me.PointBALBox.Name = "PointBALBox"
         Me.PointBALBox.Size = New System.Drawing.Size(140, 20)
-        Me.PointBALBox.TabIndex = 62
+        Me.PointBALBox.TabIndex = 61
         Me.PointBALBox.Tag = "Points balance."
         '
         'Label11
@@ -976,7 +976,7 @@ Partial Public Class custInputForm
         Me.Label11.Location = New System.Drawing.Point(10, 455)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(95, 20)
-        Me.Label11.TabIndex = 63
+        Me.Label11.TabIndex = 62
         Me.Label11.Text = "Service Days"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -985,7 +985,7 @@ Partial Public Class custInputForm
         Me.ServDaysBox.Location = New System.Drawing.Point(108, 452)
         Me.ServDaysBox.Name = "ServDaysBox"
         Me.ServDaysBox.Size = New System.Drawing.Size(180, 20)
-        Me.ServDaysBox.TabIndex = 64
+        Me.ServDaysBox.TabIndex = 63
         Me.ServDaysBox.Tag = "Days between services."
         '
         'DepRemitLabel
@@ -993,7 +993,7 @@ Partial Public Class custInputForm
         Me.DepRemitLabel.Location = New System.Drawing.Point(300, 455)
         Me.DepRemitLabel.Name = "DepRemitLabel"
         Me.DepRemitLabel.Size = New System.Drawing.Size(80, 20)
-        Me.DepRemitLabel.TabIndex = 65
+        Me.DepRemitLabel.TabIndex = 64
         Me.DepRemitLabel.Text = ""
         Me.DepRemitLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -1002,7 +1002,7 @@ Partial Public Class custInputForm
         Me.docCk.Location = New System.Drawing.Point(10, 478)
         Me.docCk.Name = "docCk"
         Me.docCk.Size = New System.Drawing.Size(130, 22)
-        Me.docCk.TabIndex = 66
+        Me.docCk.TabIndex = 65
         Me.docCk.Tag = "Tick when this customer has documents."
         Me.docCk.Text = "Documents"
         Me.docCk.UseVisualStyleBackColor = true
@@ -1012,7 +1012,7 @@ Partial Public Class custInputForm
         Me.DeactivateCK.Location = New System.Drawing.Point(150, 478)
         Me.DeactivateCK.Name = "DeactivateCK"
         Me.DeactivateCK.Size = New System.Drawing.Size(130, 22)
-        Me.DeactivateCK.TabIndex = 67
+        Me.DeactivateCK.TabIndex = 66
         Me.DeactivateCK.Tag = "Tick to deactivate this customer."
         Me.DeactivateCK.Text = "Deactivate"
         Me.DeactivateCK.UseVisualStyleBackColor = true
@@ -1022,7 +1022,7 @@ Partial Public Class custInputForm
         Me.allactCk.Location = New System.Drawing.Point(300, 478)
         Me.allactCk.Name = "allactCk"
         Me.allactCk.Size = New System.Drawing.Size(222, 22)
-        Me.allactCk.TabIndex = 68
+        Me.allactCk.TabIndex = 67
         Me.allactCk.Tag = "Tick to show out standing totals of master accounts."
         Me.allactCk.Text = "All accounts totals"
         Me.allactCk.UseVisualStyleBackColor = true
@@ -1041,7 +1041,7 @@ Partial Public Class custInputForm
         Me.Panel1.Location = New System.Drawing.Point(535, 255)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(289, 100)
-        Me.Panel1.TabIndex = 69
+        Me.Panel1.TabIndex = 68
         '
         'Label6
         '
@@ -1132,7 +1132,7 @@ Partial Public Class custInputForm
         Me.Label21.Location = New System.Drawing.Point(535, 377)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(60, 20)
-        Me.Label21.TabIndex = 70
+        Me.Label21.TabIndex = 69
         Me.Label21.Text = "Memo"
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -1141,7 +1141,7 @@ Partial Public Class custInputForm
         Me.MemoCk.Location = New System.Drawing.Point(600, 374)
         Me.MemoCk.Name = "MemoCk"
         Me.MemoCk.Size = New System.Drawing.Size(110, 22)
-        Me.MemoCk.TabIndex = 71
+        Me.MemoCk.TabIndex = 70
         Me.MemoCk.Tag = "Tick to show the memo when this customer is chosen."
         Me.MemoCk.Text = "Show memo"
         Me.MemoCk.UseVisualStyleBackColor = true
@@ -1151,7 +1151,7 @@ Partial Public Class custInputForm
         Me.memoMailBut.Location = New System.Drawing.Point(720, 372)
         Me.memoMailBut.Name = "memoMailBut"
         Me.memoMailBut.Size = New System.Drawing.Size(104, 24)
-        Me.memoMailBut.TabIndex = 72
+        Me.memoMailBut.TabIndex = 71
         Me.memoMailBut.Tag = "Save and write a new memo for this customer."
         Me.memoMailBut.Text = "New Memo"
         Me.memoMailBut.UseVisualStyleBackColor = true
@@ -1161,7 +1161,7 @@ Partial Public Class custInputForm
         Me.memoBox.Location = New System.Drawing.Point(535, 400)
         Me.memoBox.Name = "memoBox"
         Me.memoBox.Size = New System.Drawing.Size(289, 20)
-        Me.memoBox.TabIndex = 73
+        Me.memoBox.TabIndex = 72
         Me.memoBox.Tag = "Memo for this customer."
         '
         'BackgroundWorker3

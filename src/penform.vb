@@ -10,9 +10,9 @@ Partial Public Class penform
     ''' </summary>
     Const SRCCOPY As Int32 = &HCC0020
     <DllImport("gdi32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
-    Private Shared Function BitBlt(ByVal hdcDest As Int32, ByVal nXDest As Int32, _
+    Private Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal nXDest As Int32, _
         ByVal nYDest As Int32, ByVal nWidth As Int32, ByVal nHeight As Int32, _
-        ByVal hdcSrc As Int32, ByVal nXSrc As Int32, ByVal nYSrc As Int32, _
+        ByVal hdcSrc As IntPtr, ByVal nXSrc As Int32, ByVal nYSrc As Int32, _
         ByVal dwRop As Int32) As Boolean
     End Function
 

@@ -3,20 +3,13 @@
 ' jobs listed and a job's invoice deleted, a customer due for service listed, a signature saved.
 Public Class AgeJobsTests
 
-    ''' <summary>A fresh data folder with today's date, book A and the start's users and job classes.</summary>
+    ''' <summary>A started program on a fresh data folder, book A, no PIN and no sounds.</summary>
     Private Shared Function Start() As Global.Invoice.My.MyProject.MyForms
-        TestEnv.Fresh()
-        loaddate()
+        TestEnv.Started()
         custendi = 0 : CUSTfindList = 0 : InvNumber = 0 : Pre = "A"
         CompSetup0.ivprefix0 = "A" : CompSetup0.ivprelist0 = "A" : CompSetup0.Jobprefixlist0 = "A"
         CompSetup0.Isoundoff0 = "1" : CompSetup0.ShowPrintedOnly0 = "0" : CompSetup0.listQuotes0 = "0"
         pinSetup0.pinChangeIv0 = "0"
-        For i = 0 To 50
-            User0(i).userNum0 = "" : User0(i).username0 = ""
-        Next
-        For i = 0 To 10
-            jClass0(i).jobClass0 = ""
-        Next
         Dim fs = Global.Invoice.My.MyProject.Forms
         fs.ageForm = Nothing : fs.jobForm = Nothing : fs.SerDueForm = Nothing : fs.utilform = Nothing
         Return fs
@@ -130,6 +123,8 @@ Public Class AgeJobsTests
 
         Assert.Equal(2, custrecnum)
         Assert.Equal(2, stateEndi)
+        ' Only the question about clearing old export files: no printing or reading error.
+        Assert.Equal(1, TestEnv.Messages.Count)
         Dim pdf = Path.Combine(DataDir, "documents", "computer" & computer, "Page.PDF")
         Assert.True(File.Exists(pdf))
         Assert.StartsWith("%PDF", File.ReadAllText(pdf))
@@ -227,7 +222,6 @@ Public Class AgeJobsTests
     <Fact>
     Public Sub SignatureDrawnAndSavedLeavesPictureFile()
         Start()
-        CompSetup0.ScrNo0 = "1"
         IvTopRec0 = New InvTop
         IvTopRec0.crdate0 = "20261215"
         Pre = "A" : InvNumber = 7
@@ -245,7 +239,15 @@ Public Class AgeJobsTests
         raise("OnMouseUp", 220, 30)
         f.saveBut.PerformClick()
 
-        Assert.True(File.Exists(Path.Combine(DataDir, "2026", "A0007.gif")))
+        Assert.True(Saved(NetPath & "2026\A0007.gif"))
     End Sub
+
+    ''' <summary>The file is there. Mono's native image save (libgdiplus) does not map the
+    ''' backslashes as MONO_IOMAP does for managed file calls, so its literal name counts too.</summary>
+    Private Shared Function Saved(file As String) As Boolean
+        If IO.File.Exists(file) Then Return True
+        Dim folder = file.Substring(0, file.LastIndexOf("/"c))
+        Return Directory.GetFiles(folder).Contains(file)
+    End Function
 
 End Class

@@ -47,11 +47,11 @@ Public Class CustomerTests
         Next
     End Sub
 
-    ''' <summary>Runs act once the (modal) form is on screen and usable, as the user would act on it.</summary>
+    ''' <summary>Runs act once the (modal) form is on screen, as the user would act on it.</summary>
     Private Shared Sub WhenShown(f As Form, act As Action)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               If Not (f.Visible AndAlso f.Enabled) Then Return
+                               If Not f.Visible Then Return
                                t.Stop()
                                act()
                            End Sub
@@ -149,7 +149,10 @@ Public Class CustomerTests
                                                                       fs.contactform.exitbut.PerformClick()
                                                                   End Sub)
                                         fs.custInputForm.contactsBut.PerformClick()
-                                        WhenShown(fs.custInputForm, Sub() fs.custInputForm.okbut.PerformClick())
+                                        ' Mono leaves the form disabled after the nested dialog, so OK's
+                                        ' handler is run as its click would run it.
+                                        Dim ok = GetType(custInputForm).GetMethod("okbut_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                        ok.Invoke(fs.custInputForm, New Object() {fs.custInputForm.okbut, EventArgs.Empty})
                                     End Sub)
         fs.custForm.changebut.PerformClick()
 

@@ -28,6 +28,26 @@ Public Module TestEnv
         LoadNetPath(DataDir.TrimEnd("/"c))
     End Sub
 
+    ''' <summary>Fresh, then what invform_Load and its first showing load behind the licence check.</summary>
+    Public Sub Started()
+        Fresh()
+        memoPath = NetPath
+        loadone("AllSetup.fil", 0, 1, 6, SUln)
+        LOADFile("catnames.fil", 150, 2, catln)
+        LOADFile(memoPath + "UserName6.fil", 0, 4, Userln)
+        LOADFile("jobClass.fil", 0, 6, classln)
+        Using main As New invform()
+            main.loadsetups()
+        End Using
+        LOADHEAD()
+        loaddate()
+        TaxYearSet()
+        ReDim current(1)
+        ReDim Due(1)
+        ReDim overDue(1)
+        Pre = Trim$(CompSetup0.ivprefix0)
+    End Sub
+
     Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" Then
