@@ -43,10 +43,12 @@ Public Class InvoiceEntryTests
         IvTopRec0.JobStat0 = "0"
         IvTopRec0.pda0 = "None"
         IvTopRec0.locktag0 = "0"
+        ' Blank lines and an empty contact list, as a new cash sale gets them (custForm).
         For i As Integer = 1 To 80
-            ivlist0(i) = New InvLine
-            IvListOrig0(i) = New InvLine
+            cleanInvline(ivlist0(i))
+            cleanInvline(IvListOrig0(i))
         Next
+        ReDim contactaray0.cLine0(4)
         Pre = "A"
         InvNumber = 1
         saveInvoice(Pre, InvNumber)
