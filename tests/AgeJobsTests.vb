@@ -6,10 +6,18 @@ Public Class AgeJobsTests
     ''' <summary>A started program on a fresh data folder, book A, no PIN and no sounds.</summary>
     Private Shared Function Start() As Global.Invoice.My.MyProject.MyForms
         TestEnv.Started()
+        TestEnv.Messages.Clear()
         custendi = 0 : CUSTfindList = 0 : InvNumber = 0 : Pre = "A"
         CompSetup0.ivprefix0 = "A" : CompSetup0.ivprelist0 = "A" : CompSetup0.Jobprefixlist0 = "A"
         CompSetup0.Isoundoff0 = "1" : CompSetup0.ShowPrintedOnly0 = "0" : CompSetup0.listQuotes0 = "0"
         pinSetup0.pinChangeIv0 = "0"
+        ' Blank users and job classes, as the start reads them from a folder that has their files.
+        For i = 0 To 50
+            User0(i).userNum0 = Space(2) : User0(i).username0 = Space(14)
+        Next
+        For i = 0 To 10
+            jClass0(i).jobClass0 = Space(10)
+        Next
         Dim fs = Global.Invoice.My.MyProject.Forms
         fs.ageForm = Nothing : fs.jobForm = Nothing : fs.SerDueForm = Nothing : fs.utilform = Nothing
         Return fs

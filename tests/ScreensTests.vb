@@ -39,6 +39,7 @@ Public Class ScreensTests
                 contactaray0.cLine0 = New contactline(4) {}
             Case "Stickerform"
                 ReDim custtemparay0(1)
+                custlistindex = 0
             Case "partInputForm"
                 clearpart(partrec0)
             Case "PasswordForm"
@@ -50,6 +51,8 @@ Public Class ScreensTests
                     saveNoPath(memoPath & "UserName6.fil", 0, i, 4, Userln)
                 Next
                 LOADFile(memoPath & "UserName6.fil", 0, 4, Userln)
+            Case "ageForm"
+                ReDim age0(custendi)
             Case "viewform"
                 viewtype = 8 : doctype = 8
                 ReDim invtotaray0(1)

@@ -21,9 +21,17 @@ Public Module TestEnv
         closer = New Timer With {.Interval = 100}
         closer.Start()
 
+        ' New screens, as a new start of the program has them (setting a default form to Nothing
+        ' disposes the one a test before left open).
+        Dim screens = Global.Invoice.My.MyProject.Forms
+        For Each prop In screens.GetType().GetProperties()
+            If GetType(Form).IsAssignableFrom(prop.PropertyType) Then prop.SetValue(screens, Nothing)
+        Next
+
         ReDim IvBot10.line0(19)
         ReDim IvBot20.line0(59)
         computer = "1"
+        FILENAME = ""
         ' LoadNetPath closes the folder with "\" (the program's separator, "/" under MONO_IOMAP).
         LoadNetPath(DataDir.TrimEnd("/"c))
     End Sub
