@@ -214,52 +214,21 @@ geterror:
     ''' Reads every customer into custaray0(1..endi), with room above to append new customers.
     ''' </summary>
     Public Sub Loadcust(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
-        LoadCustTable(NetPath & filename, endi, ln, custaray0)
+        LoadTable(NetPath & filename, endi, ln, custaray0, 0, 100)
     End Sub
 
     ''' <summary>
     ''' Reads every supplier into supparay0(1..endi).
     ''' </summary>
     Public Sub Loadsupplier(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
-        LoadCustTable(NetPath & filename, endi, ln, supparay0)
-    End Sub
-
-    Private Sub LoadCustTable(ByVal path As String, ByRef endi As Integer, ByVal ln As Integer, ByRef aray() As cust)
-        Dim fn As Integer = OpenRecFile(path, ln)
-        If fn = 0 Then endi = 0 : Exit Sub
-        Dim r As Integer
-        On Error GoTo geterror
-        endi = RecCount(fn, ln)
-        ReDim aray(endi + 100)
-        For r = 1 To endi
-            FileGet(fn, aray(r), r)
-        Next
-        FileClose(fn)
-        Exit Sub
-geterror:
-        FileClose(fn)
-        MsgBox(path & Str(r) & " Record could not be read. " & Err.Description)
+        LoadTable(NetPath & filename, endi, ln, supparay0, 0, 100)
     End Sub
 
     ''' <summary>
     ''' Reads every part of a .Pbr file into part0(1..endi), with room above to append new parts.
     ''' </summary>
     Public Sub LOADpartFile(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
-        Dim path As String = NetPath & filename
-        Dim fn As Integer = OpenRecFile(path, ln)
-        If fn = 0 Then endi = 0 : Exit Sub
-        Dim r As Integer
-        On Error GoTo geterror
-        endi = RecCount(fn, ln)
-        ReDim part0(endi + 500)
-        For r = 1 To endi
-            FileGet(fn, part0(r), r)
-        Next
-        FileClose(fn)
-        Exit Sub
-geterror:
-        FileClose(fn)
-        MsgBox(path & Str(r) & " Record could not be read. " & Err.Description)
+        LoadTable(NetPath & filename, endi, ln, part0, 0, 500)
     End Sub
 
     ''' <summary>
@@ -267,36 +236,31 @@ geterror:
     ''' pages and their part files).
     ''' </summary>
     Public Sub Loadhotkeys(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
-        Dim path As String = NetPath & filename
-        Dim fn As Integer = OpenRecFile(path, ln)
-        If fn = 0 Then endi = 0 : Exit Sub
-        Dim r As Integer
-        On Error GoTo geterror
-        endi = RecCount(fn, ln)
-        ReDim hotkey0(Math.Max(165, endi))
-        For r = 1 To endi
-            FileGet(fn, hotkey0(r), r)
-        Next
-        FileClose(fn)
-        Exit Sub
-geterror:
-        FileClose(fn)
-        MsgBox(path & Str(r) & " Record could not be read. " & Err.Description)
+        LoadTable(NetPath & filename, endi, ln, hotkey0, 165, 0)
     End Sub
 
     ''' <summary>
     ''' Reads a build list (the parts a built part is made of) into PartBuild0(1..endi).
     ''' </summary>
     Public Sub Loadbuild(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
-        Dim path As String = NetPath & filename
+        LoadTable(NetPath & filename, endi, ln, PartBuild0, 0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Reads every record of a file into aray(1..endi), sized to at least least and with room
+    ''' records to spare above endi.
+    ''' </summary>
+    Private Sub LoadTable(Of T As Structure)(ByVal path As String, ByRef endi As Integer, ByVal ln As Integer, ByRef aray() As T, ByVal least As Integer, ByVal room As Integer)
         Dim fn As Integer = OpenRecFile(path, ln)
         If fn = 0 Then endi = 0 : Exit Sub
         Dim r As Integer
         On Error GoTo geterror
         endi = RecCount(fn, ln)
-        ReDim PartBuild0(endi)
+        ReDim aray(Math.Max(least, endi + room))
         For r = 1 To endi
-            FileGet(fn, PartBuild0(r), r)
+            Dim rec As ValueType = aray(r)
+            FileGet(fn, rec, r)
+            aray(r) = CType(rec, T)
         Next
         FileClose(fn)
         Exit Sub

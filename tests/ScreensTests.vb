@@ -40,6 +40,8 @@ Public Class ScreensTests
             Case "Stickerform"
                 ReDim custtemparay0(1)
                 custlistindex = 0
+            Case "jobForm"
+                jobArayEndi = 0
             Case "partInputForm"
                 clearpart(partrec0)
             Case "PasswordForm"
