@@ -62,17 +62,6 @@ Public Class AgeJobsTests
         saveInvoice("A", num)
     End Sub
 
-    ''' <summary>Runs act once the (modal) form is on screen, as the user would act on it.</summary>
-    Private Shared Sub WhenShown(f As Form, act As Action)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Not f.Visible Then Return
-                               t.Stop()
-                               act()
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>The aged list as the main screen's statements button opens it for book A today.</summary>
     Private Shared Function OpenAged(fs As Global.Invoice.My.MyProject.MyForms) As ageForm
         agebooks = "A" : pMon = 0

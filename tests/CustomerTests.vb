@@ -47,17 +47,6 @@ Public Class CustomerTests
         Next
     End Sub
 
-    ''' <summary>Runs act once the (modal) form is on screen, as the user would act on it.</summary>
-    Private Shared Sub WhenShown(f As Form, act As Action)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If Not f.Visible Then Return
-                               t.Stop()
-                               act()
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub AddedCustomerIsSavedAndListed()
         Dim fs = Start()

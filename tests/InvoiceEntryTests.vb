@@ -54,12 +54,6 @@ Public Class InvoiceEntryTests
         saveInvoice(Pre, InvNumber)
     End Sub
 
-    ''' <summary>Runs a Private Sub or handler of a form, as its button or the program would.</summary>
-    Private Shared Sub Run(f As Object, name As String)
-        Dim m = f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        m.Invoke(f, If(m.GetParameters().Length = 0, Nothing, New Object() {f, EventArgs.Empty}))
-    End Sub
-
     ''' <summary>The invoice screen shown and opened for editing, with the Stock file loaded.</summary>
     Private Shared Function OpenForEdit() As InvTopForm
         Dim f As New InvTopForm()

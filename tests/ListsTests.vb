@@ -41,12 +41,6 @@ Public Class ListsTests
         saveInvoice(pre, num)
     End Sub
 
-    ''' <summary>Runs a Private handler of a form as its button does, with that button as sender.</summary>
-    Private Shared Sub Run(f As Object, name As String, Optional sender As Object = Nothing)
-        Dim m = f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-        m.Invoke(f, If(m.GetParameters().Length = 0, Nothing, New Object() {If(sender, f), EventArgs.Empty}))
-    End Sub
-
     ''' <summary>The list screen shown for the books given, as the start leaves the settings.</summary>
     Private Shared Function OpenList(books As String) As listForm
         CompSetup0.ivprefix0 = "A"

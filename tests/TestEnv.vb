@@ -56,6 +56,24 @@ Public Module TestEnv
         Pre = Trim$(CompSetup0.ivprefix0)
     End Sub
 
+    ''' <summary>Runs act once the (modal) form is on screen, as the user would act on it.</summary>
+    Public Sub WhenShown(f As Form, act As Action)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If Not f.Visible Then Return
+                               t.Stop()
+                               act()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Runs a Private Sub or handler of a form as its button or the program does, with
+    ''' that button (or the form) as sender.</summary>
+    Public Sub Run(f As Object, name As String, Optional sender As Object = Nothing)
+        Dim m = f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        m.Invoke(f, If(m.GetParameters().Length = 0, Nothing, New Object() {If(sender, f), EventArgs.Empty}))
+    End Sub
+
     Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" Then
