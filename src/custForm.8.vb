@@ -448,16 +448,14 @@ L0:     Beep()
             Endixa = custendi
             ReDim findaray0(Endixa)
             ' Array assignment shares the array rather than copying it, so the ReDim above is
-            ' replaced.
+            ' replaced. With subfind 1, findaray0 and custtemparay0 are the same array. That works
+            ' because each entry is written at or before the position being read.
             findaray0 = custaray0
         Else
             Endixa = custtempendi
             ReDim findaray0(Endixa)
             findaray0 = custtemparay0
         End If
-        ' The list is built in a new array, so with subfind 1 findaray0 keeps the list being
-        ' narrowed.
-        ReDim custtemparay0(Endixa)
         If CUSTfindList = 0 Then
             custtempendi = 0
             toplabel.Text = "SELECT CUSTOMER "

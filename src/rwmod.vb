@@ -215,6 +215,9 @@ geterror:
     ''' </summary>
     Public Sub Loadcust(ByVal filename As String, ByRef endi As Integer, ByVal ln As Integer)
         LoadTable(NetPath & filename, endi, ln, custaray0, 0, 100)
+        ' custForm builds its list in custtemparay0, which must hold every customer; the list
+        ' it holds now is kept.
+        If custaray0 IsNot Nothing AndAlso (custtemparay0 Is Nothing OrElse UBound(custtemparay0) < UBound(custaray0)) Then ReDim Preserve custtemparay0(UBound(custaray0))
     End Sub
 
     ''' <summary>
