@@ -18,9 +18,7 @@ Public Class AgeJobsTests
         For i = 0 To 10
             jClass0(i).jobClass0 = Space(10)
         Next
-        Dim fs = Global.Invoice.My.MyProject.Forms
-        fs.ageForm = Nothing : fs.jobForm = Nothing : fs.SerDueForm = Nothing : fs.utilform = Nothing
-        Return fs
+        Return Global.Invoice.My.MyProject.Forms
     End Function
 
     ''' <summary>Saves a customer as custInputForm's OK does.</summary>

@@ -9,9 +9,7 @@ Public Class CustomerTests
         custendi = 0 : custtempendi = 0 : custlisttype = 0 : CUSTfindList = 0 : subfind = 0
         custdelnum = 0 : stickercount = 0
         CompSetup0.ivprelist0 = "A"
-        Dim fs = Global.Invoice.My.MyProject.Forms
-        fs.custForm = Nothing : fs.custInputForm = Nothing : fs.contactform = Nothing : fs.Stickerform = Nothing
-        Return fs
+        Return Global.Invoice.My.MyProject.Forms
     End Function
 
     ''' <summary>Saves a customer as custInputForm's OK does (text fields end in a space).</summary>
