@@ -6,8 +6,7 @@ Public Class CustomerTests
     ''' setup's book list and new screens.</summary>
     Private Shared Function Start() As Global.Invoice.My.MyProject.MyForms
         TestEnv.Fresh()
-        custendi = 0 : custtempendi = 0 : custlisttype = 0 : CUSTfindList = 0 : subfind = 0
-        custdelnum = 0 : stickercount = 0
+        custlisttype = 0 : custdelnum = 0 : stickercount = 0
         CompSetup0.ivprelist0 = "A"
         Return Global.Invoice.My.MyProject.Forms
     End Function

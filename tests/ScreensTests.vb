@@ -40,8 +40,6 @@ Public Class ScreensTests
             Case "Stickerform"
                 ReDim custtemparay0(1)
                 custlistindex = 0
-            Case "jobForm"
-                jobArayEndi = 0
             Case "partInputForm"
                 clearpart(partrec0)
             Case "PasswordForm"

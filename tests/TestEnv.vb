@@ -31,7 +31,9 @@ Public Module TestEnv
         ReDim IvBot10.line0(19)
         ReDim IvBot20.line0(59)
         computer = "1"
+        ' No part file, customer list or job list is loaded yet, as at the start.
         FILENAME = ""
+        custendi = 0 : custtempendi = 0 : subfind = 0 : CUSTfindList = 0 : jobArayEndi = 0
         ' LoadNetPath closes the folder with "\" (the program's separator, "/" under MONO_IOMAP).
         LoadNetPath(DataDir.TrimEnd("/"c))
     End Sub
