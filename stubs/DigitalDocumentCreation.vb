@@ -11,11 +11,11 @@
 
 Namespace RareFind.DigitalDocumentCreation
 
-    ''' <summary>The output formats (several spellings of one format name the same value).</summary>
+    ''' <summary>The output formats (several spellings of one format name the same value); the program
+    ''' selects PDF as 0.</summary>
     Public Enum DocumentFormats
-        DOC = 0
-        Word = 0
-        dfDoc = 0
+        PDF = 0
+        dfPDF = 0
         HTML = 1
         dfHtml = 1
         JPG = 2
@@ -25,8 +25,9 @@ Namespace RareFind.DigitalDocumentCreation
         XLS = 3
         EXCEL = 3
         dfXls = 3
-        PDF = 4
-        dfPDF = 4
+        DOC = 4
+        Word = 4
+        dfDoc = 4
         XML = 5
     End Enum
 
