@@ -15,6 +15,7 @@ Partial Public Class InvTopForm
             If UCase(inputboxf(Me, " Network Locked Invoice", "Type 'OK' to Enter Network Locked Invoice", "")) <> "OK" Then Exit Sub
         End If
         Call loadInvoice(Pre, InvNumber)
+        loadone("ANamecont.bw1", 0, Val(IvTopRec0.Actnum0), 13, 750)
         fillInvoiceBoxs()
 
         ' A blank or empty status also passes, because InStr finds a space, or an empty string, at

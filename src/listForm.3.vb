@@ -91,6 +91,7 @@ Partial Public Class listForm
                 Dim invPrefix As String = IvAray0(invRow).IPre0
                 Act = Val(IvAray0(invRow).recordnum0)
                 loadInvoice(invPrefix, Act)
+                loadone("ANamecont.bw1", 0, Val(IvTopRec0.Actnum0), 13, 750)
                 emailsendlable.Visible = True
                 emailsendlable.Text = " Sending Email Invoice " + IvTopRec0.IPre0 + IvTopRec0.recordnum0 + "  " + IvTopRec0.name0
                 emailsendlable.Refresh()
