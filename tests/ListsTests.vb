@@ -282,4 +282,64 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' Customers 2 and 3 added on the customer screen, each with a contact's e-mail entered on the
+    ''' contact screen (Smith@ and Jones@example.com), invoice A1 of customer 2 and A2 of customer 3;
+    ''' then customer 2 looked at on the customer screen.
+    ''' </summary>
+    Friend Shared Sub TwoCustomersInvoiced()
+        TestEnv.Fresh()
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        CompSetup0.ivprelist0 = "A"
+        ClearcustRecord()
+        saveone("Anamedata.bw3", 0, 1, 10, custln)   ' the cash account
+        fs.custForm.Show()
+        For Each name In {"Smith", "Jones"}
+            WhenShown(fs.custInputForm, Sub()
+                                            fs.custInputForm.namebox.Text = name
+                                            WhenShown(fs.contactform, Sub()
+                                                                          fs.contactform.EmailBox.Text = name & "@example.com"
+                                                                          fs.contactform.exitbut.PerformClick()
+                                                                      End Sub)
+                                            fs.custInputForm.contactsBut.PerformClick()
+                                            fs.custInputForm.Enabled = True   ' Mono leaves it disabled after the contact screen
+                                            fs.custInputForm.okbut.PerformClick()
+                                        End Sub)
+            fs.custForm.addbut.PerformClick()
+        Next
+        MakeInvoice("A", 1, "N", 10D, 0D)
+        MakeInvoice("A", 2, "N", 20D, 0D)
+        IvTopRec0.Actnum0 = "00003"
+        saveInvoice("A", 2)
+        Dim row = Enumerable.Range(1, custtempendi).First(Function(i) Val(custtemparay0(i).custnum0) = 2) - 1
+        fs.custForm.custlist.SelectedIndices.Clear()
+        fs.custForm.custlist.Items(row).Selected = True
+        fs.custForm.custlist.Items(row).Focused = True
+        WhenShown(fs.custInputForm, Sub() fs.custInputForm.exitbut.PerformClick())
+        fs.custForm.changebut.PerformClick()
+        fs.custForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceEmailedAsPdfFromTheListGoesToItsAccountsContact()
+        TwoCustomersInvoiced()
+        pinSetup0.useOutlook0 = "1"   ' e-mail through Outlook, as set up on the main screen
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Dim row = Enumerable.Range(1, IvArayEndi).First(Function(i) Val(IvAray0(i).recordnum0) = 2) - 1
+        f.Listall.Items(row).Selected = True
+        f.Listall.Items(row).Focused = True
+        Dim u = Global.Invoice.My.MyProject.Forms.utilform
+        WhenShown(u, Sub() u.EmPdfBut.PerformClick())
+
+        Run(f, "emailSelBut_Click", f.emailSelBut)
+
+        Dim eml = IO.File.ReadAllText(DataDir & "Outlook/message1.eml")
+        Assert.Contains("To: Jones@example.com", eml)
+        Assert.Contains("filename=""Invoice-A2.PDF""", eml)
+        Dim pdf = Convert.ToBase64String(IO.File.ReadAllBytes(ExportFile("Invoice-A2.PDF")))
+        Assert.Contains(pdf, eml.Replace(vbCrLf, ""))
+        f.Close()
+    End Sub
+
 End Class

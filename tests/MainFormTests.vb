@@ -175,4 +175,53 @@ Public Class MainFormTests
         Assert.Contains("quote.txt", received)
     End Sub
 
+    <Fact>
+    Public Sub InvoiceOpenedByNumberIsEmailedToItsAccountsContactThroughSmtp()
+        ListsTests.TwoCustomersInvoiced()
+        Dim listener As Net.Sockets.TcpListener = Nothing
+        Dim port As Integer
+        For port = 925 To 999
+            Try
+                listener = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, port)
+                listener.Start()
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+            End Try
+        Next
+        Dim received As String = ""
+        Dim server = Threading.Tasks.Task.Run(Sub() received = SmtpTake(listener))
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        Pre = "A"
+        TestEnv.InputReply = "A2"
+        Run(fs.invform, "loadoldBut_Click", fs.invform.loadoldBut)
+        WhenShown(fs.utilform, Sub() fs.utilform.EmHtmlBut.PerformClick())
+        ' The SMTP host and port entered in the e-mail screen's settings, then Send.
+        Dim m = fs.EmailForm
+        WhenShown(m, Sub()
+                         m.HostnameTxt.Text = "127.0.0.1"
+                         m.FromTxt.Text = "shop@example.com"
+                         m.SaveSettingsbut.PerformClick()
+                         m.UserNameBox.Text = "shop"   ' Mono's SmtpClient takes no default credentials
+                         m.portBox.Text = port.ToString
+                         m.credOkBut.PerformClick()
+                         m.SendMessageBut.PerformClick()
+                         WhenShown(m, Sub() m.Cancelbut.PerformClick())   ' shown again when the send fails
+                     End Sub)
+
+        Run(fs.InvTopForm, "EmailBut_Click", fs.InvTopForm.EmailBut)
+
+        Dim until = Now.AddSeconds(30)
+        Do Until (mailSent And server.IsCompleted) Or Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        listener.Stop()
+        Dim mail = received.Replace("=" & Environment.NewLine, "")   ' quoted-printable lines joined
+        Assert.Contains("RCPT TO:<Jones@example.com>", mail)
+        Assert.Contains("<strong>Tax Invoice</strong>", mail)
+        Assert.Contains("src=3D""cid:white.jpg""", mail)
+        Assert.Contains("filename=white.jpg", mail)
+        fs.InvTopForm.Hide()
+    End Sub
+
 End Class
