@@ -24,6 +24,8 @@ Partial Class MemoNewForm
         Me.yearBox = New System.Windows.Forms.TextBox()
         Me.AccountBox = New System.Windows.Forms.TextBox()
         Me.memoBox = New System.Windows.Forms.TextBox()
+        Me.sendBut = New System.Windows.Forms.Button()
+        Me.exitBut = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'typeCombo
@@ -89,11 +91,33 @@ Partial Class MemoNewForm
         Me.memoBox.Size = New System.Drawing.Size(460, 284)
         Me.memoBox.TabIndex = 7
         '
+        'sendBut
+        '
+        Me.sendBut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right),System.Windows.Forms.AnchorStyles)
+        Me.sendBut.Location = New System.Drawing.Point(316, 12)
+        Me.sendBut.Name = "sendBut"
+        Me.sendBut.Size = New System.Drawing.Size(75, 47)
+        Me.sendBut.TabIndex = 8
+        Me.sendBut.Text = "&Send"
+        Me.sendBut.UseVisualStyleBackColor = true
+        '
+        'exitBut
+        '
+        Me.exitBut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right),System.Windows.Forms.AnchorStyles)
+        Me.exitBut.Location = New System.Drawing.Point(397, 12)
+        Me.exitBut.Name = "exitBut"
+        Me.exitBut.Size = New System.Drawing.Size(75, 47)
+        Me.exitBut.TabIndex = 9
+        Me.exitBut.Text = "E&XIT"
+        Me.exitBut.UseVisualStyleBackColor = true
+        '
         'MemoNewForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(484, 361)
+        Me.Controls.Add(Me.exitBut)
+        Me.Controls.Add(Me.sendBut)
         Me.Controls.Add(Me.memoBox)
         Me.Controls.Add(Me.AccountBox)
         Me.Controls.Add(Me.yearBox)
@@ -118,4 +142,6 @@ Partial Class MemoNewForm
     Friend WithEvents yearBox As System.Windows.Forms.TextBox
     Friend WithEvents AccountBox As System.Windows.Forms.TextBox
     Friend WithEvents memoBox As System.Windows.Forms.TextBox
+    Friend WithEvents sendBut As System.Windows.Forms.Button
+    Friend WithEvents exitBut As System.Windows.Forms.Button
 End Class

@@ -85,7 +85,8 @@ openerror:
     End Sub
 
     ''' <summary>
-    ''' saveone on a path taken as given: 2 Util.fil, 4 a user record, 30 the licence record.
+    ''' saveone on a path taken as given: 2 Util.fil, 4 a user record, 30 the licence record, 33
+    ''' memorec0 (a memo, memoLn, in the memo company's folder memoPath).
     ''' </summary>
     Public Sub saveNoPath(ByVal filename As String, Optional ByRef endi As Integer = 0, Optional ByVal recnum As Integer = 0, Optional ByVal typ As Integer = 0, Optional ByVal ln As Integer = 0)
         PutRec(filename, endi, recnum, typ, ln, True)
@@ -154,6 +155,7 @@ geterror:
             Case 27 : FilePut(fn, PhSetup0, recnum)
             Case 30 : If nopath Then FilePut(fn, pupfile0, recnum)
             Case 32 : FilePut(fn, rcb0, recnum)
+            Case 33 : FilePut(fn, memorec0, recnum)
         End Select
         endi = RecCount(fn, ln)
         FileClose(fn)
