@@ -187,4 +187,37 @@ Public Class CustomerTests
         Assert.Contains(TestEnv.Messages, Function(m) m.StartsWith("1 Contacts did not get added"))
     End Sub
 
+    <Fact>
+    Public Sub MemoMailSendAppendsAMemoAndExitSavesNone()
+        Dim fs = Start()
+        memoPath = NetPath
+        PutCustomer(1, "Cash Sales", "")
+        PutCustomer(2, "Smith", "3000")
+        fs.custForm.Show()
+        SelectCustomers(fs.custForm, 2)
+        Dim memo = Sub(text As String, but As Button)
+                       WhenShown(fs.MemoNewForm, Sub()
+                                                     fs.MemoNewForm.memoBox.Text &= text
+                                                     but.PerformClick()
+                                                 End Sub)
+                       fs.custForm.memoMBut.PerformClick()
+                   End Sub
+        Dim memos = DataDir & "MemoMail.fil"
+
+        memo("Call back", fs.MemoNewForm.sendBut)
+        Assert.Equal(memoLn, File.ReadAllText(memos).Length)
+        memo("Quote sent", fs.MemoNewForm.sendBut)
+        memo("Not sent", fs.MemoNewForm.exitBut)
+
+        Dim all = File.ReadAllText(memos)
+        Assert.Equal(2 * memoLn, all.Length)
+        For Each r In {0, memoLn}
+            Assert.Equal("2    ", all.Substring(r + 24, 5))
+            Assert.Contains("Smith", all.Substring(r + 29, 1000))
+        Next
+        Assert.Contains("Call back", all.Substring(29, 1000))
+        Assert.Contains("Quote sent", all.Substring(memoLn + 29, 1000))
+        Assert.DoesNotContain("Not sent", all)
+    End Sub
+
 End Class
