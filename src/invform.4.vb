@@ -136,7 +136,8 @@ Partial Public Class invform
         JobOpt.Text = "&1 Find in " & AllSetup0.InvjobName0
         SpareOpt.Text = "&2 Find in " & AllSetup0.InvSpareName0
         CodeOpt.Text = "&3 Find in " & AllSetup0.InvCodeName0
-        ' Users 1 to 50 are listed. Index 0 is not added.
+        ' Users 1 to 50 are listed once, whatever the visits before. Index 0 is not added.
+        salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next

@@ -175,4 +175,15 @@ Public Class MainFormTests
         Assert.Contains("quote.txt", received)
     End Sub
 
+    <Fact>
+    Public Sub TotalsTabOpenedTwiceListsEachSalespersonOnce()
+        TestEnv.Fresh()
+        Using main As New invform()
+            ClickOn(main.totalBut)
+            ClickOn(main.ExittotBut)
+            ClickOn(main.totalBut)
+            Assert.Equal(50, main.salesCombo.Items.Count)
+        End Using
+    End Sub
+
 End Class
