@@ -444,6 +444,9 @@ L0:     Beep()
     ''' </summary>
     Sub finddatasub()
         Dim Endixa As Int32
+        ' Find modes skip entry 1 when it is record 1, the cash account, so that it never appears in
+        ' find results. A sub-find's current list starts with it only when it holds it.
+        Dim firstfind As Integer = 2
         If subfind = 0 Then
             Endixa = custendi
             ReDim findaray0(Endixa)
@@ -455,6 +458,7 @@ L0:     Beep()
             Endixa = custtempendi
             ReDim findaray0(Endixa)
             findaray0 = custtemparay0
+            If Val(findaray0(1).custnum0) <> 1 Then firstfind = 1
         End If
         If CUSTfindList = 0 Then
             custtempendi = 0
@@ -475,9 +479,7 @@ L0:     Beep()
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            ' Find modes start at record 2, so record 1 never appears in find results. The
-            ' unfiltered list starts at 1.
-            For I = 2 To Endixa
+            For I = firstfind To Endixa
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     ' FindLett is a set of initials, so "ABC" keeps names starting with A, B or C.
                     If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
@@ -495,7 +497,7 @@ L0:     Beep()
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.OrangeRed
-            For I = 2 To Endixa
+            For I = firstfind To Endixa
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If Trim(findaray0(I).name0) <> "" Then 'added cos wrong data sorting out needed 4.92
                         If InStr(UCase(GetDataStringf(I)), FindText) > 0 Then
@@ -511,7 +513,7 @@ L0:     Beep()
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            For I = 2 To Endixa
+            For I = firstfind To Endixa
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
                         custtempendi = custtempendi + 1

@@ -187,4 +187,24 @@ Public Class CustomerTests
         Assert.Contains(TestEnv.Messages, Function(m) m.StartsWith("1 Contacts did not get added"))
     End Sub
 
+    <Fact>
+    Public Sub SubFindKeepsTheFirstCustomerOfTheList()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "")
+        PutCustomer(2, "Jones", "3001")
+        PutCustomer(3, "Brown", "3002")
+        fs.custForm.Show()
+        fs.custForm.findBut.PerformClick()
+        fs.custForm.NameCk.Checked = True
+        fs.custForm.findTextBox.Text = "o"
+        fs.custForm.findOkBut.PerformClick()
+        Assert.Equal({"Jones", "Brown"}, ListedNames())
+
+        fs.custForm.findBut.PerformClick()
+        fs.custForm.findTextBox.Text = "jones"
+        fs.custForm.SubFindBut.PerformClick()
+
+        Assert.Equal({"Jones"}, ListedNames())
+    End Sub
+
 End Class
