@@ -496,10 +496,11 @@ Partial Class partInputForm
         Dim defaultdir2 As String, FILE As String
         defaultdir = CurDir() & "\"
 
+        ' Spelt as MkDir below and the picture viewers spell it, for file systems that tell case apart.
         If Trim(NetPath) = "" Then
-            defaultdir2 = CurDir() & "\pictures\"
+            defaultdir2 = CurDir() & "\Pictures\"
         Else
-            defaultdir2 = NetPath & "pictures\"
+            defaultdir2 = NetPath & "Pictures\"
 
 
         End If
@@ -518,17 +519,17 @@ Partial Class partInputForm
         ' This restores the working directory, since the dialog may have changed it.
         ChDir(defaultdir)
 
-        ' A cancelled dialog leaves FileName empty. LastIndexOf then returns -1 and Substring(0)
+        ' A cancelled dialog leaves FileName empty. LastIndexOfAny then returns -1 and Substring(0)
         ' is empty, so the routine exits here.
-        If FILE.Substring(FILE.LastIndexOf("\") + 1) = "" Then Exit Sub
+        If FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1) = "" Then Exit Sub
 
 
         ' A file already in the pictures folder is used as it is. Any other file is copied there,
         ' because only the bare file name is stored.
-        If Trim(UCase(FILE)) = UCase(defaultdir2 & FILE.Substring(FILE.LastIndexOf("\") + 1)) Then
-            Rub = FILE.Substring(FILE.LastIndexOf("\") + 1)
+        If Trim(UCase(FILE)) = UCase(defaultdir2 & FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1)) Then
+            Rub = FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1)
         Else
-            Rub = FILE.Substring(FILE.LastIndexOf("\") + 1)
+            Rub = FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1)
             FileCopy(FILE, defaultdir2 & Rub)
         End If
 

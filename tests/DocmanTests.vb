@@ -87,4 +87,23 @@ Public Class DocmanTests
         Assert.Equal("Smith", Trim(custrec0.name0))
     End Sub
 
+    <Fact>
+    Public Sub PictureFromAnotherFolderIsCopiedIntoPictures()
+        TestEnv.Fresh()
+        ' Mono's file dialog gives the path with "/".
+        Dim pic = OutsideFile("back.jpg").Replace("\", "/")
+        FILENAME = "Stock"
+        partnew = 1
+        partrec0 = New Partrec
+        Dim f As New partInputForm()
+        f.Show()
+        Application.DoEvents()
+        PickFile(pic)
+        f.PictBut.PerformClick()
+        f.Close()
+
+        Assert.Equal("back.jpg", Trim(f.PictureBox.Text))
+        Assert.True(File.Exists(NetPath & "Pictures\back.jpg"))
+    End Sub
+
 End Class
