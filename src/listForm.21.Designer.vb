@@ -1395,6 +1395,7 @@ Partial Class listForm
         '
         'FormAllCk
         '
+        Me.FormAllCk.Checked = True
         Me.FormAllCk.Location = New System.Drawing.Point(10, 26)
         Me.FormAllCk.Name = "FormAllCk"
         Me.FormAllCk.Size = New System.Drawing.Size(150, 22)
@@ -1506,6 +1507,7 @@ Partial Class listForm
         '
         'PayAllCk
         '
+        Me.PayAllCk.Checked = True
         Me.PayAllCk.Location = New System.Drawing.Point(10, 34)
         Me.PayAllCk.Name = "PayAllCk"
         Me.PayAllCk.Size = New System.Drawing.Size(100, 22)
@@ -1559,6 +1561,7 @@ Partial Class listForm
         '
         'StaffAllCk
         '
+        Me.StaffAllCk.Checked = True
         Me.StaffAllCk.Location = New System.Drawing.Point(130, 3)
         Me.StaffAllCk.Name = "StaffAllCk"
         Me.StaffAllCk.Size = New System.Drawing.Size(100, 20)

@@ -282,4 +282,22 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub FirstOkForAllAccountsListsEveryInvoice()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "P", 50D, 0D)
+        MakeInvoice("A", 3, "Q", 40D, 0D)
+        CompSetup0.ivprelist0 = "A"
+        CompSetup0.listbooktype0 = "2"     ' the books entered
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        Run(fs.invform, "listallbut_Click", fs.invform.listallbut)
+        fs.listForm.AllActBut.PerformClick()
+
+        fs.listForm.OkTopBut.PerformClick()
+
+        Assert.Equal(3, IvArayEndi)
+        fs.listForm.Close()
+    End Sub
+
 End Class
