@@ -183,7 +183,8 @@ puterror:
     ''' <summary>
     ''' Reads a whole table into its global array, record r into entry r (jobClass.fil record r
     ''' into jClass0(r - 1)): 2 cat0, 4 User0 (path as given), 5 pgroup0, 6 jClass0, 7 deposit0,
-    ''' 8 bank0. endi receives the record count.
+    ''' 8 bank0. endi receives the record count. Every entry the file does not hold reads as a
+    ''' blank record.
     ''' </summary>
     Public Sub LOADFile(ByVal filename As String, ByRef endi As Integer, ByVal typ As Integer, ByVal ln As Integer)
         Dim path As String = NetPath & filename
@@ -193,6 +194,8 @@ puterror:
         Dim r As Integer
         On Error GoTo geterror
         endi = RecCount(fn, ln)
+        Dim aray As Array = Choose(typ - 1, cat0, Nothing, User0, pgroup0, jClass0, deposit0, bank0)
+        For r = 0 To UBound(aray) : aray.SetValue(BlankRec(aray.GetValue(r)), r) : Next
         For r = 1 To endi
             Select Case typ
                 Case 2 : If r > UBound(cat0) Then Exit For Else FileGet(fn, cat0(r), r)
@@ -209,6 +212,17 @@ geterror:
         FileClose(fn)
         MsgBox(path & Str(r) & " Record could not be read. " & Err.Description)
     End Sub
+
+    ''' <summary>
+    ''' The record with every fixed-length field filled with spaces, as a blank record reads.
+    ''' </summary>
+    Private Function BlankRec(ByVal rec As ValueType) As ValueType
+        For Each f As Reflection.FieldInfo In rec.GetType().GetFields()
+            Dim a As VBFixedStringAttribute = Attribute.GetCustomAttribute(f, GetType(VBFixedStringAttribute))
+            If a IsNot Nothing Then f.SetValue(rec, Space(a.Length))
+        Next
+        Return rec
+    End Function
 
     ''' <summary>
     ''' Reads every customer into custaray0(1..endi), with room above to append new customers.
