@@ -5,19 +5,14 @@ Public Class AgeJobsTests
 
     ''' <summary>A started program on a fresh data folder, book A, no PIN and no sounds.</summary>
     Private Shared Function Start() As Global.Invoice.My.MyProject.MyForms
+        ' No users or job classes loaded yet, as at the start; Started reads their (empty) files.
+        ReDim User0(50) : ReDim jClass0(10)
         TestEnv.Started()
         TestEnv.Messages.Clear()
         custendi = 0 : CUSTfindList = 0 : InvNumber = 0 : Pre = "A"
         CompSetup0.ivprefix0 = "A" : CompSetup0.ivprelist0 = "A" : CompSetup0.Jobprefixlist0 = "A"
         CompSetup0.Isoundoff0 = "1" : CompSetup0.ShowPrintedOnly0 = "0" : CompSetup0.listQuotes0 = "0"
         pinSetup0.pinChangeIv0 = "0"
-        ' Blank users and job classes, as the start reads them from a folder that has their files.
-        For i = 0 To 50
-            User0(i).userNum0 = Space(2) : User0(i).username0 = Space(14)
-        Next
-        For i = 0 To 10
-            jClass0(i).jobClass0 = Space(10)
-        Next
         Return Global.Invoice.My.MyProject.Forms
     End Function
 
@@ -244,5 +239,19 @@ Public Class AgeJobsTests
         Dim folder = file.Substring(0, file.LastIndexOf("/"c))
         Return Directory.GetFiles(folder).Contains(file)
     End Function
+
+    <Fact>
+    Public Sub JobListShowsItsJobWithAnEmptyJobClassFile()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "0", "0", Today)
+        PutInvoice(1, 1, "J", Today, "44.00", "0")
+        Dim f = fs.jobForm
+        f.Show()
+        Application.DoEvents()
+        f.alljobsBut.PerformClick()
+        Dim row = f.Listall.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) Trim(s.Text))
+        Assert.Contains("Smith", row)
+        f.Close()
+    End Sub
 
 End Class
