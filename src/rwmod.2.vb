@@ -37,7 +37,7 @@ Partial Module rwmod
             rec = book(r)
             If InStr("NLHBJQEP", rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If stattype <> "" And InStr(stattype, rec.Stat0) = 0 Then Continue For
-            If paytype = 1 And InStr("NLHBJ", rec.Stat0) = 0 Then Continue For
+            If paytype = 1 And rec.Stat0 = "P" Then Continue For
             If paytype = 2 And rec.Stat0 <> "P" Then Continue For
             If custrecnum > 0 And Val(rec.Actnum0) <> custrecnum Then Continue For
             If salesnum > 0 And Val(rec.Staff0) <> salesnum Then Continue For

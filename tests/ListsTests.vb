@@ -282,4 +282,19 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub QuickQuotesListHoldsTheUnpaidQuotesAndEstimates()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "Q", 40D, 0D)
+        MakeInvoice("A", 3, "E", 60D, 0D)
+        MakeInvoice("A", 4, "P", 50D, 0D)
+        Dim f = OpenList("A")
+        Run(f, "QQuoteBut_Click", f.QQuoteBut)
+        Dim listed = Enumerable.Range(1, IvArayEndi).Select(Function(i) Val(IvAray0(i).recordnum0) & IvAray0(i).Stat0).ToArray()
+        Assert.Equal({"2Q", "3E"}, listed)
+        Assert.Equal(2, f.Listall.VirtualListSize)
+        f.Close()
+    End Sub
+
 End Class

@@ -37,11 +37,11 @@ Public Class RwmodListsTests
 
         LOADInvListFile("A", IvArayEndi, "", 0, 0, 1, "", 0, 0, 0, 0, 1)
 
-        Assert.Equal(2, IvArayEndi)
-        Assert.Equal({"N", "L"}, {IvAray0(1).Stat0, IvAray0(2).Stat0})
-        Assert.Equal(120D, listtot)
+        Assert.Equal(3, IvArayEndi)
+        Assert.Equal({"N", "L", "Q"}, {IvAray0(1).Stat0, IvAray0(2).Stat0, IvAray0(3).Stat0})
+        Assert.Equal(190D, listtot)
         Assert.Equal(30D, listpaid)
-        Assert.Equal(90D, listNPaid)
+        Assert.Equal(160D, listNPaid)
     End Sub
 
     <Fact>
