@@ -253,7 +253,7 @@ Partial Module rwmod
                 If age = "D" Then .dueAge += bal
                 If age = "O" Then .OdueAge += bal
                 .totAge = .currAge + .dueAge + .OdueAge
-                .showtag0 = "1"
+                If age = "C" Then .showtag0 = "1"
                 Dim old As Decimal = CDec(sTodaynumber - InvDayNumber(rec))
                 If old > .daysAge Then .daysAge = old
             End With

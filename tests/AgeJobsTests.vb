@@ -254,4 +254,17 @@ Public Class AgeJobsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub CurrentOnlyListsJustTheCustomerWithACurrentAmount()
+        Dim fs = Start()
+        TwoInvoicesOwing()
+        PutCustomer(3, "Jones", "30", "0", Today)
+        PutInvoice(3, 3, "N", Today.AddDays(-90), "80.00", "30")
+        Dim f = OpenAged(fs)
+        f.OptCurr.PerformClick()
+        Dim names = Enumerable.Range(1, ageEndi).Select(Function(i) Trim(agetemp0(i).actnam0)).ToArray()
+        Assert.Equal({"Smith"}, names)
+        f.Close()
+    End Sub
+
 End Class
