@@ -37,7 +37,7 @@ Partial Module rwmod
             rec = book(r)
             If InStr("NLHBJQEP", rec.Stat0) = 0 Or Len(rec.Stat0) <> 1 Then Continue For
             If stattype <> "" And InStr(stattype, rec.Stat0) = 0 Then Continue For
-            If paytype = 1 And InStr("NLHBJ", rec.Stat0) = 0 Then Continue For
+            If paytype = 1 And rec.Stat0 = "P" Then Continue For
             If paytype = 2 And rec.Stat0 <> "P" Then Continue For
             If custrecnum > 0 And Val(rec.Actnum0) <> custrecnum Then Continue For
             If salesnum > 0 And Val(rec.Staff0) <> salesnum Then Continue For
@@ -253,7 +253,7 @@ Partial Module rwmod
                 If age = "D" Then .dueAge += bal
                 If age = "O" Then .OdueAge += bal
                 .totAge = .currAge + .dueAge + .OdueAge
-                .showtag0 = "1"
+                If age = "C" Then .showtag0 = "1"
                 Dim old As Decimal = CDec(sTodaynumber - InvDayNumber(rec))
                 If old > .daysAge Then .daysAge = old
             End With
