@@ -9,10 +9,14 @@ Public Module TestEnv
     Public DataDir As String
     Private WithEvents closer As Timer
 
-    ''' <summary>A new empty data folder made current and NetPath, with the start's globals.</summary>
+    ''' <summary>A new data folder as the README's start makes it, current and NetPath, with the start's globals.</summary>
     Public Sub Fresh()
         DataDir = Path.Combine(Path.GetTempPath(), "invtest-" & Guid.NewGuid().ToString("N")) & "/"
         Directory.CreateDirectory(DataDir)
+        ' The files that the README's start copies into a new data folder (sounds, white.jpg).
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src/install"))
+            File.Copy(f, DataDir & Path.GetFileName(f))
+        Next
         ChDir(DataDir)
         Answer = DialogResult.Yes
         InputReply = ""
