@@ -245,4 +245,22 @@ Public Class AgeJobsTests
         Return Directory.GetFiles(folder).Contains(file)
     End Function
 
+    <Fact>
+    Public Sub JobEditedAndSavedKeepsItsDueDateOnThe16th()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "0", "0", Today)
+        Dim due As New Date(Today.Year + 1, 5, 16)
+        PutInvoice(1, 1, "J", due, "0.00", "0")
+        Dim f = fs.jobForm
+        f.Show()
+        Application.DoEvents()
+        f.alljobsBut.PerformClick()
+
+        f.EditJobBut.PerformClick()
+        f.exitSaveStatBut.PerformClick()
+        loadInvoice("A", 1)
+        Assert.Equal(Format(due, "yyyyMMdd"), IvTopRec0.crdate0)
+        f.Close()
+    End Sub
+
 End Class
