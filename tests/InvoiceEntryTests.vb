@@ -216,4 +216,20 @@ Public Class InvoiceEntryTests
         Assert.Equal("1", hotkey0(45).discount0)
     End Sub
 
+    <Fact>
+    Public Sub PartAddedWithSoundOnPlaysTheInstalledSound()
+        Setup("N")
+        CompSetup0.Isoundoff0 = ""
+        Dim f = OpenForEdit()
+        partrecnum = 1
+        Row = 1
+        Run(f, "AddPartToInv")
+        f.Close()
+        Assert.Equal("P100", Trim(ivlist0(1).partnum0))
+        ' The program plays posdone.wav from the current folder on a worker thread, where an error
+        ' (a missing or bad file) ends it; the test host ignores errors there, so load it here.
+        Dim sound As New Media.SoundPlayer("posdone.wav")
+        sound.Load()
+    End Sub
+
 End Class
