@@ -282,6 +282,39 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub FirstOkForAllAccountsListsEveryInvoice()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "P", 50D, 0D)
+        MakeInvoice("A", 3, "Q", 40D, 0D)
+        CompSetup0.ivprelist0 = "A"
+        CompSetup0.listbooktype0 = "2"     ' the books entered
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        Run(fs.invform, "listallbut_Click", fs.invform.listallbut)
+        fs.listForm.AllActBut.PerformClick()
+
+        fs.listForm.OkTopBut.PerformClick()
+
+        Assert.Equal(3, IvArayEndi)
+        fs.listForm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuickQuotesListHoldsTheUnpaidQuotesAndEstimates()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "Q", 40D, 0D)
+        MakeInvoice("A", 3, "E", 60D, 0D)
+        MakeInvoice("A", 4, "P", 50D, 0D)
+        Dim f = OpenList("A")
+        Run(f, "QQuoteBut_Click", f.QQuoteBut)
+        Dim listed = Enumerable.Range(1, IvArayEndi).Select(Function(i) Val(IvAray0(i).recordnum0) & IvAray0(i).Stat0).ToArray()
+        Assert.Equal({"2Q", "3E"}, listed)
+        Assert.Equal(2, f.Listall.VirtualListSize)
+        f.Close()
+    End Sub
+
     ''' <summary>
     ''' Customers 2 and 3 added on the customer screen, each with a contact's e-mail entered on the
     ''' contact screen (Smith@ and Jones@example.com), invoice A1 of customer 2 and A2 of customer 3;

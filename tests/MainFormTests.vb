@@ -176,6 +176,17 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub TotalsTabOpenedTwiceListsEachSalespersonOnce()
+        TestEnv.Fresh()
+        Using main As New invform()
+            ClickOn(main.totalBut)
+            ClickOn(main.ExittotBut)
+            ClickOn(main.totalBut)
+            Assert.Equal(50, main.salesCombo.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InvoiceOpenedByNumberIsEmailedToItsAccountsContactThroughSmtp()
         ListsTests.TwoCustomersInvoiced()
         Dim listener As Net.Sockets.TcpListener = Nothing
