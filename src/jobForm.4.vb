@@ -323,6 +323,7 @@ Partial Public Class jobForm
                 prnt = jobAray0(itemNum).IPre0
                 recNum = Val(jobAray0(itemNum).recordnum0)
                 loadInvoice(prnt, recNum)
+                loadone("ANamecont.bw1", 0, Val(IvTopRec0.Actnum0), 13, 750)
                 emailsendlable.Visible = True
                 emailsendlable.Text = " Sending Email Invoice " & IvTopRec0.IPre0 & IvTopRec0.recordnum0 & "  " & IvTopRec0.name0
                 emailsendlable.Refresh()

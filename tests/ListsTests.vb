@@ -375,4 +375,27 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub JobEmailedFromTheJobListGoesToItsAccountsContact()
+        TwoCustomersInvoiced()
+        IvTopRec0.Stat0 = "J"
+        saveInvoice("A", 2)
+        pinSetup0.useOutlook0 = "1"
+        CompSetup0.Jobprefixlist0 = "A"
+        LOADFile(NetPath & "UserName6.fil", 0, 4, Userln)   ' users and job classes, as the start reads them
+        LOADFile("jobClass.fil", 0, 6, classln)
+        Dim f As New jobForm()
+        f.Show()
+        Application.DoEvents()
+        f.alljobsBut.PerformClick()
+        f.Listall.Items(0).Selected = True
+        Dim u = Global.Invoice.My.MyProject.Forms.utilform
+        WhenShown(u, Sub() u.EmPdfBut.PerformClick())
+
+        Run(f, "emailSelBut_Click", f.emailSelBut)
+
+        Assert.Contains("To: Jones@example.com", IO.File.ReadAllText(DataDir & "Outlook/message1.eml"))
+        f.Close()
+    End Sub
+
 End Class
