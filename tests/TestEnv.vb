@@ -35,6 +35,8 @@ Public Module TestEnv
         ReDim IvBot10.line0(19)
         ReDim IvBot20.line0(59)
         computer = "1"
+        ' The PIN and mail setup of a new computer (a test before may have chosen Outlook).
+        pinSetup0 = New PinSetup
         ' No part file, customer list or job list is loaded yet, as at the start.
         FILENAME = ""
         custendi = 0 : custtempendi = 0 : subfind = 0 : CUSTfindList = 0 : jobArayEndi = 0
