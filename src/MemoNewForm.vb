@@ -6,8 +6,7 @@ Public Class MemoNewForm
     ''' </summary>
     Private Sub sendBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sendBut.Click
         Dim endi As Integer
-        ' A blank field is " ", as ClearcustRecord has it: FilePut pads it with spaces (Nothing and "" leave NULs).
-        memorec0.memotag0 = " " : memorec0.Recnum0 = " " : memorec0.read0 = " " : memorec0.From0 = " " : memorec0.email0 = " " : memorec0.spare0 = " "
+        memorec0 = BlankRec(memorec0)
         memorec0.memotype0 = Strings.Left(typeCombo.Text, 1)
         memorec0.urgent0 = Strings.Left(urgentCombo.Text, 1)
         memorec0.time0 = TimeBox.Text

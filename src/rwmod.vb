@@ -218,7 +218,7 @@ geterror:
     ''' <summary>
     ''' The record with every fixed-length field filled with spaces, as a blank record reads.
     ''' </summary>
-    Private Function BlankRec(ByVal rec As ValueType) As ValueType
+    Public Function BlankRec(ByVal rec As ValueType) As ValueType
         For Each f As Reflection.FieldInfo In rec.GetType().GetFields()
             Dim a As VBFixedStringAttribute = Attribute.GetCustomAttribute(f, GetType(VBFixedStringAttribute))
             If a IsNot Nothing Then f.SetValue(rec, Space(a.Length))
