@@ -37,9 +37,9 @@ Public Module TestEnv
         computer = "1"
         ' The PIN and mail setup of a new computer (a test before may have chosen Outlook).
         pinSetup0 = New PinSetup
-        ' No part file, customer list or job list is loaded yet, as at the start.
+        ' No part file, customer list or job list is loaded yet and no new invoice is open, as at the start.
         FILENAME = ""
-        custendi = 0 : custtempendi = 0 : subfind = 0 : CUSTfindList = 0 : jobArayEndi = 0
+        custendi = 0 : custtempendi = 0 : subfind = 0 : CUSTfindList = 0 : jobArayEndi = 0 : newinvtag = 0
         ' LoadNetPath closes the folder with "\" (the program's separator, "/" under MONO_IOMAP).
         LoadNetPath(DataDir.TrimEnd("/"c))
     End Sub
