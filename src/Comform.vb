@@ -299,7 +299,7 @@ err2:   MsgBox("There was an error writing to " & CompSetup0.IDocketPort0, MsgBo
             If Mid(CompSetup0.IDocketPort0, 1, 3) = "LPT" Or CompSetup0.IDocketBaud0 = "V-PORT" Then
                 lptPort1.Port = UCase(Trim(CompSetup0.IDocketPort0))
                 lptPort1.Open()
-                If CompSetup0.IDocketBrand0 = "0" Or CompSetup0.IDocketBrand0 = "2" Then lptPort1.Write(Chr(27) & "p" & Chr(0) & Chr(24))
+                If CompSetup0.IDocketBrand0 = "0" Or CompSetup0.IDocketBrand0 = "2" Then lptPort1.Write(Chr(27) & "p" & Chr(0) & Chr(24) & Chr(150))
                 If CompSetup0.IDocketBrand0 = "1" Then lptPort1.Write(Chr(7))
                 lptPort1.Close()
                 Exit Sub
@@ -312,7 +312,7 @@ err2:   MsgBox("There was an error Openning Draw to " & CompSetup0.IDrawPort0, M
             If CompSetup0.IDocketBaud0 <> "V-PORT" Then SerialPort1.Close()
         End If
         If InStr(Mid(CompSetup0.IDrawPort0, 1, 3), "COM") Then
-            If CompSetup0.IDocketBaud0 <> "V-PORT" Then SerialPort1.Close()
+            If CompSetup0.IDrawBaud0 <> "V-PORT" Then SerialPort1.Close()
         End If
     End Sub
 
@@ -374,8 +374,11 @@ err2:   MsgBox("There was an error Openning Draw to " & CompSetup0.IDrawPort0, M
             ' The port is opened and closed once per copy. A copys value under 1 prints nothing.
             For n = 1 To copys
                 SerialPort1.Open()
-                escInvoicePrint(SerialPort1)
-                SerialPort1.Close()
+                Try
+                    escInvoicePrint(SerialPort1)
+                Finally
+                    SerialPort1.Close()
+                End Try
             Next
             Exit Sub
         End If
@@ -397,6 +400,7 @@ err2:   MsgBox("There was an error Openning Draw to " & CompSetup0.IDrawPort0, M
                 temptot = 0 : tot = 0 : subtot = 0 : Gtot = 0
                 PrintDocument1.Print()
             Next
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -599,7 +603,7 @@ err2:   MsgBox("There was an error Openning Draw to " & CompSetup0.IDrawPort0, M
             If CompSetup0.noPrintQty0 <> "1" Then
                 Rub = Trim(ivlist0(J).Qty0).PadRight(6)
             Else
-                Rub = Rub.PadRight(6)
+                Rub = Space(6)
             End If
             ' Price columns are added only when prices are shown, or when the part number starts
             ' with "-", and only for a nonzero sell price.
