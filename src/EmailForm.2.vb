@@ -419,7 +419,7 @@ Public Class EmailForm
         Dim linkedLogo As LinkedResource
         Dim txtbodymsg As String
         Dim txtmsg As String
-        Dim mail As MailMessage
+        Dim mail As MailMessage = Nothing
         Dim Lheadattach As List(Of String)
         Dim objAttachments As String
         Dim objFileAttachments() As String
@@ -520,6 +520,7 @@ Public Class EmailForm
                     linkedLogo = New LinkedResource(objFileAttachments(eachAttach))
                     objAttachmentsfil = New IO.FileInfo(objFileAttachments(eachAttach))
                     If objAttachmentsfil.Name <> "lheadpic-" & computer & ".jpg" Then
+                        linkedLogo.Dispose()
                         Lheadattach.Add(objFileAttachments(eachAttach))
                     Else
                         'Add letter head as a image to be displayed in letter 
@@ -539,6 +540,10 @@ Public Class EmailForm
 
 
             AddHandler SmtpServer.SendCompleted, AddressOf SendCompletedCallback
+            AddHandler SmtpServer.SendCompleted, Sub(s As Object, ev As AsyncCompletedEventArgs)
+                                                     mail.Dispose()
+                                                     CType(s, SmtpClient).Dispose()
+                                                 End Sub
 
             bCouldNotSendEmail = False
             ' mailSent is cleared before sending and set by the callback, so a caller can wait on
@@ -554,6 +559,8 @@ Public Class EmailForm
 
         Catch
             bCouldNotSendEmail = True
+            If mail IsNot Nothing Then mail.Dispose()
+            SmtpServer.Dispose()
         End Try
 
         If bCouldNotSendEmail Then Return EmailModError.OtherError
@@ -646,7 +653,12 @@ Public Class EmailForm
             Message = MessageTxt.Text
         End If
 
-        SendOutlookEmail(Trim(Message) & "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments)
+        Dim sendResult As EmailModError = SendOutlookEmail(Trim(Message) & "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments)
+        If sendResult <> EmailModError.None Then
+            If sendResult = EmailModError.OtherError Then MsgBox("Outlook could not create the email")
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         DialogResult = Windows.Forms.DialogResult.Ignore
         Me.Cursor = Cursors.Default
     End Sub
@@ -689,7 +701,7 @@ Public Class EmailForm
             Me.Width = wt
         Else
             Me.Top = 5
-            If Hgt - 10 < Ht Then Me.Height = Ht Else Me.Height = Hgt - 20
+            If Hgt - 20 < Ht Then Me.Height = Ht Else Me.Height = Hgt - 20
             Me.Width = wt
         End If
 
@@ -862,9 +874,9 @@ Public Class EmailForm
             contactcount = filesinfo.Length
         End If
         If pinSetup0.GetContacts0 = "1" Then
-            ReDim Wcontactaray0(contactcount + 53)
+            ReDim Wcontactaray0(contactcount + 58)
         Else
-            ReDim Wcontactaray0(53)
+            ReDim Wcontactaray0(58)
         End If
 
         LOADFile(memoPath & "UserName6.fil", 0, 4, Userln)
@@ -932,22 +944,30 @@ Public Class EmailForm
                             ' before the "@" and the next "<".
                             contactnm = UCase(My.Computer.FileSystem.ReadAllText(contactnmtext))
 
+                            Searchmail = ""
                             If contactnm.Contains("@") Then
 
                                 While True
 
                                     k = contactnm.IndexOf("<C:EMAILADDRESS C:ELEMENTID", k)
+                                    If k < 0 Then
+                                        k = 0
+                                        Searchmail = ""
+                                        Exit While
+                                    End If
                                     K0 = contactnm.IndexOf("</C:EMAILADDRESS>", k + 4)
                                     Searchmail = contactnm.Substring(k, K0 - k)
                                     If Searchmail.Contains("PREFERRED") Then Exit While
                                     k = K0
                                 End While
 
-                                K1 = Searchmail.IndexOf("@")
+                                If Searchmail <> "" Then
+                                    K1 = Searchmail.IndexOf("@")
 
-                                k = Searchmail.Substring(0, K1).LastIndexOf(">")
-                                K0 = Searchmail.IndexOf("<", K1)
-                                Searchmail = Searchmail.Substring(k + 1, K0 - (k + 1))
+                                    k = Searchmail.Substring(0, K1).LastIndexOf(">")
+                                    K0 = Searchmail.IndexOf("<", K1)
+                                    Searchmail = Searchmail.Substring(k + 1, K0 - (k + 1))
+                                End If
                             End If
 
                             k = contactnm.IndexOf("<C:FORMATTEDNAME", k)
@@ -1055,7 +1075,7 @@ Public Class EmailForm
                 User0(I).username0 = Rub
                 Wcontactaray0(contact).name0 = User0(I).username0
                 Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(I).userEmail0), 0, 0)
-                User0(I).userEmail0 = Rub
+                If Rub <> "" Then User0(I).userEmail0 = Rub
                 Wcontactaray0(contact).email0 = User0(I).userEmail0
             End If
             saveNoPath(memoPath & "UserName6.fil", 0, I, 4, Userln)
