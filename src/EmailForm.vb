@@ -377,6 +377,7 @@ skipbcc:
         Dim initError As Boolean = False
         Dim attachmentFList As List(Of String)
         Dim client As New SmtpClient(HostSMTP)
+        Dim mailMessage As MailMessage = Nothing
         Try
             '
             '   server address credentials if required
@@ -394,7 +395,7 @@ skipbcc:
             '
             '   new mail message
             '
-            Dim mailMessage As New MailMessage()
+            mailMessage = New MailMessage()
             mailMessage.Priority = MailPriority.Normal
 
             '
@@ -501,6 +502,7 @@ skipbcc:
                     ' an ordinary attachment.
                     If finfo.Name <> "lheadpic-" & computer & ".jpg" Then
                         attachmentFList.Add(Attachments(attachmentf))
+                        AttachmentL.Dispose()
                         GoTo skipimage
                     End If
                     ' The content ID is the bare file name, which matches the "cid:" reference
@@ -524,6 +526,8 @@ skipimage:
             '       add the message completed event here
             '
             AddHandler client.SendCompleted, AddressOf SendCompletedCallback
+            AddHandler client.SendCompleted, Sub(s As Object, ev As System.ComponentModel.AsyncCompletedEventArgs) mailMessage.Dispose()
+            AddHandler client.SendCompleted, Sub(s As Object, ev As System.ComponentModel.AsyncCompletedEventArgs) CType(s, SmtpClient).Dispose()
             initError = False
             ' mailSent is cleared just before queuing so the caller can wait until the callback
             ' sets it again.
@@ -543,6 +547,8 @@ skipimage:
 
         Catch
             initError = True
+            If mailMessage IsNot Nothing Then mailMessage.Dispose()
+            client.Dispose()
         End Try
 
         If initError Then Return EmailModError.OtherError
@@ -637,7 +643,12 @@ skipimage:
         End If
 
         ' "<BR>" is appended after the trimmed text so the HTML part starts on a new line.
-        SendOutlookEmail(Trim(Message) & "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments)
+        Dim sendResult As EmailModError = SendOutlookEmail(Trim(Message) & "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments)
+        If sendResult <> EmailModError.None Then
+            If sendResult = EmailModError.OtherError Then MsgBox("Outlook could not create the email")
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
 
         ' Ignore lets the caller tell a hand-off to Outlook apart from OK, which means send
@@ -670,7 +681,7 @@ skipimage:
         If Me.Height < Ht - 2 Or Me.Width < wt - 2 Then GoTo Jmax2
         If Me.Height > Ht + 5 Then GoTo Jmax2
         Me.Top = 5
-        If Hgt - 10 < Ht Then
+        If Hgt - 20 < Ht Then
             Me.Height = Ht
         Else
             Me.Height = Hgt - 20
@@ -877,9 +888,9 @@ Jmax2:  Me.Top = topp
         ' Extra slots, one per file in the contacts folder, are reserved only when Windows
         ' contacts are listed.
         If pinSetup0.GetContacts0 = "1" Then
-            ReDim Wcontactaray0(contactcount + 53)
+            ReDim Wcontactaray0(contactcount + 58)
         Else
-            ReDim Wcontactaray0(53)
+            ReDim Wcontactaray0(58)
         End If
 
         var = memoPath & "UserName6.fil"
@@ -951,10 +962,12 @@ lnex:   Next
             If var <> "CONTACT" Then GoTo skip
             '
             xmlstram = UCase(My.Computer.FileSystem.ReadAllText(contactFile))
+            xmlstring = ""
             If Not xmlstram.Contains("@") Then GoTo skipcont
             ' find email address
             Do
                 an1 = xmlstram.IndexOf("<C:EMAILADDRESS C:ELEMENTID", an1)
+                If an1 < 0 Then Exit Do
                 End1 = xmlstram.IndexOf("</C:EMAILADDRESS>", an1 + 4)
                 xmlstring = xmlstram.Substring(an1, End1 - an1)
                 ' The first email element that contains PREFERRED is taken.
@@ -964,6 +977,11 @@ lnex:   Next
                 End If
                 Exit Do
             Loop
+            If an1 < 0 Then
+                xmlstring = ""
+                an1 = 0
+                GoTo skipcont
+            End If
             Dim ie As Integer
             ' The address is the text between the last ">" before the "@" and the next "<".
             ie = xmlstring.IndexOf("@")
@@ -1063,7 +1081,7 @@ noddir:
                 User0(in0).username0 = Rub
                 Wcontactaray0(contact).name0 = User0(in0).username0
                 Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(in0).userEmail0), 0, 0)
-                User0(in0).userEmail0 = Rub
+                If Rub <> "" Then User0(in0).userEmail0 = Rub
                 Wcontactaray0(contact).email0 = User0(in0).userEmail0
             End If
             saveNoPath(memoPath & "UserName6.fil", 0, in0, 4, Userln)
@@ -1212,7 +1230,7 @@ skipat:
             Subject = Subject & "  Attachment - " & attach.Substring(I)
         End If
         Subject = Subject.Replace("&", "and")
-        Rub = "mailto:" & Trim(too) & "?subject=" & Chr(34) & Subject & Chr(34) & "&body=" & Chr(34) & body & Chr(34)
+        Rub = "mailto:" & Trim(too) & "?subject=" & Subject & "&body=" & body
 
         ' On Error GoTo L0
         Dim myProcess As New Process()
@@ -1220,7 +1238,12 @@ skipat:
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
         ' The mailto string is opened through the shell, which starts whatever program is
         ' registered for mailto.
-        myProcess.Start()
+        Try
+            myProcess.Start()
+        Catch
+            myProcess.Dispose()
+            GoTo L0
+        End Try
         myProcess.Dispose()
 
         Exit Sub
