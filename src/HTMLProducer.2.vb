@@ -53,7 +53,7 @@ Module HTMLProducer
 
 		Public Function HTMLSpecialFontString(ByVal theString As String, Optional ByVal FontName As String = "", Optional ByVal FontSize As Integer = -1, Optional ByVal FontStyle As HTMLFontStyle = HTMLFontStyle.Normal) As String
 			Dim StartFontString As String = "<font "
-			If FontName <> "" Then StartFontString &= "face=" & FontName & " "
+			If FontName <> "" Then StartFontString &= "face=" & DoubleQuote & FontName & DoubleQuote & " "
 			If FontSize > -1 Then StartFontString &= "size=" & Str(FontSize) & " "
 			' With no name and no size, "<font " trims to "<font>".
 			StartFontString = Trim(StartFontString) & ">"
