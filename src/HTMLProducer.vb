@@ -53,7 +53,7 @@ Module HTMLProducer
         Public Function HTMLSpecialFontString(ByVal theString As String, Optional ByVal FontName As String = "", Optional ByVal FontSize As Integer = -1, Optional ByVal FontStyle As HTMLFontStyle = HTMLFontStyle.Normal) As String
             HTMLSpecialFontString = "<font "
             If FontName <> "" Then
-                HTMLSpecialFontString &= "face=" & FontName & " "
+                HTMLSpecialFontString &= "face=" & Me.DoubleQuote & FontName & Me.DoubleQuote & " "
             End If
             If FontSize > -1 Then
                 HTMLSpecialFontString &= "size=" & Str(FontSize) & " "
