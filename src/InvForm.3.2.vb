@@ -461,7 +461,8 @@ Partial Public Class invform
         CodeOpt.Text = "&3 Find in " & AllSetup0.InvCodeName0
 
 
-        ' User0 entries 1 to 50 are added each time the totals panel opens. Entry 0 is not listed.
+        ' The list is refilled with User0 entries 1 to 50 each time the totals panel opens. Entry 0 is not listed.
+        salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next
