@@ -221,6 +221,8 @@ Partial Public Class InvTopForm
                     e.SuppressKeyPress = True
                     If Clipboard.ContainsText() Then
                         Rub = Trim(Clipboard.GetText())
+                    Else
+                        Rub = ""
                     End If
                     ' A paste may start only on a fully blank line.
                     If Trim(ivlist0(Row).partnum0) <> "" Or Trim(ivlist0(Row).partname0) <> "" _
@@ -251,7 +253,8 @@ Partial Public Class InvTopForm
                             End If
                             If Trim(ivlist0(Row + 1).partnum0) <> "" Or Val(ivlist0(Row + 1).Sell0) <> 0 _
                             Or Val(ivlist0(Row + 1).cost0) <> 0 Then
-                                If (Trim(ivlist0(80).partnum0) <> "" Or Val(ivlist0(80).Sell0) <> 0) AndAlso
+                                If (Trim(ivlist0(80).partnum0) <> "" Or Val(ivlist0(80).Sell0) <> 0 _
+                                    Or Val(ivlist0(80).cost0) <> 0) AndAlso
                                 MsgBox("Data on line 80 will be lost, Continue? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "INSERT LINE") = MsgBoxResult.No Then Exit Sub
                                 ' Move page to make room for new line
                                 ' Save end of page line
@@ -265,8 +268,9 @@ Partial Public Class InvTopForm
                             End If
                             Row = Row + 1
                             partbox(Row).Text = ""
+                            If Mid(Rub, J + 1, 1) = vbLf Then J = J + 1
                             K = J
-                            N = J
+                            N = J + 1
                         Else
                             If Mid(Rub, J, 1) = " " Then
                                 K = J
@@ -293,7 +297,13 @@ Partial Public Class InvTopForm
                                         IvListOrig0(81 - I) = IvListOrig0(80 - I)
                                     Next I
                                 End If
-                                partbox(Row).Text = Mid(Rub, N, K - N)
+                                If K < N Then
+                                    ' With no space on the line, it is cut at the box width.
+                                    partbox(Row).Text = Mid(Rub, N, J - N)
+                                    K = J - 1
+                                Else
+                                    partbox(Row).Text = Mid(Rub, N, K - N)
+                                End If
                                 ivlist0(Row).partnum0 = partbox(Row).Text
                                 ' The first 15 characters go to partnum0 and the rest from
                                 ' character 16 to partname0. "Replace hinge on door" gives
@@ -324,7 +334,8 @@ Partial Public Class InvTopForm
                 If e.Control And e.KeyValue = Keys.Insert Then     '''' Insert Line
                     e.SuppressKeyPress = True
                     editBut.Select()
-                    If (Trim(ivlist0(80).partnum0) <> "" Or Val(ivlist0(80).Sell0) <> 0) AndAlso
+                    If (Trim(ivlist0(80).partnum0) <> "" Or Val(ivlist0(80).Sell0) <> 0 _
+                        Or Val(ivlist0(80).cost0) <> 0) AndAlso
                     MsgBox("Data on line 80 will be lost, Continue? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "INSERT LINE") = MsgBoxResult.No Then Exit Sub
                     partbox(Row).Text = ""
                     ' Save end of part number line
