@@ -78,6 +78,8 @@ Partial Public Class InvTopForm
         Row = CInt(sender.tag)
         sender.BackColor = Color.White
         helpbox.Text = "Enter full sell price + tax.  To enter ex-tax type amount+'X'.  To markup cost, type percentage+'M'or'%'or'P'.   To discount existing amount type discount+'D'.  Type 'R' to Recalc"
+        sell = Val(ivlist0(Row).Sell0)
+        cost = Val(ivlist0(Row).cost0)
         ' Fills in a missing sell price as cost plus tax at the row rate. For example, cost 100
         ' with tax0 "10  " gives tax 10 and Sell0 "110.00".
         If sell = 0 And cost <> 0 Then
@@ -260,10 +262,10 @@ Partial Public Class InvTopForm
             ' InStr returns 1 when Stat0 is empty, so an invoice with no status also gets this
             ' warning.
             If InStr("PNHL", IvTopRec0.Stat0) > 0 And Val(AllSetup0.gstaccrual0) = 1 Then
-                MsgBox("The Invoice date Should not be changed If using Accrual GST! " & Chr(13) & _
+                If MsgBox("The Invoice date Should not be changed If using Accrual GST! " & Chr(13) & _
                 " This may change your GST Tax Form amounts!" & Chr(13) & _
                 "If need be it can only be changed to the Invoice date" & Chr(13) & _
-                "Press Yes To change", 292, "DANGER DATE CHANGE")
+                "Press Yes To change", 292, "DANGER DATE CHANGE") <> MsgBoxResult.Yes Then namebox.Focus()
             End If
         End If
     End Sub
