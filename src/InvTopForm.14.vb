@@ -160,9 +160,8 @@ Partial Public Class InvTopForm
                 MsgBox("Paid Invoices can only be changed to not paid [Invoice] then changed to Lay By.", MsgBoxStyle.Critical, "Change Invoice")
                 resetstats()
             Else
-                ' Unlike the other handlers, J is not in this list, so a J record is moved to
-                ' lay-by without a PIN.
-                If InStr("PNHLB", IvTopRec0.Stat0) > 0 Then
+                ' J is in this list, so a J record is moved to lay-by only with the PIN.
+                If InStr("PNHLBJ", IvTopRec0.Stat0) > 0 Then
                     If Val(Trim(pinSetup0.pinChangeIv0)) <> 0 Then
                         PasswordForm.Label2.Text = "Invoice Change Pin"
                         password = 12
