@@ -281,7 +281,11 @@ Partial Public Class InvTopForm
             TextBox95.MouseClick, TextBox96.MouseClick, TextBox97.MouseClick, TextBox98.MouseClick, TextBox99.MouseClick,
             TextBox100.MouseClick, TextBox86.MouseClick, TextBox87.MouseClick, TextBox88.MouseClick, TextBox89.MouseClick,
             TextBox90.MouseClick, TextBox91.MouseClick, TextBox84.MouseClick, TextBox85.MouseClick, TextBox83.MouseClick,
-            TextBox82.MouseClick
+            TextBox82.MouseClick, TextBox119.MouseClick, TextBox121.MouseClick, TextBox122.MouseClick, TextBox123.MouseClick,
+            TextBox124.MouseClick, TextBox125.MouseClick, TextBox126.MouseClick, TextBox127.MouseClick, TextBox128.MouseClick,
+            TextBox129.MouseClick, TextBox130.MouseClick, TextBox131.MouseClick, TextBox132.MouseClick, TextBox133.MouseClick,
+            TextBox134.MouseClick, TextBox135.MouseClick, TextBox136.MouseClick, TextBox137.MouseClick, TextBox138.MouseClick,
+            TextBox139.MouseClick, TextBox140.MouseClick
 
         If InvMode = 0 Then
             Beep()
