@@ -54,12 +54,11 @@ Partial Public Class InvTopForm
             contactNumbox.Text = "1"
         End If
         ' Account 1, or a contact whose position starts with "*", uses the invoice's own email
-        ' address. The "*" test uses the box's contact number, but the address below uses the
-        ' record's contactnum0.
+        ' address. The "*" test and the address below both use the box's contact number.
         If Val(IvTopRec0.Actnum0) = 1 Or Mid(contactaray0.cLine0(Val(contactNumbox.Text) - 1).cposition0, 1, 1) = "*" Then
             ivemailto = Trim(IvTopRec0.emailIv0)
         Else
-            ivemailto = Trim(contactaray0.cLine0(Val(IvTopRec0.contactnum0) - 1).cemail0)
+            ivemailto = Trim(contactaray0.cLine0(Val(contactNumbox.Text) - 1).cemail0)
         End If
 
 
