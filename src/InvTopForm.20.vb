@@ -46,9 +46,11 @@ Partial Public Class InvTopForm
             PartsList.Columns(sort).Text = Mid(PartsList.Columns(sort).Text, 2, Len(PartsList.Columns(sort).Text) - 1)
             sort = 1
             PartsList.Columns(sort).Text = "*" + PartsList.Columns(sort).Text
-            plistindex = PartsList.FocusedItem.Index
-            plistnum = plistindex + 1
-            partrecnum = Val(parttemp0(plistnum).recordNum0)
+            If PartsList.FocusedItem IsNot Nothing Then
+                plistindex = PartsList.FocusedItem.Index
+                plistnum = plistindex + 1
+                partrecnum = Val(parttemp0(plistnum).recordNum0)
+            End If
             ' A single-item list has nothing to re-sort.
             If PartsList.Items.Count > 1 Then resetStocklist()
         End If
@@ -277,10 +279,10 @@ Partial Public Class InvTopForm
             Rub = InputBox("Add or Edit Email Address.. " & Chr(13) &
             "Note to empty address type a space only.", "EMAIL INPUT BOX", Trim(IvTopRec0.emailIv0))
 
-            ' The scan starts at character 2, so a leading space passes without a warning. That
-            ' includes the single space used to empty the address.
-            For I = 2 To Len(Rub)
-                If Mid(Rub, I, 1) = " " Then MsgBox("Email address can not have a Space in it!  Please re-edit")
+            ' The address is scanned as it is stored, trimmed, so leading and trailing spaces pass
+            ' without a warning. That includes the single space used to empty the address.
+            For I = 2 To Len(Trim(Rub))
+                If Mid(Trim(Rub), I, 1) = " " Then MsgBox("Email address can not have a Space in it!  Please re-edit") : Exit Sub
             Next
             ' InputBox returns "" on Cancel, which leaves the address unchanged. A single space
             ' trims to "" and is stored as " ".
