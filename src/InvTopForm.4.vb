@@ -358,10 +358,10 @@ openerror:
         e.Item.SubItems.Add(Trim(parttemp0(e.ItemIndex + 1).partname0) & " ")
         e.Item.SubItems.Add(" " & Trim(parttemp0(e.ItemIndex + 1).catalogNum0) & " ")
         tax = Val(parttemp0(e.ItemIndex + 1).tax0)
-        ' The divisor is rate + rate²/100, so rate 10 gives 11 and a 110.00 price is listed as
+        ' The divisor is (100 + rate) / rate, so rate 10 gives 11 and a 110.00 price is listed as
         ' 100.00. A zero rate keeps the divisor at 0, nothing is subtracted, and the full price
         ' shows.
-        tax = ((tax * tax) / 100) + tax
+        tax = If(tax <> 0, (100 + tax) / tax, 0)
         If WholeCk.Checked = True Then
             If taxck.Checked = True Then
                 If tax <> 0 Then
