@@ -203,7 +203,7 @@ findagain:
                 Exit Sub
             Loop
             keysfind = keysfind & e.KeyChar
-            If Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) <> UCase(keysfind) Then
+            If Mid(UCase(parttemp0(plistnum).partnum0), 1, Len(keysfind)) <> UCase(keysfind) Then
                 For I = 1 To temparayENDI
                     If Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = UCase(keysfind) Then
                         plistnum = I
