@@ -123,6 +123,7 @@ Partial Public Class InvTopForm
     Private Sub AddPartToInv()
         Dim QutAdd As String
         Dim FilePBR As String
+        Dim matchSell As String
 
         QutAdd = ""
         If IvTopRec0.Stat0 = "P" Then
@@ -198,6 +199,7 @@ Loop1:
                     Beep()
                     MsgBox("Quantity to big! " & qty.ToString, MsgBoxStyle.Critical, "QUANTITY ERROR")
                     qty = 0
+                    GoTo loop1
                 End If
                 ' Empty input cancels the add, and no line is written.
                 If Rub = "" Then
@@ -293,7 +295,7 @@ Loop2:
 
             ' A linked part draws on the linked item's stock. For example, qty 3 with LinkPartQut0
             ' 12 needs 36 in stock.
-            If Val(linkpartrec0.Stock0) < (qty * Val(partrec0.LinkPartQut0)) And InStr(IvTopRec0.Stat0, "BEQ") = 0 Then
+            If Val(linkpartrec0.Stock0) < (qty * Val(partrec0.LinkPartQut0)) And InStr("BEQ", IvTopRec0.Stat0) = 0 Then
                 If Val(partrec0.Musthave0) = 1 Or Val(linkpartrec0.Musthave0) = 1 Then
                     ' No is the default button. It goes back to re-enter the quantity.
                     If MsgBox("The Must have Stock option was Ticked and the linked stock item does not have enough stock!" & vbCr & "In stock -> " & linkpartrec0.Stock0 & "Needed -> " & CDec(qty).ToString & " * " & partrec0.LinkPartQut0 & " = " & (CDec(qty) * Val(partrec0.LinkPartQut0)).ToString & vbCr & "Press YES to overide Must have Stock  OR  No to re-Enter Quantity.", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
@@ -341,6 +343,9 @@ loop3:
         part0(partrecnum) = partrec0
 
         J = 1
+        ' A taxed line stores its sell with the tax taken off, so the match uses that stored value.
+        matchSell = sell.ToString
+        If notaxCk.Checked = False And Val(partrec0.tax0) <> 0 Then matchSell = (sell - GetTaxF(Val(partrec0.cost0), sell, Val(partrec0.tax0), Val(partrec0.TaxBeforMarkup0))).ToString
 ' This searches all 80 lines for the same record, file, cost and sell. Linked parts match by the
 ' linked record number.
 Loop4:  ' check if item is already added to invoice
@@ -350,7 +355,7 @@ Loop4:  ' check if item is already added to invoice
             Rub = Trim(partrec0.recordNum0)
         End If
 
-        If Trim(ivlist0(J).recordNum0) = Rub And Trim(UCase(ivlist0(J).FileName0)) = UCase(FILENAME) And Val(ivlist0(J).cost0) = Val(partrec0.cost0) And Val(ivlist0(J).Sell0) = sell Then
+        If Trim(ivlist0(J).recordNum0) = Rub And Trim(UCase(ivlist0(J).FileName0)) = UCase(FILENAME) And Val(ivlist0(J).cost0) = Val(partrec0.cost0) And Val(ivlist0(J).Sell0) = Val(matchSell) Then
             note = 1
             If CompSetup0.Isoundoff0 <> "1" Then
                 On Error Resume Next
