@@ -76,10 +76,11 @@ Partial Public Class InvTopForm
             IvTopRec0.invTotal0 = Format(totsell, "0.00")
             tot = Val(IvTopRec0.invTotal0)
             Dim cents As Decimal = Val(Strings.Right(IvTopRec0.invTotal0, 1)) / 100
-            If tot < 0 Then cents = -cents
-            If cents < 0.03 Then tot = tot - cents
-            If cents > 0.02 And cents < 0.08 Then tot = tot - cents + 0.05
-            If cents > 0.07 Then tot = tot - cents + 0.1
+            Dim sgn As Decimal = 1
+            If tot < 0 Then sgn = -1
+            If cents < 0.03 Then tot = tot - sgn * cents
+            If cents > 0.02 And cents < 0.08 Then tot = tot - sgn * (cents - 0.05)
+            If cents > 0.07 Then tot = tot - sgn * (cents - 0.1)
             IvTopRec0.invTotal0 = Format(tot, "0.00")
         Else
             IvTopRec0.invTotal0 = Format(totsell, "0.00")
