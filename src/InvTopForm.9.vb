@@ -80,7 +80,7 @@ Partial Public Class InvTopForm
                     tot1 = CDec(Val(InputBox("Type Sub Discount eg. [ 15 ]" & Chr(13) & _
                                      " OR  Sub Charge eg. [-15 ]" & Chr(13) & Chr(13) & _
                     "Note: If amounts are changed the Discount will not self adjust. Sub discount will need to be redone.", "DO SUB DISCOUNT", " ")))
-                    If tot1 = 0 Then ivlist0(i).partnum0 = Space(15) : ivlist0(i).cost0 = "0".PadRight(10) : ivlist0(i).Sell0 = "0".PadRight(10) : GoTo skipit3
+                    If tot1 = 0 Then ivlist0(i).partnum0 = Space(15) : ivlist0(i).cost0 = "0".PadRight(10) : ivlist0(i).Sell0 = "0".PadRight(10) : sell = 0 : tax = 0 : GoTo skipit3
                     If tot1 > 0 Then
                         ivlist0(i).partnum0 = "-Sub Adjust " & tot1.ToString & "%".PadRight(15)
                         tot2 = tot1
@@ -131,7 +131,7 @@ Partial Public Class InvTopForm
                 tot1 = 0 : tot2 = 0
                 tot1 = CDec(Val(inputboxf(Me, "Type Discount eg. [ 15 ]" & Chr(13) & _
                                  " OR  Surcharge eg. [-15 ]", "Note: Discounts Do Not Re-adjust.", Perdis)))
-                If tot1 = 0 Then ivlist0(i).partnum0 = Space(15) : ivlist0(i).cost0 = "0".PadRight(10) : ivlist0(i).Sell0 = "0".PadRight(10) : GoTo skipit3
+                If tot1 = 0 Then ivlist0(i).partnum0 = Space(15) : ivlist0(i).cost0 = "0".PadRight(10) : ivlist0(i).Sell0 = "0".PadRight(10) : sell = 0 : tax = 0 : GoTo skipit3
                 If tot1 > 0 Then
                     ivlist0(i).partnum0 = "- Discount " & tot1.ToString & "%".PadRight(15)
                     tot2 = tot1
@@ -281,10 +281,12 @@ skipit:
             tot = Val(IvTopRec0.invTotal0)
             Dim tox As Decimal = Val(Strings.Right(IvTopRec0.invTotal0, 1)) / 100
 
-            If tot < 0 Then tox = -tox
+            Dim negTot As Boolean = tot < 0
+            If negTot Then tot = -tot
             If tox < 0.03 Then tot = tot - tox
             If tox > 0.02 And tox < 0.08 Then tot = tot - tox + 0.05
             If tox > 0.07 Then tot = tot - tox + 0.1
+            If negTot Then tot = -tot
             IvTopRec0.invTotal0 = Format(tot, "0.00")
         Else
             IvTopRec0.invTotal0 = Format(totsell, "0.00")
