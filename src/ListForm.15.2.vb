@@ -147,7 +147,12 @@ leaveIt:
                 Exit Do
             Else
                 EmailForm.attachLHeadFile = True
-                EmailForm.SendOutlookEmail(Trim(EmailForm.Message) & "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+                Dim sendResult As EmailForm.EmailModError = EmailForm.SendOutlookEmail(Trim(EmailForm.Message) & "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+                If sendResult = EmailForm.EmailModError.OtherError Then MsgBox("Outlook could not create the email")
+                ' The caller marks the invoice emailed unless the email form's result is
+                ' Cancel. Ignore, as from the email form's Outlook button, tells it Outlook took
+                ' the email.
+                If sendResult = EmailForm.EmailModError.None Then EmailForm.DialogResult = DialogResult.Ignore Else EmailForm.DialogResult = DialogResult.Cancel
                 ' The Outlook path sends once and jumps to leave. A copy to the sender is
                 ' therefore only ever sent on the SMTP path.
                 GoTo leave
@@ -520,10 +525,11 @@ JumpOutLoop1:
                 invtopFileInfo2 = Nothing
 
                 LOADInvListFile(Chartx, IvArayEndi, FindText, sob, sp, cat, Pdara, custrecnum, bot1, bot2, 0, 1)
-                ' The warning does not stop the loop, and later books are still passed to
+                ' The warning stops the loop, and later books are not passed to
                 ' LOADInvListFile.
                 If IvArayEndi > 49997 Then
                     MsgBox("More then 50,000 invoices were found try reducing the number of books to search in!", MsgBoxStyle.Exclamation, "List Full")
+                    Exit For
                 End If
             Else
                 invtopFileInfo2 = Nothing
