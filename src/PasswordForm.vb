@@ -52,9 +52,9 @@ Public Class PasswordForm
     ''' </summary>
     Private Sub PasswordForm_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         PasswordBox.Select()
-        ' While pinUnlocked is 1 the dialog hides at once. In this form only a wrong PIN sets it
-        ' back to 0.
-        If pinUnlocked = 1 Then
+        ' While pinUnlocked is 1 the dialog hides at once for the invoice-change PIN (12). In this
+        ' form only a wrong PIN sets it back to 0.
+        If pinUnlocked = 1 AndAlso password = 12 Then
             Me.Hide()
         End If
         ' The settings file is per station. For example, computer "2" gives InvSetup2.fil.
