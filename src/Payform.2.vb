@@ -179,10 +179,10 @@ Partial Public Class Payform
         Call LOADFile("bank.fil", 40, 8, bkln)
         For I = 1 To 40
             If Val(bank0(I).reconlock0) <> 0 Then
-                banklist.Items.Add(Microsoft.VisualBasic.Right$("0" + Str(I), 2) + " - " + Trim$(bank0(I).bankname0) + " (locked) ").BackColor = Color.LightSalmon
+                banklist.Items.Add(Microsoft.VisualBasic.Right$("0" + LTrim(Str(I)), 2) + " - " + Trim$(bank0(I).bankname0) + " (locked) ").BackColor = Color.LightSalmon
 
             Else
-                banklist.Items.Add(Microsoft.VisualBasic.Right$("0" + Str(I), 2) + " - " + Trim$(bank0(I).bankname0)).BackColor = Color.LightYellow
+                banklist.Items.Add(Microsoft.VisualBasic.Right$("0" + LTrim(Str(I)), 2) + " - " + Trim$(bank0(I).bankname0)).BackColor = Color.LightYellow
             End If
         Next I
     End Sub
@@ -221,6 +221,7 @@ Partial Public Class Payform
         paydateyear0 = dateyear0
         paydatemonth0 = datemonth0
         paydateday0 = dateday0
+        Call TaxYearSet()
         filedate0 = paydatemonth0 + datedash0 + paydateyear0
         datelabel.Text = paydatemonth0 + datedash0 + paydateyear0
         daybox.Text = Format(Val(paydateday0), "#00")
