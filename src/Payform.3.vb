@@ -165,11 +165,11 @@ Partial Public Class Payform
     Private Sub creatbox_Leave(sender As Object, e As EventArgs) Handles creatbox.Leave
         On Error Resume Next
         creatbox.Text = Trim(creatbox.Text)
-        ' Accepts years 2000 to 2200 and a month of 1 to 31. Character 5 is never checked, so any
+        ' Accepts years 2000 to 2200 and a month of 1 to 12. Character 5 is never checked, so any
         ' separator passes.
         If Val(Mid(creatbox.Text, 1, 4)) < 2000 Or
             Val(Mid(creatbox.Text, 1, 4)) > 2200 Then
-        ElseIf Val(Mid(creatbox.Text & " ", 6, 2)) > 31 Or
+        ElseIf Val(Mid(creatbox.Text & " ", 6, 2)) > 12 Or
                 Val(Mid(creatbox.Text & " ", 6, 2)) < 1 Then
         Else
             ' Normalises the text, e.g. "2024-3" becomes "2024-03".
