@@ -99,6 +99,7 @@ Partial Public Class Payform
             bankbox.Text = ""
             Beep()
             bankbox.Focus()
+            Exit Sub
         End If
 
         ' Deposit bank details are enabled only for a deposit in a category above 100.
