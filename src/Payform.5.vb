@@ -93,6 +93,8 @@ Partial Public Class Payform
                 IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
                 IvTopRec0.IDay0 = Format(Val(daybox.Text), "00") : IvTopRec0.IMonth0 = Strings.Left(filedate0, 2) : IvTopRec0.IYear0 = Strings.Right(filedate0, 4)
             Else
+                ' An invoice holds at most 80 lines, and the part payment note needs one more.
+                If Val(IvTopRec0.PageLen0) >= 80 Then MsgBox("The Last Invoice that was selected Has no lines left to hold the Part Payment" & vbCr & "Do Part Payment Manually First", MsgBoxStyle.Critical, "Last Invoice Full") : Exit Sub
                 ' The amount applied here is outstanding minus shortfall. For example, 70 - 20
                 ' adds 50 to PartPaid. Stat is not set to "P", so the invoice stays open.
                 tot = (Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot
