@@ -99,10 +99,10 @@ Partial Public Class Payform
                 ivlist0(CDbl(Val(IvTopRec0.PageLen0))).tax0 = CStr(tax)
                 ivlist0(CDbl(Val(IvTopRec0.PageLen0))).TaxBeforMarkup0 = AllSetup0.TaxBeforMarkup0
 
-                ' PartPaid0 is cleared first, so tot becomes invoice total less discount. Example:
-                ' 120 - 50 = 70 goes to the ledger.
-                IvTopRec0.PartPaid0 = "0.00"
+                ' tot becomes what is still owing less the discount, then PartPaid0 is cleared.
+                ' Example: 120 - 40 - 50 = 30 goes to the ledger.
                 tot = CDec(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot 'this is amount still owing + the last invoice
+                IvTopRec0.PartPaid0 = "0.00"
 
                 IvTopRec0.Stat0 = "P"
                 If Trim(IvTopRec0.pda0) = "Done" And resync = 1 Then
@@ -117,6 +117,10 @@ Partial Public Class Payform
                 IvTopRec0.IMonth0 = Strings.Left(filedate0, 2)
                 IvTopRec0.IYear0 = Strings.Right(filedate0, 4)
             Else
+                If IvTopRec0.PageLen0 >= 80 Then
+                    MsgBox("The Last Invoice that was selected Has no lines left to hold Part Payment" & vbCr & "Do Part Payment Manually First", MsgBoxStyle.Critical, "Last Invoice Full")
+                    Exit Sub
+                End If
                 ' Amount received on this invoice is what is owing less the shortfall. Example:
                 ' 120 - 40 - 30 = 50, so PartPaid0 becomes 90.
                 tot = CDec(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot 'this is amount still owing + the last invoice
