@@ -71,6 +71,8 @@ Module Printing
 
 70:     If leftalign = True Then
 80:         PrintArgs.Graphics.DrawString(rub, pFont, pBrush, x + alinex, y + aliney)
+            pFont.Dispose()
+            pBrush.Dispose()
 90:         Exit Sub
         End If
 
@@ -82,8 +84,13 @@ Module Printing
             'method called CreateGraphics.
 120:    Else
 130:        Dim cn As New Control
-140:        PrintArgs.Graphics.DrawString(rub, pFont, pBrush, (x + alinex) - cn.CreateGraphics.MeasureString(rub, pFont).Width, y + aliney)
+            Dim cg As System.Drawing.Graphics = cn.CreateGraphics
+140:        PrintArgs.Graphics.DrawString(rub, pFont, pBrush, (x + alinex) - cg.MeasureString(rub, pFont).Width, y + aliney)
+            cg.Dispose()
+            cn.Dispose()
 150:    End If
+        pFont.Dispose()
+        pBrush.Dispose()
 
 
         Exit Sub
@@ -168,8 +175,12 @@ PrintText_Error:
 70:         TextWidth = PrintArgs.Graphics.MeasureString(rub, pFont).Width
         Else
 80:         Dim cn As New Control
-90:         TextWidth = cn.CreateGraphics.MeasureString(rub, pFont).Width
+            Dim cg As System.Drawing.Graphics = cn.CreateGraphics
+90:         TextWidth = cg.MeasureString(rub, pFont).Width
+            cg.Dispose()
+            cn.Dispose()
         End If
+        pFont.Dispose()
 
     End Function
 
@@ -282,7 +293,8 @@ PrintText_Error:
 310:                    Mid(rub, i, 1) = " "
 330:                End If
 340:            Else
-350:                If ln1CC = 1 Then i2 = i
+350:                If i2 = i1 Then rub = Microsoft.VisualBasic.Left(rub, i - 1) + " " + Mid(rub, i)
+                    If ln1CC = 1 Or i2 = i1 Then i2 = i
 360:                check = check + " "
 370:                Exit For
             End If
