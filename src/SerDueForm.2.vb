@@ -276,7 +276,7 @@ NextI1:
             Exit Sub
         End If
 
-        servListindex = servList.FocusedItem.Index
+        servListindex = If(servList.FocusedItem Is Nothing, 0, servList.FocusedItem.Index)
         servListnum = servListindex + 1
         custrecnum = Val(CustServAray0(servListnum).custnum0)
         If custrecnum = 0 Then custrecnum = 1
@@ -441,7 +441,7 @@ NextI1:
         End If
         ' The ageing choice is saved to the setup file before the list is rebuilt.
         Call saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-        If custservendi > 1 Then
+        If custservendi > 0 Then
             Call finddatasub()
             Call resetlistall()
         End If
@@ -453,7 +453,7 @@ NextI1:
             CompSetup0.ServContDate0 = "0"
         End If
         Call saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-        If custservendi > 1 Then
+        If custservendi > 0 Then
             Call finddatasub()
             Call resetlistall()
         End If
