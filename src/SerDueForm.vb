@@ -205,7 +205,7 @@ Public Class SerDueForm
         ssort = e.Column
         servList.Columns(ssort).Text = "*" & servList.Columns(ssort).Text
         If servList.Items.Count < 1 Then Beep() : Exit Sub
-        servListindex = servList.FocusedItem.Index
+        servListindex = If(servList.FocusedItem Is Nothing, 0, servList.FocusedItem.Index)
         servListnum = servListindex + 1
         ' The customer number is kept so resetlistall can find the same customer after sorting.
         custrecnum = Val(CustServAray0(servListnum).custnum0)
@@ -326,15 +326,15 @@ Public Class SerDueForm
         servList.Focus()
         If lastServOpt.Checked = True Then CompSetup0.ServContDate0 = "1"
         saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-        ' The list is only rebuilt when more than one row is already listed.
-        If custservendi > 1 Then finddatasub() : resetlistall()
+        ' The list is rebuilt so every row is aged by the chosen date.
+        finddatasub() : resetlistall()
     End Sub
 
     Private Sub lastContactOpt_Click(sender As Object, e As EventArgs) Handles lastContactOpt.Click
         servList.Focus()
         If lastContactOpt.Checked = True Then CompSetup0.ServContDate0 = "0"
         saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-        If custservendi > 1 Then finddatasub() : resetlistall()
+        finddatasub() : resetlistall()
     End Sub
 
     Private Sub ResetBut_Click(sender As Object, e As EventArgs) Handles ResetBut.Click
