@@ -75,9 +75,11 @@ Partial Public Class ageForm
         End If
         ' The focused customer's record number is stored before the list is rebuilt in the new
         ' order.
-        agelistindex = agelist.FocusedItem.Index
-        agelistnum = agelistindex + 1
-        custrecnum = Val(agetemp0(agelistnum).actrecnum0)
+        If agelist.FocusedItem IsNot Nothing Then
+            agelistindex = agelist.FocusedItem.Index
+            agelistnum = agelistindex + 1
+            custrecnum = Val(agetemp0(agelistnum).actrecnum0)
+        End If
         ResetAgeList()
     End Sub
 
@@ -154,10 +156,10 @@ Partial Public Class ageForm
             ' A lone "1" is not searched for.
             If keysfind = "1" Then Exit Sub
             For I = 1 To ageEndi
-                ' A match is either the name field equal to the typed text left-padded with zeros
+                ' A match is either the record number equal to the typed text left-padded with zeros
                 ' to five characters ("42" gives "00042"), or a case-insensitive prefix of the
                 ' name.
-                If Microsoft.VisualBasic.Right("00000" & keysfind, 5) = agetemp0(I).actnam0 Then
+                If Microsoft.VisualBasic.Right("00000" & keysfind, 5) = Format(Val(agetemp0(I).actrecnum0), "00000") Then
                     agelistnum = I
                     repeat = 0
                     Exit For
@@ -324,6 +326,7 @@ Partial Public Class ageForm
                 LOADInvListFile(Books, IvArayEndi, "", c, 0, EndList, Array, custrecnum, 0, 0, CInt(Val(CompSetup0.ShowPrintedOnly0)), 1)
                 If IvArayEndi > 49997 Then
                     MsgBox("More then 50,000 invoices were found try redusing the number of books to search in!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "List Full")
+                    Exit For
                 End If
             Else
                 file = Nothing
