@@ -139,7 +139,7 @@ New String() {" ", invhtml.HTMLSpecialFontString(Rub, "Arial", 4, HTMLProducer.H
                     ' / invTotal). For example, a total of 110, 55 paid and tax of 10 gives subtot
                     ' 2.0000 and temptot 5.
                     subtot = Format(Val(IvTopRec0.invTotal0) / Val(IvTopRec0.PartPaid0), "0.0000")
-                    temptot = Val(IvTopRec0.invtaxtot0) - Format(Val(IvTopRec0.invtaxtot0) / subtot, "0.0000")
+                    If subtot <> 0 Then temptot = Val(IvTopRec0.invtaxtot0) - Format(Val(IvTopRec0.invtaxtot0) / subtot, "0.0000") Else temptot = Val(IvTopRec0.invtaxtot0)
                 Else
                     temptot = Val(IvTopRec0.invtaxtot0)
                 End If
@@ -340,6 +340,7 @@ New String() {" ", invhtml.HTMLSpecialFontString(Rub, "Arial", 4, HTMLProducer.H
                 End If
                 A = A & Mid(Rub, I, 1)
             Next
+            If Replace(Replace(A, vbCr, ""), vbLf, "") <> "" Then invhtml.WriteLine(A)
             invhtml.WriteLine(" ")
         End If
         invhtml.FontSize = 1
@@ -421,7 +422,7 @@ New String() {" ", invhtml.HTMLSpecialFontString(Rub, "Arial", 4, HTMLProducer.H
                 End If
                 A = A & Mid(Rub, I, 1)
             Next
-            invhtml.WriteLine(Rub)
+            If Replace(Replace(A, vbCr, ""), vbLf, "") <> "" Then invhtml.WriteLine(A)
         End If
         invhtml.FontSize = 1
         invhtml.WriteSpace()
