@@ -163,7 +163,7 @@ CK:
             utilform.ShowDialog()
             Activate()
             Me.BringToFront()
-            If I = 0 Then Exit Sub 'if I stil Zero then closed Form  just end Else slected Exportbox is I
+            If I = 0 Then Me.Cursor = Cursors.Default : Exit Sub 'if I stil Zero then closed Form  just end Else slected Exportbox is I
             Dim removepath As String
             removepath = CurDir() & "\"
             Me.Cursor = Cursors.WaitCursor
@@ -179,17 +179,18 @@ CK:
             If I = 5 Then R.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
             R.SilentMode = False
             R.ShowPropertiesDialog = True
-            ' From here on errors are ignored, including the one Kill raises when the folder holds
-            ' no files.
+            ' Errors are ignored only while old files are cleared, including the one Kill raises
+            ' when the folder holds no files.
             On Error Resume Next
             Dim response1 = MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", _
-            MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Export")
+            MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Export")
             '*****************************  All this to set up eacj file type and its varibles
             If response1 = MsgBoxResult.Yes Then
                 ' This clears every file in this workstation's export folder, not only earlier
                 ' page files.
                 Kill(NetPath & "documents\computer" & computer & "\*.*")
             End If
+            On Error GoTo ExportErr
             R.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
             R.DOCProperties.Save.ViewCreatedFile = False
             R.DOCProperties.Save.OpenFolder = True
@@ -252,6 +253,11 @@ CK:
             R.EndDoc()
             exportboxs = 0
         End If
+        Me.Cursor = Cursors.Default
+        Exit Sub
+ExportErr:
+        MsgBox("Export could not be completed." & Str(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "Export")
+        exportboxs = 0
         Me.Cursor = Cursors.Default
     End Sub
 
