@@ -184,11 +184,15 @@ Partial Public Class ageForm
                 If invStatementAray0(J).SIvAge0 <> "P" Then
                     If Val(IvTopRec0.PartPaid0) <> 0 Then
                         ' subtot is total divided by amount paid. For example, total 110 with 55
-                        ' paid gives 2.0000. The check above prevents division by zero.
+                        ' paid gives 2.0000. A ratio that rounds to zero counts the full tax.
                         subtot = Format(Val(IvTopRec0.invTotal0) / Val(IvTopRec0.PartPaid0), "0.0000")
                         ' This leaves the unpaid share of tax. For example, tax 10 less 10 /
                         ' 2.0000 gives 5.
-                        temptot = CDec(Val(IvTopRec0.invtaxtot0)) - CDec(Format(Val(IvTopRec0.invtaxtot0) / subtot, "0.0000"))
+                        If subtot <> 0 Then
+                            temptot = CDec(Val(IvTopRec0.invtaxtot0)) - CDec(Format(Val(IvTopRec0.invtaxtot0) / subtot, "0.0000"))
+                        Else
+                            temptot = Val(IvTopRec0.invtaxtot0)
+                        End If
 
                     Else
                         temptot = Val(IvTopRec0.invtaxtot0)
