@@ -162,11 +162,13 @@ Public Class catsuppform
         sort = e.Column
         Me.listcats.Columns.Item(sort).Text = "*" + Me.listcats.Columns.Item(sort).Text
         ' Remembers the focused record number so resetlistall can reselect it after the resort.
-        listindex = Me.listcats.FocusedItem.Index
-        If catlistType = 0 Then 'supplier list
-            listrecnum = Val(supparay0(listindex + 1).custnum0)
-        Else
-            listrecnum = Val(inccat0(listindex + 1).catrec0)
+        If Me.listcats.FocusedItem IsNot Nothing Then
+            listindex = Me.listcats.FocusedItem.Index
+            If catlistType = 0 Then 'supplier list
+                listrecnum = Val(supparay0(listindex + 1).custnum0)
+            Else
+                listrecnum = Val(inccat0(listindex + 1).catrec0)
+            End If
         End If
         resetlistall()  'resort and show list
         Me.listcats.Focus()
@@ -187,7 +189,7 @@ Public Class catsuppform
     End Sub
 
     Private Sub listcats_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles listcats.KeyDown
-        Dim P, o As Integer
+        Dim P, o, kc As Integer
 
 
         If e.Alt = False Then
@@ -199,12 +201,14 @@ Public Class catsuppform
                 ' Space starts a new search.
                 keysfind = ""
             End If
-            ' Only key values 48 to 122 extend the search text.
-            If e.KeyValue < 48 Or e.KeyValue > 122 Then
+            ' Only digit and letter keys, including keypad digits, extend the search text.
+            kc = e.KeyValue
+            If kc >= 96 And kc <= 105 Then kc = kc - 48
+            If kc < 48 Or kc > 90 Or (kc > 57 And kc < 65) Then
                 Exit Sub
             End If
 
-            keysfind = UCase(keysfind + Chr(e.KeyValue))
+            keysfind = UCase(keysfind + Chr(kc))
             P = 0
             ' Stops the list's own type-ahead from moving the selection too.
             e.SuppressKeyPress = True
@@ -238,7 +242,7 @@ lpd:
             ' beeps and searches "B"; P stops a second retry. When nothing matches, o stays 0 and
             ' the first row is selected.
             If H = -1 And P = 0 Then
-                keysfind = Chr(e.KeyValue)
+                keysfind = Chr(kc)
                 P = 1
                 Beep()
                 GoTo lpd
@@ -248,6 +252,7 @@ lpd:
 
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
         ' The focused row, not the selection, decides the choice.
+        If Me.listcats.FocusedItem Is Nothing Then Exit Sub
         listindex = Me.listcats.FocusedItem.Index
         If catlistType = 0 Then   'supplier list
             listrecnum = Val(supparay0(listindex + 1).custnum0)
@@ -275,6 +280,7 @@ lpd:
 
     Private Sub refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshBut.Click
         Loadsupplier("Snamedata.bw3", suppendi, custln)
+        resetlistall()
     End Sub
 
     Private Sub upBut_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles upBut.MouseDown
