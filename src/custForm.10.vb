@@ -35,8 +35,8 @@ Partial Public Class custForm
 
         ' A blank list prefix, or one starting with Chr(0), takes the invoice prefix; if that is
         ' blank too, both become "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
         listForm.findBox.Select()
         Me.Hide()
     End Sub
@@ -44,6 +44,7 @@ Partial Public Class custForm
     Private Sub Emailbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
 
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then MsgBox("The Last Customer Clicked was not Highlighted with Focus.".ToString + Chr(13) + "Please Click and Highlight the Last Customer Even if it looks ok.", 16, "Invoice list ") : Exit Sub
         If custlist.SelectedIndices.Count > 1 Then MsgBox("More than one Customer was selected" & Chr(13) & "Use Phone book to bulk email more than one contact.", MsgBoxStyle.Exclamation) : Exit Sub
@@ -384,12 +385,11 @@ WaitNow:
         ' -1 means nothing is selected in the combo.
         If H = -1 Then Beep() : MsgBox("Select a place in the list to change First.", MsgBoxStyle.OkOnly) : Exit Sub
         Rub = BCaseF(InputBox(" Type in Sales Person's Name in < 14 characters ", "Change Sales person", User0(H + 1).username0), 0, 0)
-        ' An empty name (or Cancel) leaves the entry unchanged, but an empty email is still
-        ' stored.
+        ' An empty name or email (or Cancel) leaves that entry unchanged.
         If Rub <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0), 0, 0)
-            User0(H + 1).userEmail0 = Rub
+            If Rub <> "" Then User0(H + 1).userEmail0 = Rub
             ' Both combos list the same users in the same order, so index H is updated in each.
             salesCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
             serviceCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
