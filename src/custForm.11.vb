@@ -20,7 +20,7 @@ Partial Public Class custForm
         If Rub <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Serviceman's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0))
-            User0(H + 1).userEmail0 = Rub
+            If Rub <> "" Then User0(H + 1).userEmail0 = Rub
             salesCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
             serviceCombo.Items.Item(H) = User0(H + 1).userNum0 & " - " & User0(H + 1).username0
         End If
@@ -66,8 +66,8 @@ Partial Public Class custForm
         ' A list prefix that is blank or starts with Chr(0) falls back to the invoice prefix. If
         ' that is also empty, both become "A". bookbox_Leave stores " " when every character is
         ' filtered out, and that arrives here as blank.
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = "A"
             CompSetup0.ivprefix0 = "A"
         End If
@@ -128,6 +128,7 @@ Partial Public Class custForm
 
     Private Sub saveuserBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveuserBut.Click
         H = salesCombo.SelectedIndex
+        If H = -1 Then Beep() : Exit Sub
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         ' Stored as two digits, so user number 7 becomes "07". The pin setup is reloaded from file
         ' first, so only user0 changes in what is saved.
@@ -172,7 +173,7 @@ Partial Public Class custForm
             e.SuppressKeyPress = True
             Dim MyRet As Integer = 0
 again1:
-            helpbox.Text = keysfind & " .. " & Chr(e.KeyValue - 48)
+            helpbox.Text = keysfind & " .. " & keyy
             H = -1
             For I = H + 1 To salesCombo.Items.Count - 1
                 ' Typed keys match either the start of the item or, from character 6, the
@@ -203,7 +204,7 @@ again1:
             e.SuppressKeyPress = True
             Dim MyRet As Integer = 0
 again1:
-            helpbox.Text = keysfind & " .. " & Chr(e.KeyValue - 48)
+            helpbox.Text = keysfind & " .. " & keyy
             H = -1
             For I = H + 1 To serviceCombo.Items.Count - 1
                 If Microsoft.VisualBasic.Left(Trim(CStr(serviceCombo.Items.Item(I))) & Space(30), Len(keysfind)) = keysfind Then H = I : Exit For
