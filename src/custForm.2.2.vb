@@ -186,6 +186,7 @@ Partial Public Class custForm
         csort = e.Column
         custlist.Columns(csort).Text = "*" & custlist.Columns(csort).Text
         If custlist.Items.Count < 1 Then Beep() : Return
+        If custlist.FocusedItem Is Nothing Then resetlistall() : Return
         custlistindex = custlist.FocusedItem.Index
         custlistnum = custlistindex + 1
         custrecnum = Val(custtemparay0(custlistnum).custnum0)
