@@ -214,7 +214,7 @@ ERR1:
                     Beep()
                     Exit Sub
                 End If
-                custlistindex = custlist.FocusedItem.Index
+                If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
                 custlistnum = custlistindex + 1
                 custrecnum = CInt(Val(custtemparay0(custlistnum).custnum0))
                 If custrecnum = 0 Then custrecnum = 1
@@ -373,6 +373,7 @@ ERR1:
     End Sub
     Public Sub finddatasub()
         Dim findCount As Integer
+        Dim firstfind As Integer = 2
         If subfind = 0 Then
             findCount = custendi
             ReDim findaray0(findCount)
@@ -384,6 +385,7 @@ ERR1:
             ' = 1 the filters below compact custtemparay0 in place. This works only because the
             ' write slot custtempendi never runs ahead of the read slot I.
             findaray0 = custtemparay0
+            If Val(findaray0(1).custnum0) <> 1 Then firstfind = 1
         End If
         If CUSTfindList = 0 Then
             custtempendi = 0
@@ -406,9 +408,10 @@ ERR1:
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            ' The find modes start at record 2, so record 1 never appears in find results. The
+            ' The find modes skip entry 1 when it is record 1, so record 1 never appears in find
+            ' results; a sub-find's list starts with it only when it holds it. The
             ' unfiltered list includes it but skips blank names.
-            For I = 2 To findCount
+            For I = firstfind To findCount
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     ' The name's first letter must appear anywhere in FindLett. For example, "ABM"
                     ' keeps names starting with A, B or M.
@@ -428,7 +431,7 @@ ERR1:
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.OrangeRed
-            For I = 2 To findCount
+            For I = firstfind To findCount
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If Trim(findaray0(I).name0) <> "" Then
                         If InStr(UCase(GetDataStringf(I)), FindText, CompareMethod.Binary) > 0 Then
@@ -444,7 +447,7 @@ ERR1:
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            For I = 2 To findCount
+            For I = firstfind To findCount
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1)), CompareMethod.Binary) > 0 Then
                         custtempendi = custtempendi + 1
