@@ -57,11 +57,11 @@ Partial Public Class custForm
         custlist.Columns(csort).Text = Mid(custlist.Columns(csort).Text, 2, Len(custlist.Columns(csort).Text) - 1)
         csort = e.Column
         custlist.Columns(csort).Text = "*" & custlist.Columns(csort).Text
-        custlistindex = custlist.FocusedItem.Index
         If custlist.Items.Count < 1 Then
             Beep()
             Exit Sub
         End If
+        If custlist.FocusedItem Is Nothing Then resetlistall() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         custlistnum = custlistindex + 1
         custrecnum = Val(custtemparay0(custlistnum).custnum0)
@@ -210,10 +210,10 @@ Partial Public Class custForm
 
         ' Falls back from ivprelist0 to ivprefix0, then to "A" for both; an entry starting with
         ' Chr(0) counts as blank.
-        If Trim$(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim$(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = CompSetup0.ivprefix0
         End If
-        If Trim$(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim$(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = "A"
             CompSetup0.ivprefix0 = "A"
         End If
