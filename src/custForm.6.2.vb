@@ -23,6 +23,7 @@ Partial Public Class custForm
             Beep()
             Exit Sub
         End If
+        loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
         RecentListAadd()
         docmanform.listNameLabel.Text = "For " & custtemparay0(custlistnum).name0
         custlist.Focus()
@@ -214,10 +215,10 @@ Partial Public Class custForm
                 ' An unset fixed-length field can start with Chr(0), so that counts as empty too.
                 ' The fallback order is ivprelist0, then ivprefix0, then "A". This must run before
                 ' RunWorkerAsync because DoWork loops over these letters.
-                If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+                If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
                     CompSetup0.ivprelist0 = CompSetup0.ivprefix0
                 End If
-                If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+                If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
                     CompSetup0.ivprelist0 = "A"
                     CompSetup0.ivprefix0 = "A"
                 End If
@@ -328,8 +329,8 @@ Partial Public Class custForm
     End Sub
 
     ''' <summary>
-    ''' Runs on the worker thread and writes to the form's controls directly. Those writes depend on
-    ''' CheckForIllegalCrossThreadCalls being set to False before RunWorkerAsync is called.
+    ''' Runs on the worker thread and passes its writes to the form's controls to the UI thread
+    ''' through Invoke.
     ''' </summary>
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Dim lp As Integer
@@ -359,6 +360,7 @@ Partial Public Class custForm
                 fi = Nothing
             End If
         Next lp
+        Me.Invoke(New MethodInvoker(Sub()
         odueBox.BackColor = RGB(245, 225, 165)
         dueBox.BackColor = RGB(245, 225, 165)
         TotBox.BackColor = RGB(245, 225, 165)
@@ -394,6 +396,7 @@ Partial Public Class custForm
         End If
         Me.Cursor = Cursors.Default
         newIvPanel.BringToFront()
+        End Sub))
     End Sub
 
     Private Sub listbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listbut.Click
@@ -431,10 +434,10 @@ Partial Public Class custForm
         listForm.Listall.Enabled = False
         listForm.LoadingLabel.Visible = False
         ' This is the same prefix fallback used in Selectbut_Click.
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = CompSetup0.ivprefix0
         End If
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = "A"
             CompSetup0.ivprefix0 = "A"
         End If
@@ -444,6 +447,10 @@ Partial Public Class custForm
 
     Private Sub Emailbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         If custlist.Items.Count < 1 Then
+            Beep()
+            Exit Sub
+        End If
+        If custlist.FocusedItem Is Nothing Then
             Beep()
             Exit Sub
         End If
