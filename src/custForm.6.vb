@@ -169,9 +169,10 @@ Partial Public Class custForm
             'Just note that I assign a diffrent file to save for each format
 
             On Error Resume Next
-            ' From here on, errors are skipped. That includes Kill finding no files to delete. If
+            ' Errors are skipped here. That includes Kill finding no files to delete. If
             ' Yes is pressed, every file in this computer's export folder is deleted.
-            If MsgBox("It is recommended to clear all old export files before doing a new Export" + vbCr + vbCr + "Press Yes to Clear Files", vbYesNo + vbCritical + vbQuestion, "Export") = vbYes Then Kill(NetPath + "documents\" + "computer" + computer + "\" + "*.*")
+            If MsgBox("It is recommended to clear all old export files before doing a new Export" + vbCr + vbCr + "Press Yes to Clear Files", vbYesNo + vbQuestion, "Export") = vbYes Then Kill(NetPath + "documents\" + "computer" + computer + "\" + "*.*")
+            On Error GoTo ErrHandler
             ddgExport.DOCProperties.Save.FileName = NetPath + "documents\computer" + computer + "\page.DOC"
             ddgExport.DOCProperties.Save.ViewCreatedFile = False
             ddgExport.DOCProperties.Save.OpenFolder = True
@@ -252,6 +253,10 @@ Partial Public Class custForm
             ddgExport.EndDoc()
         End If
         Me.Cursor = Cursors.Default
+        Exit Sub
+ErrHandler:
+        Me.Cursor = Cursors.Default
+        MsgBox(" Error in export " + Str(Err.Number) + Err.Description)
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         If doctype = 1 Then
@@ -386,6 +391,7 @@ Partial Public Class custForm
         Exit Sub
 ErrHandler:
         MsgBox("line" + Str(J) + " Error in document " + Str(Err.Number) + Err.Description)
+        pageNum = 0
     End Sub
 
     Public Sub printlist(ByVal e As Object)
