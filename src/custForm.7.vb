@@ -279,18 +279,19 @@ Partial Public Class custForm
                 Dim MyPen As New Pen(Color.Black, 0.2)
 
                 e.Graphics.DrawRectangle(MyPen, ColX + alinex, Roww + aliney, stkWidth, stkHeight)  ' draws one label on the label grid
+                MyPen.Dispose()
 
             End If
             Column = Column + 1
             J = J + 1
             ' Fit is tested only after a full row. The sheet breaks when the row after the next
-            ' one would reach past pagelenth - 40. pageNum is raised before leaving with labels
-            ' still to print.
+            ' one would reach past pagelenth - 40 (in landscape the page is as long as the paper is
+            ' wide). pageNum is raised before leaving with labels still to print.
             If Column = NumColumns Then
                 Lnum = Lnum + 1
                 Column = 0
                 If PrintDocument1.DefaultPageSettings.Landscape Then
-                    If Roww + (stkWidth * 2) > pagelenth - 40 And J <= stickercount Then
+                    If Roww + (stkHeight * 2) > PrintDocument1.DefaultPageSettings.PaperSize.Width - 40 And J <= stickercount Then
                         pageNum = pageNum + 1
                         Exit Sub
                     End If
