@@ -41,8 +41,8 @@ Partial Public Class custForm
 
         ' A blank list of invoice books, or one whose first character is 0, falls back to the
         ' invoice prefix. If that is blank too, both are set to "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
 
         ' This runs only after the filter boxes and book prefixes above are set, so the listing
         ' starts with unpaid invoices for this account only.
@@ -106,6 +106,7 @@ Partial Public Class custForm
 
     Private Sub saveuserBut_Click(sender As System.Object, e As System.EventArgs) Handles saveuserBut.Click
         H = salesCombo.SelectedIndex
+        If H = -1 Then Beep() : Exit Sub
         ' The whole pin setup record is reloaded before saving, so only the user field changes and
         ' the other settings are kept.
         loadone("pinSetup" + computer + ".fil", 0, 1, 26, pinsetupln)
@@ -147,7 +148,7 @@ Partial Public Class custForm
         Dolook = 0
 
         Do
-            helpbox.Text = keysfind + " .. " + Chr(e.KeyValue - 48)
+            helpbox.Text = keysfind + " .. " + Rub
 
             H = -1
             For I = H + 1 To salesCombo.Items.Count - 1
@@ -182,14 +183,14 @@ Partial Public Class custForm
         Dolook = 0
 
         Do
-            helpbox.Text = keysfind + " .. " + Chr(e.KeyValue - 48)
+            helpbox.Text = keysfind + " .. " + Rub
 
             H = -1
-            For I = H + 1 To salesCombo.Items.Count - 1
-                If Strings.Left(Trim(salesCombo.Items(I)) + Space(30), Len(keysfind)) = keysfind Then H = I : Found = I : Exit For
-                If Mid(UCase(Trim(salesCombo.Items(I))) + Space(30), 6, Len(keysfind)) = keysfind Then H = I : Found = I : Exit For
+            For I = H + 1 To serviceCombo.Items.Count - 1
+                If Strings.Left(Trim(serviceCombo.Items(I)) + Space(30), Len(keysfind)) = keysfind Then H = I : Found = I : Exit For
+                If Mid(UCase(Trim(serviceCombo.Items(I))) + Space(30), 6, Len(keysfind)) = keysfind Then H = I : Found = I : Exit For
             Next
-            salesCombo.SelectedIndex = H
+            serviceCombo.SelectedIndex = H
             If H = -1 And Dolook = 0 Then keysfind = Rub : Dolook = 1 : Beep() Else Exit Do
 
         Loop
