@@ -119,6 +119,7 @@ Partial Class custForm
         custlistnum = custlistindex + 1
         custrecnum = (Val(custtemparay0(custlistnum).custnum0))
         If custrecnum = 0 Then Beep() : Exit Sub
+        loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
         RecentListAadd()
         docmanform.listNameLabel.Text = "For " & custtemparay0(custlistnum).name0
         custlist.Focus()
@@ -274,14 +275,14 @@ Partial Class custForm
                 dueBox.Text = "Loading" : odueBox.Text = "Loading" : TotBox.Text = "Loading"
                 ' If the prefix list is blank or holds a zero character, it falls back to ivprefix
                 ' and then to "A".
-                If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-                If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+                If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+                If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
 
                 Cursor = Cursors.Hand
                 ' checkstop is 1 only while the box is set from code.
                 checkstop = 1 : TotalsCk.Checked = True : checkstop = 0
-                ' DoWork writes straight into dueBox, TotBox and the other controls from the
-                ' worker thread, so cross-thread checks are turned off before it starts.
+                ' DoWork passes its writes to dueBox, TotBox and the other controls to the UI
+                ' thread through Invoke. The cross-thread check is left turned off as before.
                 CheckForIllegalCrossThreadCalls = False
                 BackgroundWorker2.RunWorkerAsync(2000) ' Start the asynchronous operation.
             Else
@@ -392,6 +393,7 @@ Partial Class custForm
                 LOADInvDueTotals(Mid(Trim(CompSetup0.ivprelist0), N, 1) & "invtop.iv3", 0, CONE, IvTopLn)
             End If
         Next N
+        Me.Invoke(New MethodInvoker(Sub()
         odueBox.BackColor = RGB(245, 225, 165) : dueBox.BackColor = RGB(245, 225, 165) : TotBox.BackColor = RGB(245, 225, 165)
         dueBox.Text = Format(Due(0), "c") & " " : odueBox.Text = Format(overDue(0), "c") & " " : TotBox.Text = Format(Due(0) + overDue(0), "c") & " "
         ovDueLb.Text = Ovduecnt.ToString : duecntLab.Text = Duecnt.ToString : totLb.Text = (Duecnt + Ovduecnt).ToString
@@ -409,5 +411,6 @@ Partial Class custForm
         End If
         Cursor = Cursors.Default
         newIvPanel.BringToFront()
+        End Sub))
     End Sub
 End Class
