@@ -305,6 +305,7 @@ Partial Public Class custInputForm
     End Sub
 
     Private Sub Printbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Printbut.Click
+        If Trim(namebox.Text) = "" Then okbut_Click(sender, e) : Exit Sub
         okbut_Click(sender, e)
         ' The record is saved first so the printout uses the values on screen.
         doctype = 1 : custForm.printtype()
@@ -312,6 +313,7 @@ Partial Public Class custInputForm
     End Sub
 
     Private Sub Docbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Docbut.Click
+        If Trim(namebox.Text) = "" Then okbut_Click(sender, e) : Exit Sub
         ' docCk is ticked before saving so the record is stored with doc0 = "1".
         docCk.Checked = True : okbut_Click(sender, e)
         docmanform.listNameLabel.Text = "For " & custrec0.name0 : okbut.Focus()
@@ -323,6 +325,7 @@ Partial Public Class custInputForm
 
     Private Sub Emailbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         ' The record is saved and the form closed before the email starts.
+        If Trim(namebox.Text) = "" Then okbut_Click(sender, e) : Exit Sub
         okbut_Click(sender, e) : exitsub() : custForm.EmailCust()
     End Sub
 
