@@ -332,12 +332,14 @@ Partial Public Class custInputForm
     Private Sub Printbut_Click(sender As Object, e As EventArgs) Handles Printbut.Click
         ' The form is saved first, so the printout uses what is on screen.
         okbut_Click(sender, e)
+        If Trim(namebox.Text) = "" Then Exit Sub
         doctype = 1
         custForm.printtype()
         Activate()
         BringToFront()
     End Sub
     Private Sub Docbut_Click(sender As Object, e As EventArgs) Handles Docbut.Click
+        If Trim(namebox.Text) = "" Then okbut_Click(sender, e) : Exit Sub
         ' The document flag is set before saving, so the record is written with doc0 = "1".
         docCk.Checked = True
         okbut_Click(sender, e)
@@ -354,6 +356,8 @@ Partial Public Class custInputForm
     End Sub
     Private Sub Emailbut_Click(sender As Object, e As EventArgs) Handles Emailbut.Click
         okbut_Click(sender, e)
+        ' A blank name went through the cancel path instead of saving, so no email is started.
+        If Trim(namebox.Text) = "" Then Exit Sub
         ' okbut_Click does not close the form when this button is the sender, so it is closed here
         ' before the email starts.
         exitsub()
