@@ -98,12 +98,14 @@ Partial Public Class custInputForm
         ' The OK handler and exitsub run before custForm takes over, so entries here are handled
         ' before the form is left.
         okbut_Click(sender, e)
+        If Trim(namebox.Text) = "" Then Exit Sub
         exitsub()
         custForm.LastInvBut_Click(sender, e)
     End Sub
 
     Private Sub memoMailBut_Click(sender As System.Object, e As System.EventArgs) Handles memoMailBut.Click
         okbut_Click(sender, e)
+        If Trim(namebox.Text) = "" Then Exit Sub
         exitsub()
         ' Either combo with no selection defaults to its first item.
         If MemoNewForm.typeCombo.SelectedIndex = -1 Then MemoNewForm.typeCombo.SelectedIndex = 0
@@ -134,6 +136,8 @@ Partial Public Class custInputForm
     ''' shows the sender's tag.
     ''' </summary>
     Private Sub Contactlabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Contactlabel.Click, Contactbox.Enter, Faxbox.Enter, phbox.Enter, mobBox.Enter, EmailBox.Enter, contactsBut.Click, contactNumbox.Enter
+        ' Clicking into the phone, fax or mobile box leaves it for the double-click dial handler.
+        If System.Windows.Forms.Control.MouseButtons <> System.Windows.Forms.MouseButtons.None AndAlso (sender Is phbox OrElse sender Is Faxbox OrElse sender Is mobBox) Then Exit Sub
         contactform.okbut.Visible = False
         contactform.exitbut.Visible = True
         helpbox.Text = sender.tag
@@ -222,23 +226,23 @@ Partial Public Class custInputForm
         If DeactivateCK.Checked Then DeactivateCK.BackColor = Color.Magenta Else DeactivateCK.BackColor = Color.Transparent
         ' Any non-zero net balance blocks deactivation, a credit included. Unchecking re-enters
         ' this handler, which resets the colour.
-        If Due(0) + overDue(0) <> 0 And DeactivateCK.Checked Then DeactivateCK.Checked = False : DeactivateCK.BackColor = Color.Transparent : MsgBox("Customers with amounts out standing can not be Deactivated", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground, "Warning")
+        If Due(0) + overDue(0) <> 0 And DeactivateCK.Checked Then DeactivateCK.Checked = False : DeactivateCK.BackColor = Color.Transparent : MsgBox("Customers with amounts out standing can not be Deactivated", MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "Warning")
     End Sub
 
     Private Sub MapBut2_Click(sender As System.Object, e As System.EventArgs) Handles MapBut2.Click
-        ' Address, city and postcode are joined with "+" for the map path.
-        Rub = Trim(AddressBox2.Text) + "+" + Trim(cityBox2.Text) + "+" + Trim(PcodeBox2.Text)
+        ' Address, city and postcode are each encoded and joined with "+" for the map path.
+        Rub = Uri.EscapeDataString(Trim(AddressBox2.Text)) + "+" + Uri.EscapeDataString(Trim(cityBox2.Text)) + "+" + Uri.EscapeDataString(Trim(PcodeBox2.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" + Rub)
     End Sub
 
     Private Sub MapBut1_Click(sender As System.Object, e As System.EventArgs) Handles MapBut1.Click
-        Rub = Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
+        Rub = Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" + Rub)
     End Sub
 
     Private Sub findBut_Click(sender As System.Object, e As System.EventArgs) Handles findBut.Click
-        Rub = Trim(namebox.Text) + "+" + Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
-        ' Spaces and "&" become "+" so the text stays within the single q parameter.
+        Rub = Uri.EscapeDataString(Trim(namebox.Text)) + "+" + Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
+        ' Each part is encoded so the text stays within the single q parameter.
         Rub = Replace(Rub, " ", "+") : Rub = Replace(Rub, "&", "+")
         loadprogramNoDir("https://www.google.com/search?q=" + Rub)
     End Sub
