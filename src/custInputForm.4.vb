@@ -29,8 +29,8 @@ Partial Public Class custInputForm
             oduebox.Text = "Loading"
             Totbox.Text = "Loading"
             Cursor = Cursors.Hand
-            ' DoWork sets label text and colours directly from the worker thread, so the
-            ' cross-thread check is turned off before the worker starts.
+            ' DoWork scans on the worker thread and passes the label text and colours to the UI
+            ' thread once the scan is done.
             Control.CheckForIllegalCrossThreadCalls = False
             BackgroundWorker3.RunWorkerAsync(2000)
         End If
@@ -199,6 +199,7 @@ Partial Public Class custInputForm
             End If
         Next I
 
+        Me.Invoke(New System.Windows.Forms.MethodInvoker(Sub()
         oduebox.BackColor = RGB(250, 247, 222)
         Totbox.BackColor = RGB(250, 247, 222)
         duebox.BackColor = RGB(250, 247, 222)
@@ -237,5 +238,6 @@ Partial Public Class custInputForm
         ' The cursor was set to a hand when the worker started and is set back only here, after
         ' the totals are shown.
         Me.Cursor = Cursors.Default
+        End Sub))
     End Sub
 End Class
