@@ -31,8 +31,8 @@ Partial Public Class custInputForm
             oduebox.Text = "Loading"
             Totbox.Text = "Loading"
             Me.Cursor = Cursors.Hand
-            ' DoWork sets label text and colours straight from the worker thread. With this check
-            ' turned off, those calls do not raise the cross-thread InvalidOperationException.
+            ' DoWork passes its label text and colour changes to the UI thread through Invoke.
+            ' This check is left turned off as before.
             Control.CheckForIllegalCrossThreadCalls = False
             Me.BackgroundWorker3.RunWorkerAsync(2000)
         End If
@@ -74,6 +74,7 @@ Partial Public Class custInputForm
 
         Next
 
+        Me.Invoke(New MethodInvoker(Sub()
         ' Every label starts from the plain cream colour, so a warning colour from a previous
         ' customer cannot remain.
         oduebox.BackColor = RGB(250, 247, 222)
@@ -115,6 +116,7 @@ Partial Public Class custInputForm
 
         ' This puts back the cursor that the load switched to Hand while totals were loading.
         Me.Cursor = Cursors.Default
+        End Sub))
     End Sub
 
     Private Sub custinputform_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
