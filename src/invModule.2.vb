@@ -1522,6 +1522,9 @@ Module invModule
         While CTime.Elapsed.Milliseconds < 500
             Application.DoEvents()
             If keyrept = 0 Then
+                If timer1 IsNot Nothing Then
+                    timer1.Enabled = True
+                End If
                 Exit Sub
             End If
         End While
@@ -1676,6 +1679,7 @@ Module invModule
         suppRec0.employtag0 = " "
         suppRec0.contactNum0 = "1"
         suppRec0.chTag0 = " "
+        suppRec0.nogstTag0 = " "
         suppRec0.deActive0 = " "
         suppRec0.CredLimit0 = " "
         suppRec0.spare20 = " "
@@ -1975,6 +1979,7 @@ oline:
         rect.Height -= 1
         rect.Width -= 1
         e.Graphics.DrawRectangle(p, rect)
+        p.Dispose()
     End Sub
     Public Sub DialComPort(ByVal Portnum As String, ByVal BaudRate As String, ByVal number As String)
         On Error GoTo err
@@ -2007,6 +2012,7 @@ oline:
 
 ' Errors raised after the port has been opened close it here, so the COM port is not left held.
 err:     ' Close the port if an error occurs.
+        MsgBox("Phone dialling could not be completed" + Chr(13) + Err.Description, MsgBoxStyle.Critical)
         Port.Close()
     End Sub
 #End Region
