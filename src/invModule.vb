@@ -1848,8 +1848,7 @@ Module invModule
     '*****************************************************************************************
     'sends keys to list with two speeds
     Sub keyRepeat(ByVal keystr As String, ByRef list As ListView, ByRef timer1 As Timer)
-        ' The timer is stopped while keys repeat and is turned back on after the fast repeat phase
-        ' ends.
+        ' The timer is stopped while keys repeat and is turned back on when the repeating ends.
         If Not timer1 Is Nothing Then timer1.Enabled = False
         ' keyrept is the stop flag. The loops end only when other code sets it to 0, and that code
         ' can run only inside Application.DoEvents.
@@ -1864,7 +1863,10 @@ Module invModule
         ' cleared in that time, only that one key is sent.
         Do While sw.Elapsed.Milliseconds < 500
             Application.DoEvents()
-            If keyrept = 0 Then Exit Sub
+            If keyrept = 0 Then
+                If Not timer1 Is Nothing Then timer1.Enabled = True
+                Exit Sub
+            End If
         Loop
         sw.Reset()
         Application.DoEvents()
@@ -1891,6 +1893,7 @@ Module invModule
         re.Height = re.Height - 1
         re.Width = re.Width - 1
         e.Graphics.DrawRectangle(pen1, re)
+        pen1.Dispose()
     End Sub
 
     '  DialComPort
@@ -1920,7 +1923,8 @@ Module invModule
 ' Any error after On Error jumps here, so the port is closed after a failure as well as after a
 ' normal hang-up.
 L0:
-        comport.Close() 'closes the comport
+        If Err.Number <> 0 Then MsgBox("Could not dial on " & Portnum & Chr(13) & Err.Description, MsgBoxStyle.Critical)
+        If Not comport Is Nothing Then comport.Close() 'closes the comport
     End Sub
 
     Public Sub loadhelp(helpfile As String)
