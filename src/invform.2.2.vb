@@ -3,8 +3,12 @@ Partial Public Class invform
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
-        InvTopForm.Activate()
+        Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf FinishLoadUI))
         invformloaded = 1
+    End Sub
+
+    Private Sub FinishLoadUI()
+        InvTopForm.Activate()
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
