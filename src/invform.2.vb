@@ -121,7 +121,7 @@ Partial Public Class invform
 
         LOADFile("catnames.fil", 150, 2, catln)
         LOADFile(memoPath + "UserName6.fil", 0, 4, Userln)
-        ' From here to the end of the procedure errors are skipped, so a failed copy leaves the
+        ' Errors in this copy are skipped, so a failed copy leaves the
         ' file under NetPath as it was.
         On Error Resume Next
         ' Paths are compared case-insensitively so a file is never copied onto itself when both
@@ -129,6 +129,7 @@ Partial Public Class invform
         If UCase$(memoPath + "UserName6.fil") <> UCase$(NetPath + "UserName6.fil") Then
             My.Computer.FileSystem.CopyFile(memoPath + "UserName6.fil", NetPath + "UserName6.fil", overwrite:=True)
         End If
+        On Error GoTo 0
         LOADFile("jobClass.fil", 0, 6, classln)
         loadsetups()
 
@@ -158,9 +159,11 @@ Partial Public Class invform
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
-        InvTopForm.Activate()
-        invformloaded = 1
-        Me.Cursor = Cursors.Default
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             InvTopForm.Activate()
+                                             invformloaded = 1
+                                             Me.Cursor = Cursors.Default
+                                         End Sub))
     End Sub
 
     ''' <summary>
