@@ -75,7 +75,7 @@ Partial Public Class invform
         ' example, "a" gives 65 and passes, while a space gives 32 and fails. This only warns; the
         ' prefix is left unchanged.
         If Asc(UCase(CompSetup0.ivprefix0)) < 48 Or Asc(UCase(CompSetup0.ivprefix0)) > 90 Then
-            MsgBox("Setup Prefix Not found Please Redo Setups " & Asc(UCase(CompSetup0.ivprefix0)), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+            MsgBox("Setup Prefix Not found Please Redo Setups " & Asc(UCase(CompSetup0.ivprefix0)), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
         End If
 
         If Val(CompSetup0.autotax0) = 1 Then AutoTaxRateCk.Checked = True Else AutoTaxRateCk.Checked = False
@@ -155,11 +155,11 @@ Partial Public Class invform
         If Val(CompSetup0.HideLines0) = 1 Then NoItemsCk.Checked = True Else NoItemsCk.Checked = False
         If Val(CompSetup0.Sign40) = 1 Then SignCk.Checked = True Else SignCk.Checked = False
 
-        ' The box shows the stored value before the corrections below, which change only the
-        ' record. For example, a stored 3 on a two-screen machine shows 3, but 1 is saved.
-        scrNoBox.Text = Val(CompSetup0.ScrNo0).ToString
+        ' The box shows the value after the corrections below. For example, a stored 3 on a
+        ' two-screen machine shows 1, and 1 is saved.
         If Val(CompSetup0.ScrNo0) > Screen.AllScreens.Length Then CompSetup0.ScrNo0 = "1"
         If Val(CompSetup0.ScrNo0) = 0 Then CompSetup0.ScrNo0 = "1"
+        scrNoBox.Text = Val(CompSetup0.ScrNo0).ToString
 
 
         alinetopbox.Text = Trim(CompSetup0.TOPaline0)
