@@ -318,7 +318,7 @@ Startit:
         ' Reopens the last edited invoice stored in the setup, in the same prefix-and-number form
         ' as typed input.
         Rub = Trim(CompSetup0.LastEditIvNum0)
-        If Trim(Rub) = "" Then Exit Sub
+        If Trim(Rub) = "" Then Me.Cursor = System.Windows.Forms.Cursors.Default : Exit Sub
         If Len(Trim(Rub)) < 2 Then GoTo Nua
         If Len(Trim(Rub)) = 6 Then GoTo Nua  'in case invoices more than 5 Characters
         Rub = UCase(Trim(Rub))
