@@ -141,10 +141,11 @@ Partial Public Class jobForm
             If F.Exists Then
                 F = Nothing
                 rwmod.LOADJobListFile(Y, jobArayEndi, invType1, FindText, servceman1, days1, jstat1, jclass1)
-                ' Checked after each book, so the warning can repeat when several books are
-                ' searched once the limit is reached.
+                ' Checked after each book; once the limit is reached the warning shows once and
+                ' the remaining books are not read.
                 If jobArayEndi > 49997 Then
                     MsgBox("More then 50,000 invoices were found try reducing the number of books to search in!", MsgBoxStyle.Exclamation, "List Full")
+                    Exit For
                 End If
             Else
                 F = Nothing
@@ -165,7 +166,7 @@ Partial Public Class jobForm
         ' The timer turns itself off, so the details and the invbot read run once per key release
         ' rather than on every tick.
         Timer1.Enabled = False
-        If jobArayEndi > 0 Then
+        If jobArayEndi > 0 AndAlso Listall.FocusedItem IsNot Nothing Then
             ' List positions start at 0 and jobAray0 starts at 1, so list item 0 is jobAray0(1).
             listJobIndex = Listall.FocusedItem.Index
             Mobbox.Text = Trim(jobAray0(listJobIndex + 1).MOB0)
@@ -289,9 +290,9 @@ Partial Public Class jobForm
             If UCase(IvTopRec0.pda0.Trim) = "DONE" Then pdaBox.SelectedIndex = 3
 
             Try
-                ' crdate0 holds year in chars 1-4, month in 5-6 and day in 7-8, rebuilt here as
-                ' day/month/year. Text that will not convert shows today instead.
-                CrDatePicker.Value = CDate(Mid(IvTopRec0.crdate0, 7, 2) & "/" & Mid(IvTopRec0.crdate0, 5, 2) & "/" & Mid(IvTopRec0.crdate0, 1, 4))
+                ' crdate0 holds year in chars 1-4, month in 5-6 and day in 7-8, rebuilt here from
+                ' those parts. Text that will not convert shows today instead.
+                CrDatePicker.Value = New Date(CInt(Mid(IvTopRec0.crdate0, 1, 4)), CInt(Mid(IvTopRec0.crdate0, 5, 2)), CInt(Mid(IvTopRec0.crdate0, 7, 2)))
             Catch ex As Exception
                 CrDatePicker.Value = Date.Today
             End Try
