@@ -197,7 +197,7 @@ Partial Public Class jobForm
                 emailType = 0
 
 
-                If paperbin IsNot Nothing Then PrintDocument1.DefaultPageSettings.PaperSource = paperbin
+                If paperbin IsNot Nothing Then listForm.PrintDocument1.DefaultPageSettings.PaperSource = paperbin
                 For copyNum = 1 To copys  ' print copy 
                     J = 0
                     I = 0
