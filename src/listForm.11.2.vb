@@ -230,6 +230,7 @@ Partial Public Class listForm
                     If IvTopRec0.Stat0 = "H" Then
                         TextLongprint(e, CompSetup0.HireNote0, 425, 18, Endy, 2, 12, 0)
                     End If
+                    PForeColor = Color.Black
                 Else
                     If IvTopRec0.Stat0 = "L" Then
                         TextLongprint(e, CompSetup0.LaybuyNote0, 425, 18, Endy, 2, 12, 0)
@@ -267,12 +268,13 @@ Partial Public Class listForm
             ' Status "S" never uses a stored signature image.
             If IvTopRec0.Stat0 = "S" Then sign4 = 0
             Dim FileName2 As String
+            Dim signImage As Bitmap = Nothing
             If sign4 = 1 Then
                 ' Path is NetPath, the first 4 characters of crdate0, a backslash, Pre, then the
                 ' invoice number padded to 4 digits (57 becomes "0057"). A missing file falls back
                 ' to no signature.
                 FileName2 = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
-                If File.Exists(FileName2) Then payImage2 = New Bitmap(FileName2) Else sign4 = 0
+                If File.Exists(FileName2) Then signImage = New Bitmap(FileName2) Else sign4 = 0
             End If
             ' Payment slot 14 and the signature share the lower-left position. The option image
             ' prints only when no signature image is used.
@@ -280,7 +282,10 @@ Partial Public Class listForm
                 PrintImage(e, payImage2, 30, 1035, 50, 40)
                 PrintPaymenttext(e, 10, 30, 1035)
             Else
-                If sign4 = 1 Then PrintImage(e, payImage2, 90, 1030, 200, 50)
+                If sign4 = 1 Then
+                    PrintImage(e, signImage, 90, 1030, 200, 50)
+                    signImage.Dispose()
+                End If
                 PFontBold = True
                 PrintText(e, "Signature ", 20, 1045, True)
                 PFontBold = False
