@@ -164,6 +164,7 @@ Partial Public Class listForm
 						End If
 						If IvTopRec0.Stat0 = "L" Then PrintText(e, CompSetup0.LaybuyNote0, 18, Qpos, True)
 						If IvTopRec0.Stat0 = "H" Then PrintText(e, CompSetup0.HireNote0, 18, Qpos, True)
+						PForeColor = Color.Black
 					Else
 						If IvTopRec0.Stat0 = "L" Then PrintText(e, CompSetup0.LaybuyNote0, 18, Qpos, True)
 						If IvTopRec0.Stat0 = "N" Then PrintText(e, CompSetup0.notPaidNote0, 18, Qpos, True)
@@ -180,6 +181,7 @@ Partial Public Class listForm
 			If InStr("NHLJS", IvTopRec0.Stat0) > 0 Or (CompSetup0.PayOptOnQuote0 = "1" And InStr("QE", IvTopRec0.Stat0) > 0) Then
 				Qpos = 820
 				Dim Y As Integer
+				Dim sigImage As System.Drawing.Bitmap = Nothing
 				If Trim(HEAD0(13).boldtype0) = "1" Then
 					PrintImage(e, payImage1, 30, Qpos, 50, 40)
 					PrintPaymenttext(e, 9, 30, Qpos)
@@ -194,7 +196,7 @@ Partial Public Class listForm
 					' and the number padded to 4 digits, e.g. 27 becomes "0027".
 					Dim payImageFile As String = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
 					If System.IO.File.Exists(payImageFile) Then
-						payImage2 = New System.Drawing.Bitmap(payImageFile)
+						sigImage = New System.Drawing.Bitmap(payImageFile)
 					Else : Y = 0
 					End If
 				End If
@@ -203,9 +205,10 @@ Partial Public Class listForm
 				If Trim(HEAD0(14).boldtype0) = "1" And Y = 0 Then
 					PrintImage(e, payImage2, 30, Qpos + 50, 50, 40) : PrintPaymenttext(e, 10, 30, Qpos + 50)
 				Else
-					If Y = 1 Then PrintImage(e, payImage2, 90, Qpos + 45, 200, 50)
+					If Y = 1 Then PrintImage(e, sigImage, 90, Qpos + 45, 200, 50)
 					PFontBold = True : Txt = "Signature " : PrintText(e, Txt, 20, Qpos + 60, True) : PFontBold = False
 				End If
+				If sigImage IsNot Nothing Then sigImage.Dispose()
 				If Trim(HEAD0(15).boldtype0) = "1" Then
 					PrintImage(e, payImage3, 420, Qpos, 50, 40)
 					PrintPaymenttext(e, 11, 420, Qpos)
