@@ -307,6 +307,7 @@ Partial Public Class listForm
                     If IvTopRec0.Stat0 = "H" Then
                         Call TextLongprint(e, CompSetup0.HireNote0, 425, 18, aY, 2, 12, 0)     ' print over due note
                     End If
+                    PForeColor = Color.Black
 
                 Else
                     If IvTopRec0.Stat0 = "L" Then
@@ -345,6 +346,7 @@ Partial Public Class listForm
                 PrintPaymenttext(e, 9, 30, 895)
             End If
             Dim Sig As Integer = Val(CompSetup0.Sign40)     ' print Signature in Payment Types
+            Dim sigImage As Bitmap = Nothing
             ' Statements never print a signature image.
             If IvTopRec0.Stat0 = "S" Then Sig = 0     'if statement dont use sig
             If Sig = 1 Then
@@ -352,7 +354,7 @@ Partial Public Class listForm
                 ' InvNumber 42 becomes "0042".
                 Fileimage = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
                 If IO.File.Exists(Fileimage) Then
-                    payImage2 = New Bitmap(Fileimage)
+                    sigImage = New Bitmap(Fileimage)
                 Else
                     ' A missing signature file falls back to the normal payment option in slot 14.
                     Sig = 0
@@ -364,7 +366,7 @@ Partial Public Class listForm
                 PrintPaymenttext(e, 10, 30, 945)
             Else
                 ' The "Signature" label prints even with no image when option 14 is off.
-                If Sig = 1 Then PrintImage(e, payImage2, 90, 940, 200, 50)
+                If Sig = 1 Then PrintImage(e, sigImage, 90, 940, 200, 50) : sigImage.Dispose()
 
                 PFontBold = True
                 txt = "Signature "
