@@ -272,6 +272,7 @@ Partial Public Class listForm
                             If IvTopRec0.Stat0 = "H" Then
                                 PrintText(e, CompSetup0.HireNote0, 18, X2, True)
                             End If
+                            PForeColor = Color.Black
                         Else
                             If IvTopRec0.Stat0 = "L" Then
                                 PrintText(e, CompSetup0.LaybuyNote0, 18, X2, True)
@@ -320,6 +321,7 @@ Partial Public Class listForm
                     ' Status S never uses the per-invoice signature image.
                     If IvTopRec0.Stat0 = "S" Then NETs = 0
                     Dim TagN As String
+                    Dim sigImage As Bitmap = Nothing
                     If NETs = 1 Then
                         ' Path is NetPath, the first 4 characters of crdate0, a folder separator,
                         ' Pre and the invoice number padded to 4 digits, e.g. 57 becomes
@@ -327,7 +329,7 @@ Partial Public Class listForm
                         TagN = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & _
                                 Format(InvNumber, "0000") & ".gif"
                         If IO.File.Exists(TagN) Then
-                            payImage2 = New Bitmap(TagN)
+                            sigImage = New Bitmap(TagN)
                         Else
                             NETs = 0
                         End If
@@ -343,7 +345,8 @@ Partial Public Class listForm
                     Else
                         If NETs = 1 Then
 
-                            PrintImage(e, payImage2, 90, X2 + 45, 200, 50)
+                            PrintImage(e, sigImage, 90, X2 + 45, 200, 50)
+                            sigImage.Dispose()
                         End If
 
                         PFontBold = True
