@@ -86,6 +86,8 @@ Partial Public Class listForm 'invoice print Help
             Html.TableAddInlineRow(New String() {" ", "Ph." & IvTopRec0.ph0 & ".   Mob." & Trim(IvTopRec0.MOB0), AllSetup0.InvCodeName0 & " = ", IvTopRec0.code0})
             If CompSetup0.PrintSpare0 = "1" And Trim(IvTopRec0.spare10) <> "" Then
                 Html.TableAddInlineRow(New String() {" ", "Fax. " & IvTopRec0.fax0, AllSetup0.InvSpareName0 & " = ", Trim(IvTopRec0.spare10) & RTrim(IvTopRec0.spare20)})
+            Else
+                Html.TableAddInlineRow(New String() {" ", "Fax. " & IvTopRec0.fax0, " ", " "})
             End If
         Else
             If CompSetup0.PrintSpare0 = "1" And Trim(IvTopRec0.spare10) <> "" Then
@@ -405,7 +407,7 @@ nx1:
             A = ""
             Dim lenn As Integer
             lenn = Len(Rub)
-            ' The file text is cut only at vbCr, and any text after the last vbCr is not written.
+            ' The file text is cut only at vbCr, and any text after the last vbCr is written as a final line.
             For I = 1 To lenn
                 If Mid(Rub, I, 1) = vbCr Then
 
@@ -416,6 +418,7 @@ nx1:
                     A = A & Mid(Rub, I, 1)
                 End If
             Next I
+            If A <> "" Then Html.WriteLine(A)
             Html.WriteLine(" ")
 
 
