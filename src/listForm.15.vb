@@ -68,7 +68,7 @@ Partial Public Class listForm
                 A = A & Mid(Rub, I, 1)
                 I = I + 1
             End While
-            msg.WriteLine(Rub)
+            msg.WriteLine(A)
         End If
         msg.FontSize = 1
         msg.WriteSpace()
@@ -449,10 +449,11 @@ SalesExit:
             Dim filinfo As New IO.FileInfo(NetPath & path & "invtop.iv3")
             If filinfo.Exists Then
                 LOADInvListFile(path, IvArayEndi, FindText, salesnum, servicenum, paytype, stattype, custrecnum, bot1, bot2, 0, 1)
-                ' IvAray0 was sized to 50000 above. The warning appears after any book that leaves
-                ' the count past 49997, and the loop still goes on to the remaining books.
+                ' IvAray0 was sized to 50000 above. The warning appears once the count passes
+                ' 49997, and the remaining books are not read.
                 If IvArayEndi > 49997 Then
                     MsgBox("More then 50,000 invoices were found try reducing the number of books to search in!", MsgBoxStyle.Exclamation, "List Full")
+                    Exit While
                 End If
             End If
             I = I + 1
@@ -580,7 +581,7 @@ SalesExit:
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Switched off first so each click or key release refreshes the phone boxes just once.
         Timer1.Enabled = False
-        If (IvArayEndi > 0) Then
+        If (IvArayEndi > 0) AndAlso Listall.FocusedItem IsNot Nothing Then
 
             ' Runs on the tick after the click or key, once the ListView has moved its focus; row
             ' n maps to IvAray0(n + 1).
@@ -680,6 +681,11 @@ SalesExit:
         End If
 
 
+        If Listall.FocusedItem.Selected = False Then
+            MsgBox("The Last Invoice clicked was not Highlighted with focus." & Chr(13) & "Please Click and Highlight the Last Invoice Even if it looks ok.", MsgBoxStyle.Critical, "Invoice list ")
+            Exit Sub
+        End If
+
         listallindex = Listall.FocusedItem.Index
 
         listallnum = listallindex + 1
@@ -705,6 +711,8 @@ SalesExit:
         IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0
         IvTopRec0.sentEmail0 = "0"
         IvTopRec0.printStat0 = "0"
+        IvTopRec0.PartPaid0 = "0"
+        IvTopRec0.locktag0 = "0"
         saveInvoice(Pre, InvNumber)
         newinvtag = 1
         invreturn = 1
