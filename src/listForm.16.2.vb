@@ -4,8 +4,8 @@ Partial Public Class listForm
     Private Sub EnteredBkCk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnteredBkCk.Click
         ' A blank or NUL-leading list prefix falls back to the entry prefix. If that is also
         ' blank, both become "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
 
         bookBox.Text = CompSetup0.ivprelist0
         BookAllCk.Checked = False
@@ -20,7 +20,7 @@ Partial Public Class listForm
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
-        If IvArayEndi > 0 Then
+        If IvArayEndi > 0 AndAlso Listall.FocusedItem IsNot Nothing Then
             listallindex = Listall.FocusedItem.Index
             ' IvAray0 is 1-based: list row 0 is IvAray0(1).
             Mobbox.Text = Trim(IvAray0(listallindex + 1).MOB0)
@@ -118,6 +118,8 @@ Partial Public Class listForm
         ElseIf Listall.SelectedIndices.Count > 1 Then
             MsgBox("More then one Invoice was Highlighted please reselect!", vbCritical, "Invoice list ")
             Exit Sub
+        ElseIf Listall.FocusedItem.Selected = False Then
+            MsgBox("The Last Invoice clicked was not Highlighted with focus." + vbCr + "Please Click and Highlight the Last Invoice Even if it looks ok.", vbCritical, "Invoice list ")
         Else
             listallindex = Listall.FocusedItem.Index
             listallnum = listallindex + 1
@@ -143,6 +145,8 @@ Partial Public Class listForm
             IvTopRec0.crdate0 = dateyear0 + datemonth0 + dateday0
             IvTopRec0.sentEmail0 = "0"
             IvTopRec0.printStat0 = "0"
+            IvTopRec0.PartPaid0 = "0"
+            IvTopRec0.locktag0 = "0"
             saveInvoice(Pre, InvNumber)
             newinvtag = 1
             invreturn = 1
