@@ -204,7 +204,7 @@ escapeout:
             Exit Sub
         Else
 
-            listallindex = Listall.FocusedItem.Index
+            listallindex = Listall.SelectedIndices(0)
             listallnum = listallindex + 1
 
             Dim Inu As Integer = Val(IvAray0(listallnum).recordnum0)
