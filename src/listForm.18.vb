@@ -43,7 +43,7 @@ Partial Public Class listForm
         Dim pickup As String = " "
 
         If InStr(SCITash, "M") > 0 Then
-            pickup = xmlnumber(SCITash.Substring(SCITash.LastIndexOf("F"), SCITash.LastIndexOf("M")))
+            pickup = xmlnumber(SCITash.Substring(SCITash.LastIndexOf("F"), SCITash.LastIndexOf("M") - SCITash.LastIndexOf("F")))
         ElseIf SCITash.LastIndexOf(" ") > 0 Then
             pickup = xmlnumber(SCITash.Substring(SCITash.LastIndexOf("F")))
         End If
@@ -95,7 +95,7 @@ Partial Public Class listForm
         ' This is the double-quote character used to wrap attribute values, not a newline.
         ' StreamWriter does no XML escaping, so values reach the file exactly as built here.
         Dim myNewLine As Char = ControlChars.Quote
-        Dim xordno As String = Trim(IvTopRec0.order0)
+        Dim xordno As String = xmlclean(Trim(IvTopRec0.order0))
         Dim xSenderGLN As String = SCI
         Dim xDocInstID As String = "DFA-" & IvTopRec0.IPre0 & Trim(IvTopRec0.recordnum0)
         Dim xDocID As String = IvTopRec0.IPre0 & IvTopRec0.recordnum0
@@ -268,16 +268,11 @@ Partial Public Class listForm
 
                 If Trim(ivlist0(I).FileName0) = "" Then
                     If Microsoft.VisualBasic.Right(ivlist0(I).partnum0, 1) = " " Then
-                        Rub = Rub & xmlclean(Trim(ivlist0(I).partnum0) & " " & Rub)
+                        Rub = Trim(ivlist0(I).partnum0) & " " & Rub
                     Else
-                        Rub = Rub & xmlclean(LTrim(ivlist0(I).partnum0) & Rub)
+                        Rub = LTrim(ivlist0(I).partnum0) & Rub
                     End If
                 End If
-
-                ' This rewrites the invoice row in memory, so the quantity written is never 0 or
-                ' blank. Even an explicit "0" is despatched as "1", and later users of ivlist0 see
-                ' the change.
-                If Val(ivlist0(I).Qty0) = 0 Then ivlist0(I).Qty0 = "1"
 
                 Dim catNum = "0000000"
 
@@ -293,7 +288,8 @@ Partial Public Class listForm
 
                 End If
                 Dim ValItem As String = xmlclean(Trim(ivlist0(I).partnum0))
-                Dim ValQty As String = Trim(ivlist0(I).Qty0)
+                ' A zero or non-numeric quantity is despatched as qty: 1, or 0 for an explicit "0".
+                Dim ValQty As String = If(Val(ivlist0(I).Qty0) = 0, Trim(Str(qty)), Trim(ivlist0(I).Qty0))
 
                 Dim Rubb As String = xmlclean(Rub)
                 ' Rubb was cleaned before this, so an empty description is replaced in both.
@@ -342,14 +338,14 @@ Partial Public Class listForm
         ' This stops the success path from running into the error section.
         Exit Sub
 L0:     'ERROR SECTION
-        ' Error 70 is the VB permission-denied error, such as a locked file. A busy loop then
-        ' Resume retries the same statement with no limit, so this keeps retrying for as long as
-        ' the file stays locked.
-        If Err.Number = 70 Then
+        ' Error 70 is the VB permission-denied error, such as a locked file. After a short busy
+        ' loop, Resume retries the same statement for as long as the user chooses Retry.
+        If Err.Number = 70 AndAlso MsgBox(FN & " is in use. Retry?", MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then
             For bb As Integer = 1 To 1000000
             Next bb
             Resume
         Else
+            If sw IsNot Nothing Then sw.Close()
             Reset()
             MsgBox(FN & " could not be Saved " & Str(Err.Number) & " - " & Err.Description)
         End If
