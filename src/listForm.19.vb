@@ -64,7 +64,7 @@ Partial Public Class listForm
         XMLFILE.Write(IvTopRec0.IYear0 & "-" & IvTopRec0.IMonth0 & "-" & IvTopRec0.IDay0 & "T" & Now.TimeOfDay.ToString & """")
 
 
-        XMLFILE.Write(" PONumber=""" & Trim(IvTopRec0.order0) & """")
+        XMLFILE.Write(" PONumber=""" & Trim(xmlclean(IvTopRec0.order0)) & """")
 
 
         ' A zero balance counts as a tax invoice.
@@ -180,9 +180,8 @@ Partial Public Class listForm
                 Else
                     XMLFILE.Write(" Description1=""" & xmlclean(Rub) & """")
                 End If
-                ' This writes back into ivlist0, so exporting changes the in-memory invoice line.
-                If Val(ivlist0(I).Qty0) = 0 Then ivlist0(I).Qty0 = "1"
-                XMLFILE.Write(" Quantity=""" & Trim(ivlist0(I).Qty0) & """")
+                ' A zero or non-numeric quantity is exported as the qty used for the line value.
+                XMLFILE.Write(" Quantity=""" & If(Val(ivlist0(I).Qty0) = 0, Trim(Str(qty)), Trim(ivlist0(I).Qty0)) & """")
 
                 XMLFILE.Write(" UnitPrice=""" & unitPrice & """")
 
@@ -218,13 +217,14 @@ Partial Public Class listForm
 
         Exit Sub
 EREXIT:
-        ' Error 70 is Permission denied. Resume retries the same statement after a busy loop, and
-        ' no retry count is kept.
-        If Err.Number = 70 Then
+        ' Error 70 is Permission denied. Resume retries the same statement after a busy loop when
+        ' Retry is chosen, and no retry count is kept.
+        If Err.Number = 70 AndAlso MsgBox(Outfile & " is read-only or in use.", MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then
             For z As Integer = 1 To 1000000 : Next z
             Resume
         End If
-        ' Reset closes files opened through VB file numbers.
+        ' Reset closes files opened through VB file numbers; the writer is closed separately.
+        If XMLFILE IsNot Nothing Then XMLFILE.Close()
         Reset()
         MsgBox("" & Outfile & " could not be Saved " & Str(Err.Number) & " - " & Err.Description)
 
