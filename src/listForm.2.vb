@@ -32,8 +32,8 @@ Partial Public Class listForm
 
         ' A blank or NUL-led list prefix falls back to the invoice prefix. If that is blank too,
         ' both become "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
 
         bookBox.Text = CompSetup0.ivprelist0
         BookAllCk.Checked = False
@@ -253,10 +253,12 @@ Partial Public Class listForm
         Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
         ' Remember the focused record by number and prefix, because sorting reorders IvAray0 and
         ' resetlistall finds it again by these values.
-        listallindex = Listall.FocusedItem.Index
-        listallnum = listallindex + 1
-        InvNumber = Val(IvAray0(listallnum).recordnum0)
-        Pre = IvAray0(listallnum).IPre0
+        If Listall.FocusedItem IsNot Nothing Then
+            listallindex = Listall.FocusedItem.Index
+            listallnum = listallindex + 1
+            InvNumber = Val(IvAray0(listallnum).recordnum0)
+            Pre = IvAray0(listallnum).IPre0
+        End If
 
         resetlistall() : Listall.Focus()
 
@@ -390,7 +392,7 @@ retryFind:
 
         ' Typing jumps by number, so the list is first re-sorted on the number column, keeping the
         ' focused record.
-        If sort <> 1 Then
+        If sort <> 1 AndAlso Listall.FocusedItem IsNot Nothing Then
             Listall.Columns(sort).Text = Mid(Listall.Columns(sort).Text, 2, Len(Listall.Columns(sort).Text) - 1)
             sort = 1
             Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
