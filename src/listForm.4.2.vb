@@ -255,6 +255,8 @@ Partial Public Class listForm
 
         ' Control and non-ASCII keys clear the type-ahead text.
         If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then keysfind = "" : Exit Sub
+        ' With an empty list FocusedItem would be Nothing, so stop before reading its index.
+        If Listall.Items.Count = 0 Then Exit Sub
 ' Type-ahead matches prefix plus record number, so the list is switched to the column 1 sort
 ' before searching.
 again:  If sort <> 1 Then
