@@ -248,10 +248,11 @@ Partial Public Class listForm
 
             ' Every export writes the same file names (page.DOC, page.PDF and so on) into this
             ' per-computer folder, so earlier exports stay there unless cleared.
-            If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Export") = MsgBoxResult.Yes Then
+            If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Export") = MsgBoxResult.Yes Then
                 ' Deletes every file in the folder, not only earlier exports.
                 Kill(NetPath & "documents\" & "computer" & computer & "\" & "*.*")
             End If
+            On Error GoTo ExportError
 154:        export.DOCProperties.Save.FileName = NetPath & "documents\" & "computer" & computer & "\" & "page.DOC"
 155:        export.DOCProperties.Save.ViewCreatedFile = False
 156:        export.DOCProperties.Save.OpenFolder = True
@@ -325,6 +326,11 @@ Partial Public Class listForm
         End If
     End If
 505:    Cursor = Cursors.Default
+        Exit Sub
+ExportError:
+        exportboxs = 0
+        Cursor = Cursors.Default
+        MsgBox("Error in export " & Str(Err.Number) & " " & Err.Description)
 End Sub
 ''' <summary>
 ''' Runs once per page. The print routine sets pageNum to 0 after its last page. Any other value
