@@ -391,6 +391,12 @@ Partial Public Class listForm
 95:
         Loop
 
+        If doctype <> 2 AndAlso (printCond = 1 And vert > bottom - 148) Then
+            PrintText(e, "Page" & Str(pageNum), 765, 185, False)
+            bottom = 0
+            Exit Sub
+        End If
+
         ' The page number is printed only from page two onwards.
         If pageNum > 1 Then
             PFontSize = 10
