@@ -250,6 +250,7 @@ Partial Public Class listForm
                         End If
                         If IvTopRec0.Stat0 = "L" Then TextLongprint(e, CompSetup0.LaybuyNote0, 425, 18, Ytbase, 2, 12, 0)
                         If IvTopRec0.Stat0 = "H" Then TextLongprint(e, CompSetup0.HireNote0, 425, 18, Ytbase, 2, 12, 0)
+                        PForeColor = Black
                     Else
                         If IvTopRec0.Stat0 = "L" Then TextLongprint(e, CompSetup0.LaybuyNote0, 425, 18, Ytbase, 2, 12, 0)
                         If IvTopRec0.Stat0 = "N" Then TextLongprint(e, CompSetup0.notPaidNote0, 425, 18, Ytbase, 2, 12, 0)
@@ -266,6 +267,7 @@ Partial Public Class listForm
             ' when PayOptOnQuote0 is "1".
             If InStr("NHLJS", IvTopRec0.Stat0) > 0 Or CompSetup0.PayOptOnQuote0 = "1" And InStr("QE", IvTopRec0.Stat0) > 0 Then
                 Dim ScreenPic As Integer
+                Dim signImage As Bitmap = Nothing
                 If Trim(HEAD0(13).boldtype0) = "1" Then
                     PrintImage(e, payImage1, 30, 985, 50, 40)
                     PrintPaymenttext(e, 9, 30, 985)
@@ -280,20 +282,20 @@ Partial Public Class listForm
                     ' back to no signature.
                     GifFile = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
                     If System.IO.File.Exists(GifFile) Then
-                        payImage2 = New Bitmap(GifFile)
+                        signImage = New Bitmap(GifFile)
                     Else
                         ScreenPic = 0
                     End If
 
                 End If
-                ' payImage2 serves both payment option 10 and the captured signature. When a
+                ' Payment option 10 and the captured signature share this place. When a
                 ' signature file was loaded, option 10 is dropped and the signature prints with
                 ' its label.
                 If Trim(HEAD0(14).boldtype0) = "1" And ScreenPic = 0 Then
                     PrintImage(e, payImage2, 30, 1035, 50, 40)
                     PrintPaymenttext(e, 10, 30, 1035)
                 Else
-                    If ScreenPic = 1 Then PrintImage(e, payImage2, 90, 1030, 200, 50)
+                    If ScreenPic = 1 Then PrintImage(e, signImage, 90, 1030, 200, 50) : signImage.Dispose()
                     PFontBold = True
                     st = "Signature "
                     PrintText(e, st, 20, 1045, True)
