@@ -241,6 +241,7 @@ Partial Public Class listForm
                         If IvTopRec0.Stat0 = "H" Then 'Print Hire Note
                             TextLongprint(e, CompSetup0.HireNote0, 425, 18, pos, 2, 12, 0)
                         End If
+                        PForeColor = Color.Black
                     Else
                         If IvTopRec0.Stat0 = "L" Then
                             TextLongprint(e, CompSetup0.LaybuyNote0, 425, 18, pos, 2, 12, 0)
@@ -273,6 +274,7 @@ Partial Public Class listForm
                     PrintPaymenttext(e, 9, 30, 895)
                 End If
                 Dim Sign4 As Integer
+                Dim signImage As Bitmap = Nothing
                 ' Statements never show a stored signature. A missing file also clears Sign4, so
                 ' slot 14 falls back to payment option image 2.
                 Sign4 = Val(CompSetup0.Sign40)
@@ -285,7 +287,7 @@ Partial Public Class listForm
                     ' crdate0. The invoice number is padded to four digits, so 57 gives "0057".
                     Dim ivfilepath As String = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
                     If File.Exists(ivfilepath) Then
-                        payImage2 = New Bitmap(ivfilepath)
+                        signImage = New Bitmap(ivfilepath)
                     Else
                         Sign4 = 0
                     End If
@@ -297,7 +299,8 @@ Partial Public Class listForm
                     PrintPaymenttext(e, 10, 30, 945)
                 Else
                     If Sign4 = 1 Then
-                        PrintImage(e, payImage2, 90, 940, 200, 50)
+                        PrintImage(e, signImage, 90, 940, 200, 50)
+                        signImage.Dispose()
                     End If
                     PFontBold = True
                     TT = "Signature "
