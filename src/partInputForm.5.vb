@@ -128,6 +128,8 @@ Partial Public Class partInputForm
         Catologbox.Text = UCase(Trim(Catologbox.Text))
         ' An existing part whose catalogue number is unchanged skips the duplicate scan.
         If partnew = 0 And Catologbox.Text = Trim(partrec0.catalogNum0) Then
+            Catologbox.BackColor = Color.White
+            catlogREPLabel.Visible = False
             Exit Sub
         End If
 
@@ -170,6 +172,7 @@ Partial Public Class partInputForm
 
         If Len(Trim(OrdernoBox.Text)) < 2 Then
             Beep()
+            Exit Sub
 
         Else
 
