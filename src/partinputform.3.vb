@@ -11,6 +11,7 @@ Partial Class partInputForm
             ' saving.
             If (CHECKPart0.partnum0 & CHECKPart0.cost0 & CHECKPart0.buy0 & CHECKPart0.Retail0 & CHECKPart0.Stock0 & CHECKPart0.OnOrder0 <> partrec0.partnum0 & partrec0.cost0 & partrec0.buy0 & partrec0.Retail0 & partrec0.Stock0 & partrec0.OnOrder0) Then
                 MsgBox("Part has been changed by someone else selling or changing the item" & Chr(13) & "Please Redo the changes you have made!", MsgBoxStyle.Critical)
+                nopartnum = 1
                 exitbut_Click(0, e)
                 Exit Sub
             End If
@@ -211,6 +212,7 @@ Partial Class partInputForm
             Call SaveNewRec(FILENAME & ".Pbr", partarayENDI, partrecnum, 448)
             If partarayENDI = 0 Then
                 MsgBox("There was an error saving reccord file full or bad file")
+                nopartnum = 1
                 Exit Sub
 
             Else
@@ -369,8 +371,11 @@ Partial Class partInputForm
         End If
 
 
-        ' Any other key in these price boxes stamps the current MM-YY into dateBox.
-        dateBox.Text = Format(Month(Now), "00") & "-" & Mid(Trim(Str(Year(Now))), 3, 2)
+        ' Any other key in these price boxes stamps the current MM-YY into dateBox; for the
+        ' wholesale, bulk, trade and retail boxes only when chDatePrice0 is 0.
+        If Val(AllSetup0.chDatePrice0) = 0 OrElse Not (sender Is WSalebox Or sender Is bulkBox Or sender Is Tradebox Or sender Is Retailbox) Then
+            dateBox.Text = Format(Month(Now), "00") & "-" & Mid(Trim(Str(Year(Now))), 3, 2)
+        End If
 
 
     End Sub
@@ -489,8 +494,8 @@ Partial Class partInputForm
     End Sub
 
     Private Sub PictBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictBut.Click
-        ' Any failure below, such as a cancelled dialog, an existing folder or a failed copy, is
-        ' skipped without a message.
+        ' Any failure below, such as a cancelled dialog or an existing folder, is skipped
+        ' without a message. A failed copy stops before the file name is stored.
         On Error Resume Next
         Dim defaultdir As String
         Dim defaultdir2 As String, FILE As String
@@ -530,7 +535,12 @@ Partial Class partInputForm
             Rub = FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1)
         Else
             Rub = FILE.Substring(FILE.LastIndexOfAny("\/".ToCharArray()) + 1)
+            Err.Clear()
             FileCopy(FILE, defaultdir2 & Rub)
+            If Err.Number <> 0 Then
+                MsgBox("The picture could not be copied to the pictures folder", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
         End If
 
         PictureBox.Text = Trim(Rub)
