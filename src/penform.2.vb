@@ -44,7 +44,7 @@ Public Class penform
             ' Width is capped at 1024 and centred. A working area 1920 wide gives a Left offset of
             ' (1920 - 1024) / 2 = 448.
             .Left = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Left + (w - .Width) / 2
-            .Top = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Height - (.Height + 20)
+            .Top = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Bottom - (.Height + 20)
         End With
     End Sub
 
@@ -74,7 +74,7 @@ Public Class penform
     Private Sub MoveCursor()
         ' Set the Current cursor and clip it to the signing panel.
         Me.Cursor = New Cursor(Cursor.Current.Handle)
-        Dim pt1 As New Rectangle(Me.signPanel.Location, Me.signPanel.Size)
+        Dim pt1 As Rectangle = Me.signPanel.RectangleToScreen(Me.signPanel.ClientRectangle)
         Cursor.Clip = pt1
     End Sub
 
