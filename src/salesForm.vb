@@ -398,7 +398,7 @@ Public Class salesForm
             Else
                 Top = 5
                 ' A working area too short for the full-height size keeps the standard height.
-                If Hgt - 10 < Ht Then Height = Ht Else Height = (Hgt - 20)
+                If Hgt - 20 < Ht Then Height = Ht Else Height = (Hgt - 20)
                 Width = wt
             End If
         End If
@@ -423,6 +423,7 @@ Public Class salesForm
         subSlistTot = 0
         subSlistGP = 0
         subSlistProf = 0
+        Dim c As Integer = 0
         For Each I In Me.saleslist.SelectedIndices
             ' Only highlighted lines are summed; I + 1 maps the 0-based index to temp0.
             subSlistTot = subSlistTot + CDec(Val(temp0(I + 1).Sell0) * Val(temp0(I + 1).Qty0))
@@ -431,11 +432,11 @@ Public Class salesForm
             If subtot <> 0 Then
                 subSlistProf = subSlistProf + (subtot - CDec(Val(temp0(I + 1).cost0))) * CDec(Val(temp0(I + 1).Qty0))
                 subSlistGP = subSlistGP + ((subtot - CDec(Val(temp0(I + 1).cost0))) / subtot) * 100
+                c = c + 1
             End If
         Next
-        ' The tagged GP average divides by every selected line, including lines whose price before
-        ' tax is 0.
-        If Me.saleslist.SelectedIndices.Count <> 0 Then subSlistGP = subSlistGP / Me.saleslist.SelectedIndices.Count
+        ' The tagged GP average divides by the selected lines whose price before tax is not 0.
+        If c <> 0 Then subSlistGP = subSlistGP / c
         profLabel.Text = Format(subSlistProf, "currency")
         GpLabel.Text = Format(subSlistGP, "0.00")
         totLabel.Text = Format(subSlistTot, "currency")
@@ -620,7 +621,8 @@ Public Class salesForm
 
             ' Yes deletes every file in this computer's export folder. Errors, such as an empty
             ' folder, are skipped by On Error Resume Next.
-            If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Export") = MsgBoxResult.Yes Then Kill(NetPath & "documents\computer" & computer & "\*.*")
+            If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Export") = MsgBoxResult.Yes Then Kill(NetPath & "documents\computer" & computer & "\*.*")
+            On Error GoTo ExportError
 
             RareGraphicsExport.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
             RareGraphicsExport.DOCProperties.Save.ViewCreatedFile = False
@@ -679,6 +681,10 @@ Public Class salesForm
             RareGraphicsExport.EndDoc()
         End If
         Cursor = Cursors.Default
+        Exit Sub
+ExportError:
+        Cursor = Cursors.Default
+        MsgBox("Error in export " & Str(Err.Number) & " " & Err.Description)
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error Resume Next
