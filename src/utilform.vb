@@ -204,6 +204,9 @@ Public Class utilform
             If inputPanel.Visible = True Then
                 canBut_Click(Nothing, Nothing)
             End If
+            If PickPanel.Visible = True Then
+                EmExit_Click(Nothing, Nothing)
+            End If
             e.SuppressKeyPress = True
         End If
         If (e.KeyData = Keys.F1) Then
@@ -402,7 +405,7 @@ Public Class utilform
         ' Kill raises an error when no file matches. On Error Resume Next lets an empty folder
         ' pass.
         On Error Resume Next
-        If MsgBox("It is Recommended to clear all old export and Email files" & Chr(13) & Chr(13) & "Press YES to CLEAR Files" & Chr(13) & "Press NO to KEEP Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Remove Old Files") = MsgBoxResult.Yes Then
+        If MsgBox("It is Recommended to clear all old export and Email files" & Chr(13) & Chr(13) & "Press YES to CLEAR Files" & Chr(13) & "Press NO to KEEP Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Remove Old Files") = MsgBoxResult.Yes Then
             Kill(NetPath & "documents\computer" & computer & "\*.*")
         End If
         ' Earlier attachments are dropped before the bulk run.
@@ -422,7 +425,7 @@ Public Class utilform
     Private Sub MakePdfBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MakePdfBut.Click
         'make pdf
         On Error Resume Next
-        If MsgBox("It is Recommended to clear all old export and Email files" & Chr(13) & Chr(13) & "Press YES to CLEAR Files" & Chr(13) & "Press NO to KEEP Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Remove Old Files") = MsgBoxResult.Yes Then
+        If MsgBox("It is Recommended to clear all old export and Email files" & Chr(13) & Chr(13) & "Press YES to CLEAR Files" & Chr(13) & "Press NO to KEEP Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Remove Old Files") = MsgBoxResult.Yes Then
             Kill(NetPath & "documents\computer" & computer & "\*.*")
         End If
         Me.Hide()
