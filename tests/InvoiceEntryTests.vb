@@ -116,6 +116,21 @@ Public Class InvoiceEntryTests
     End Sub
 
     <Fact>
+    Public Sub SamePartScannedTwiceWithoutAutoTaxAddsToItsLine()
+        Setup("N")
+        Dim f = OpenForEdit()
+        f.notaxCk.Checked = False
+        partrecnum = 1
+        Row = 1
+        Run(f, "AddPartToInv")
+        partrecnum = 1
+        Run(f, "AddPartToInv")
+        f.Close()
+        Assert.Equal(2.0, Val(ivlist0(1).Qty0))
+        Assert.Equal("", Trim(ivlist0(2).partnum0))
+    End Sub
+
+    <Fact>
     Public Sub PartIsNotAddedToAPaidInvoice()
         Setup("P")
         Dim f As New InvTopForm()
