@@ -131,6 +131,28 @@ Public Class InvoiceEntryTests
     End Sub
 
     <Fact>
+    Public Sub CreditTotalIsCashRoundedToTheNearestFiveCents()
+        Setup("N")
+        CompSetup0.round0 = "1"
+        ivlist0(1).partnum0 = "Refund"
+        ivlist0(1).Qty0 = "1"
+        ivlist0(1).cost0 = "0"
+        ivlist0(1).Sell0 = "-12.37"
+        ivlist0(1).tax0 = "0"
+        ivlist0(1).TaxBeforMarkup0 = "0"
+        IvTopRec0.PageLen0 = "1"
+        saveInvoice("A", 1)
+        Dim f = OpenForEdit()
+        Run(f, "SaveBut_Click")
+        Dim shown = f.OStandingLabel.Text
+        f.Close()
+
+        Assert.Equal(Format(-12.35D, "c"), shown)
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("-12.35", Trim(IvTopRec0.invTotal0))
+    End Sub
+
+    <Fact>
     Public Sub PartIsNotAddedToAPaidInvoice()
         Setup("P")
         Dim f As New InvTopForm()
