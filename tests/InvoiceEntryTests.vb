@@ -188,6 +188,47 @@ Public Class InvoiceEntryTests
     End Sub
 
     <Fact>
+    Public Sub MultiplePaymentWithDiscountBooksOnlyWhatIsStillOwing()
+        ' A2 owes 50; A1 (the focused invoice) is 120 with 40 part paid before. 100 is paid for
+        ' both and the 30 short is discounted on A1, so A1's ledger line gets 80 - 30.
+        Setup("N")
+        IvTopRec0.recordnum0 = "2"
+        IvTopRec0.invTotal0 = "50.00"
+        saveInvoice("A", 2)
+        Dim a2 = IvTopRec0
+        IvTopRec0.recordnum0 = "1"
+        IvTopRec0.invTotal0 = "120.00"
+        IvTopRec0.PartPaid0 = "40.00"
+        IvTopRec0.PageLen0 = "1"
+        ivlist0(1).partnum0 = "Service"
+        ivlist0(1).Sell0 = "120"
+        saveInvoice("A", 1)
+        ' As the invoice list fills it for two selected invoices, the focused one (A1) last.
+        ReDim ivpayaray0(3)
+        ivpayaray0(0) = IvTopRec0
+        ivpayaray0(0).invTotal0 = "130.00"
+        ivpayaray0(0).PartPaid0 = "0 "
+        ivpayaray0(1) = a2
+        ivpayaray0(2) = IvTopRec0
+        Paycount = 2
+        Dim pf As New Payform()
+        pf.Show()
+        Application.DoEvents()
+        pf.amtbox.Text = "100"
+        TestEnv.Answer = DialogResult.No   ' No = pay in full with a discount
+        Run(pf, "multbut_Click")
+        pf.Close()
+
+        Dim received As New Dictionary(Of String, Double)
+        For rec = 1 To 2
+            Dim led = ReadLedger(filedate0 & ".LG3", rec)
+            received(Trim(led.inv0)) = Val(led.RecTot0)
+        Next
+        Assert.Equal(50.0, received("A0001"))
+        Assert.Equal(50.0, received("A0002"))
+    End Sub
+
+    <Fact>
     Public Sub ShortfallBiggerThanTheInvoiceBalanceStopsThePayment()
         Setup("N")
         IvTopRec0.invTotal0 = "110.00"
