@@ -33,9 +33,8 @@ Partial Public Class listForm
         End If
         Dim ABN3 As String = " "
         If InStr(ABN1, "M") > 0 Then
-            ' The second Substring argument is a length, so the position of the last "M" sets how
-            ' many characters are taken from the last "F".
-            ABN3 = xmlnumber(ABN1.Substring(ABN1.LastIndexOf("F"), ABN1.LastIndexOf("M")))
+            ' The text from the last "F" up to the last "M".
+            ABN3 = xmlnumber(ABN1.Substring(ABN1.LastIndexOf("F"), ABN1.LastIndexOf("M") - ABN1.LastIndexOf("F")))
         Else
             If ABN1.LastIndexOf(" ") > 0 Then
                 ABN3 = xmlnumber(ABN1.Substring(ABN1.LastIndexOf("F")))
@@ -266,17 +265,14 @@ Partial Public Class listForm
                 Rub = Trim(ivlist0(I).partname0)
                 If Trim(ivlist0(I).FileName0) = "" Then
                     If Microsoft.VisualBasic.Right(ivlist0(I).partnum0, 1) = " " Then
-                        Rub = Rub & (xmlclean(Trim(ivlist0(I).partnum0) & " " & Rub))
+                        Rub = Trim(ivlist0(I).partnum0) & " " & Rub
                     Else
-                        Rub = Rub & xmlclean(LTrim(ivlist0(I).partnum0) & Rub)
+                        Rub = LTrim(ivlist0(I).partnum0) & Rub
                     End If
                 End If
-                ' This runs after B, C and D were worked out, so a line with an explicit "0"
-                ' quantity is written as quantity 1 with zero amounts. The change is made to
-                ' ivlist0 itself, not just to the output.
-                If Val(ivlist0(I).Qty0) = 0 Then ivlist0(I).Qty0 = "1"
                 Dim CODE As Object = xmlclean(Trim(ivlist0(I).partnum0))
-                Dim ORDVALUE As Object = Trim(ivlist0(I).Qty0)
+                ' A zero or non-numeric quantity is written as the qty used for B, C and D.
+                Dim ORDVALUE As Object = If(Val(ivlist0(I).Qty0) = 0, Trim(Str(qty)), Trim(ivlist0(I).Qty0))
                 Dim BACKVALUE As Object = "EA"
                 Dim TRANDATE As Object = dateyear0 & "-" & datemonth0 & "-" & dateday0
                 Dim PRICE As Object = B
@@ -361,7 +357,7 @@ Partial Public Class listForm
         ' The same fixed identifier owns both the delivery note and the order reference, and the
         ' order number comes from order0.
         Dim creditaccnum As String = "9300000000024"
-        Dim creditac As String = Trim(IvTopRec0.order0)
+        Dim creditac As String = Trim(xmlclean(IvTopRec0.order0))
         Dim chequeac As Object = "9300000000024"
         MyFile.Write(vbTab & vbTab & "<invoiceTotals>" & vbCr)
         MyFile.Write(vbTab & vbTab & vbTab & "<totalInvoiceAmount>" & ntot & "</totalInvoiceAmount>" & vbCr)
@@ -409,13 +405,14 @@ Partial Public Class listForm
         Exit Sub
 L0:
         ' Error 70 is the runtime's "Permission denied", for example a file still held open
-        ' elsewhere. After a busy-wait, Resume retries the failing statement, and there is no
-        ' limit on retries.
-        If Err.Number = 70 Then
+        ' elsewhere. After a busy-wait, Resume retries the failing statement for as long as
+        ' Retry is chosen.
+        If Err.Number = 70 AndAlso MsgBox(XML & " is read-only or in use.", MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then
             For y As Integer = 1 To 1000000
             Next y
             Resume
         End If
+        If MyFile IsNot Nothing Then MyFile.Close()
         Reset()
         ' If the error happened before the file name was built, XML is empty and the message
         ' starts at "could not be Saved".
