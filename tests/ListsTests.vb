@@ -315,6 +315,105 @@ Public Class ListsTests
         f.Close()
     End Sub
 
+    ''' <summary>The list row of invoice num of the list shown.</summary>
+    Private Shared Function RowOf(num As Integer) As Integer
+        Return Enumerable.Range(1, IvArayEndi).First(Function(i) Val(IvAray0(i).recordnum0) = num) - 1
+    End Function
+
+    <Fact>
+    Public Sub DeleteFromTheListDeletesTheHighlightedInvoiceNotTheOneWithFocus()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+        MakeInvoice("A", 2, "N", 50D, 0D)
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        ' The focus left on invoice 2's row, then invoice 1 highlighted.
+        f.Listall.Items(RowOf(2)).Focused = True
+        f.Listall.SelectedIndices.Clear()
+        f.Listall.Items(RowOf(1)).Selected = True
+
+        Run(f, "delInvBut_Click", f.delInvBut)
+
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("* DELETED *", Trim(IvTopRec0.name0))
+        loadone("Ainvtop.iv3", 0, 2, 20, IvTopLn)
+        Assert.Equal("Cust", Trim(IvTopRec0.name0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CopyOfAPartPaidInvoiceFromTheListIsAQuoteWithNothingPaid()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 40D, Line("P1", 1, 100D))
+        AllSetup0.InvPerBook0 = "500"   ' the invoices a book holds, as the setup screen saves it
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        f.Listall.Items(0).Selected = True
+        f.Listall.Items(0).Focused = True
+
+        Run(f, "copyIvBut_Click", f.copyIvBut)
+
+        loadone("Ainvtop.iv3", 0, 2, 20, IvTopLn)
+        Assert.Equal("Q", IvTopRec0.Stat0)
+        Assert.Equal("100.00", Trim(IvTopRec0.invTotal0))
+        Assert.Equal(0, Val(IvTopRec0.PartPaid0))
+        Global.Invoice.My.MyProject.Forms.InvTopForm.Hide()
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Invoice A1 with order number "P&amp;O 7", a line of 1 and a line of an explicit 0, exported to
+    ''' XML from the list (Email/Print Selected, then XML); the XML files written are returned.
+    ''' </summary>
+    Private Shared Function ExportedToXml() As String()
+        MakeInvoice("A", 1, "N", 11D, 0D, Line("P1", 1, 10D), Line("P2", 0, 5D))
+        IvTopRec0.order0 = "P&O 7".PadRight(16)
+        saveInvoice("A", 1)
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        f.Listall.Items(0).Selected = True
+        f.Listall.Items(0).Focused = True
+        Dim u = Global.Invoice.My.MyProject.Forms.utilform
+        WhenShown(u, Sub() u.xmlBut.PerformClick())
+        Run(f, "emailSelBut_Click", f.emailSelBut)
+        f.Close()
+        ' (xml2 names its folder "xml": one folder on Windows, two here)
+        Return Directory.GetFiles(DataDir, "*.XML", SearchOption.AllDirectories).OrderBy(Function(n) n).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub InvoiceExportedAsXmlIsWellFormedAndTheInvoiceKeepsItsLines()
+        TestEnv.Fresh()
+        CompSetup0.useXML20 = "0"   ' the one-file XML export of a new setup
+
+        Dim files = ExportedToXml()
+
+        Dim doc As New System.Xml.XmlDocument()
+        doc.Load(files.Single())
+        Assert.Equal("P+O 7", doc.SelectSingleNode("/OutboundInvoice/Header/@PONumber").Value)
+        Assert.Equal({"1", "0"}, doc.SelectNodes("/OutboundInvoice/Line/@Quantity").Cast(Of System.Xml.XmlNode).Select(Function(a) a.Value).ToArray())
+        loadInvoice("A", 1)
+        Assert.Equal("0", Trim(ivlist0(2).Qty0))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceExportedAsXml2IsWellFormedAndTheInvoiceKeepsItsLines()
+        TestEnv.Fresh()
+        CompSetup0.useXML20 = "1"   ' despatch advice and invoice (XML 2), as set on the main screen
+
+        Dim files = ExportedToXml()
+
+        Assert.Equal(2, files.Length)
+        For Each name In files
+            Dim doc As New System.Xml.XmlDocument()
+            doc.Load(name)
+            Assert.Contains("P+O 7", doc.InnerText)
+            Assert.Equal("P1 Part P1", doc.SelectSingleNode("//*[local-name()='tradeItemDescription' or local-name()='text']").InnerText)
+        Next
+        loadInvoice("A", 1)
+        Assert.Equal("0", Trim(ivlist0(2).Qty0))
+    End Sub
+
     ''' <summary>
     ''' Customers 2 and 3 added on the customer screen, each with a contact's e-mail entered on the
     ''' contact screen (Smith@ and Jones@example.com), invoice A1 of customer 2 and A2 of customer 3;
