@@ -255,7 +255,7 @@ L0:     Beep()
                 If custlist.Items.Count < 1 Then
                     Beep() : Exit Sub
                 End If
-                custlistindex = custlist.FocusedItem.Index
+                If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
                 custlistnum = custlistindex + 1
                 custrecnum = Val(custtemparay0(custlistnum).custnum0)
                 If custrecnum = 0 Then
@@ -272,7 +272,7 @@ L0:     Beep()
                 If custlist.Items.Count < 1 Then
                     Beep() : Exit Sub
                 End If
-                custlistindex = custlist.FocusedItem.Index
+                If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
                 custlistnum = custlistindex + 1
                 custrecnum = Val(custtemparay0(custlistnum).custnum0)
                 If custrecnum = 0 Then
