@@ -119,8 +119,8 @@ Partial Public Class custForm
         loadone(File, 0, custrecnum, 13, 750)
         ' If the list prefix is blank or starts with a zero character, use the invoice prefix. If
         ' that is blank too, the next line sets both to "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = "A" : CompSetup0.ivprefix0 = "A"
         Cursor = Cursors.WaitCursor
         ' checkstop is 1 only while TotalsCk is being set.
         checkstop = 1
