@@ -344,7 +344,7 @@ EmailDone:
         If Rub <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0), 0, 0)
-            User0(H + 1).userEmail0 = Rub
+            If Rub <> "" Then User0(H + 1).userEmail0 = Rub
             ' Both combos list the same users in the same order, so the same index is updated in
             ' each.
             salesCombo.Items.Item(H) = User0(H + 1).userNum0 + " - " + User0(H + 1).username0
@@ -360,7 +360,7 @@ EmailDone:
         If Rub <> "" Then
             User0(H + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Serviceman's Email Address in < 50 characters ", "Change Sales person Email", User0(H + 1).userEmail0), 0, 0)
-            User0(H + 1).userEmail0 = Rub
+            If Rub <> "" Then User0(H + 1).userEmail0 = Rub
             salesCombo.Items.Item(H) = User0(H + 1).userNum0 + " - " + User0(H + 1).username0
             serviceCombo.Items.Item(H) = User0(H + 1).userNum0 + " - " + User0(H + 1).username0
         End If
