@@ -504,6 +504,7 @@ Partial Public Class custForm
         Exit Sub
 READERR:
         MsgBox("line" & Str(J) & " Error in document " & Str(Err.Number) & Err.Description)
+        pageNum = 0
 
 
     End Sub
