@@ -221,6 +221,25 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub DocumentsOpenedPutEachCustomersOwnNameInTheRecentList()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "")
+        PutCustomer(2, "Smith", "3000")
+        PutCustomer(3, "Jones", "3001")
+        fs.custForm.Show()
+        For Each rec In {2, 3}
+            SelectCustomers(fs.custForm, rec)
+            WhenShown(fs.docmanform, Sub() fs.docmanform.exitbut.PerformClick())
+            ' Mono leaves the customer screen disabled after the dialog hides itself, so the
+            ' button's handler is run as its click would run it.
+            Run(fs.custForm, "DocBut_Click", fs.custForm.DocBut)
+        Next
+
+        Assert.StartsWith("00003 - Jones", CStr(fs.custForm.recentList.Items(0)))
+        Assert.StartsWith("00002 - Smith", CStr(fs.custForm.recentList.Items(1)))
+    End Sub
+
+    <Fact>
     Public Sub SubFindKeepsTheFirstCustomerOfTheList()
         Dim fs = Start()
         PutCustomer(1, "Cash Sales", "")
