@@ -240,6 +240,22 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub SaveUserWithNoSalespersonChosenKeepsTheDefaultUser()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "")
+        pinSetup0.user0 = "03"
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        fs.custForm.Show()
+        fs.custForm.salesCombo.SelectedIndex = -1
+
+        Run(fs.custForm, "saveuserBut_Click", fs.custForm.saveuserBut)
+
+        pinSetup0 = New PinSetup
+        loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        Assert.Equal("03", pinSetup0.user0)
+    End Sub
+
+    <Fact>
     Public Sub SubFindKeepsTheFirstCustomerOfTheList()
         Dim fs = Start()
         PutCustomer(1, "Cash Sales", "")
