@@ -30,8 +30,8 @@ Partial Public Class penform
         ' The width is capped at 1024 and the form is centred. For example, a 1920-wide screen
         ' gives Left = screen left + (1920 - 1024) / 2 = 448.
         Me.Left = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Left + (ScrWidth - Me.Width) / 2
-        ' Sits the form's bottom edge 20 pixels above the working area's height.
-        Me.Top = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Height - (Me.Height + 20)
+        ' Sits the form's bottom edge 20 pixels above the working area's bottom.
+        Me.Top = Screen.AllScreens(CInt(Val(CompSetup0.ScrNo0)) - 1).WorkingArea.Bottom - (Me.Height + 20)
     End Sub
 
     Private Sub penform_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
@@ -85,7 +85,7 @@ sigerr:
         ' Set the Current cursor, move the cursor's Position, 
         ' and set its clipping rectangle to the form.  
         Me.Cursor = New Cursor(Cursor.Current.Handle)
-        Cursor.Clip = New Rectangle(signPanel.Location, signPanel.Size)
+        Cursor.Clip = signPanel.RectangleToScreen(signPanel.ClientRectangle)
     End Sub
 
 
