@@ -210,6 +210,30 @@ Public Class AgeJobsTests
     End Sub
 
     <Fact>
+    Public Sub ServiceDueRowIsAgedAgainWhenAgeingSwitchesToLastContact()
+        Dim fs = Start()
+        CompSetup0.ServContDate0 = "1"
+        PutCustomer(1, "Cash Sales", "0", "0", Today)
+        PutCustomer(2, "Overdue Service", "0", "30", Today.AddDays(-60))
+        custrec0.credact0 = Format(Today.AddDays(-10), "dd-MM-yyyy")
+        saveone("Anamedata.bw3", 0, 2, 10, custln)
+        Dim f = fs.SerDueForm
+        f.Show()
+        Application.DoEvents()
+        f.allBut.PerformClick()
+        Assert.Equal(1, custservendi)
+        Assert.True(Val(CustServAray0(1).spare0) > 0)
+
+        f.lastContactOpt.PerformClick()
+
+        ' Contacted 10 days ago on a 30-day term: not yet due.
+        Assert.Equal("0", CompSetup0.ServContDate0)
+        Assert.Equal(1, custservendi)
+        Assert.True(Val(CustServAray0(1).spare0) < 0)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub SignatureDrawnAndSavedLeavesPictureFile()
         Start()
         IvTopRec0 = New InvTop
