@@ -124,6 +124,26 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub TaggedGpOfTheSalesReportLeavesOutALineWithoutAPrice()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 22D, 0D, Line("P1", 1, 22D), Line("P2", 1, 0D))
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Run(f, "salesbut_Click", f.salesbut)
+        Dim s = Application.OpenForms.OfType(Of salesForm)().Single()
+        Assert.Equal(2, saleslistendi)
+        s.saleslist.Items(0).Selected = True
+        s.saleslist.Items(1).Selected = True
+
+        Run(s, "taggedbut_Click", s.taggedbut)
+
+        ' P1: 20 before tax on a cost of 11 is 45% GP; P2 has no price and no margin.
+        Assert.Equal("45.00", s.GpLabel.Text)
+        s.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub SalesReportOfAnEmptyListSaysSoAndShowsNothing()
         TestEnv.Fresh()
         Dim f = OpenList("A")
