@@ -303,6 +303,24 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub SupplierListWithNoSuppliersTakesOkAndExitsWithoutAChoice()
+        TestEnv.Fresh()
+        catlistType = 0
+        suppendi = 0 : suppnum = 0
+        Dim f As New catsuppform()
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal(0, f.listcats.VirtualListSize)
+
+        Run(f, "okbut_Click", f.okbut)
+        Run(f, "exitbut_Click", f.exitbut)
+
+        Assert.Equal(0, suppnum)
+        Assert.False(f.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub FirstOkForAllAccountsListsEveryInvoice()
         TestEnv.Fresh()
         MakeInvoice("A", 1, "N", 100D, 0D)
