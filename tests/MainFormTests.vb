@@ -77,6 +77,32 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceChangePinKeptUnlockedStillAsksAnotherFeaturesPin()
+        TestEnv.Fresh()
+        pinSetup0.pinChangeIv0 = "1234"
+        pinSetup0.pinInvoice0 = "4321"
+        pinUnlocked = 0
+        Dim f As New PasswordForm()
+        password = 12
+        f.Show()
+        Application.DoEvents()
+        f.unlockck.Checked = True
+        f.PasswordBox.Text = "1234"
+        f.OK_Button.PerformClick()
+        Assert.Equal(1, pinUnlocked)
+
+        password = 11
+        f.Show()
+        Application.DoEvents()
+
+        Assert.True(f.Visible)
+        f.PasswordBox.Text = "1111"
+        f.OK_Button.PerformClick()
+        Assert.Equal(0, password)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub InvoiceSetupIsSavedToTheComputersFileAndReadBack()
         TestEnv.Fresh()
         Dim f As New invform()
