@@ -69,4 +69,54 @@ Public Class PrintingTests
         f.Close()
     End Sub
 
+    ' A part from a part file whose name is one word wider than the description column (bin
+    ' column printed, part numbers in their own column), exported to HTML from the invoice screen:
+    ' the name fills the first line and goes on in the second from the next character.
+    <Fact>
+    Public Sub InvoiceLineWithAWordWiderThanItsColumnIsExportedWhole()
+        TestEnv.Started()
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        CompSetup0.Isoundoff0 = "1" : CompSetup0.InvLayout0 = "0" : CompSetup0.IxTwo0 = "0"
+        CompSetup0.IDockPrint0 = "0" : CompSetup0.Sign40 = "0" : CompSetup0.AskAmounts0 = "0"
+        CompSetup0.ColumnPart0 = "1" : CompSetup0.PrtCatNum0 = "0" : CompSetup0.printNoPart0 = "0" : CompSetup0.PrintBin0 = "1"
+        pinSetup0.pinChangeIv0 = "0"
+        Pre = "A" : InvNumber = 1 : newinvtag = 0
+        Dim name = "SS-HEXBOLT-M10X150-ZINC-PLATED-GRADE8-BOX-50"
+        IvTopRec0 = New InvTop
+        cleanInvTop(IvTopRec0)
+        IvTopRec0.IPre0 = "A" : IvTopRec0.recordnum0 = "1" : IvTopRec0.Actnum0 = "1"
+        IvTopRec0.name0 = "Cash Sale" : IvTopRec0.Stat0 = "N" : IvTopRec0.locktag0 = "0"
+        IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0
+        IvTopRec0.invTotal0 = "22.00" : IvTopRec0.PartPaid0 = "0.00"
+        For i As Integer = 1 To 80
+            cleanInvline(ivlist0(i))
+        Next
+        ivlist0(1).partnum0 = "P100" : ivlist0(1).partname0 = name : ivlist0(1).FileName0 = "Stock"
+        ivlist0(1).Qty0 = "1" : ivlist0(1).Sell0 = "22.00" : ivlist0(1).tax0 = "10"
+        saveInvoice(Pre, InvNumber)
+        Dim f = fs.InvTopForm
+        f.Show()
+        Application.DoEvents()
+        Dim u = fs.utilform
+        Dim clicker As New Timer With {.Interval = 100}
+        AddHandler clicker.Tick, Sub()
+                                     If Not u.Visible Then Return
+                                     If u.formatPanel.Visible Then
+                                         u.Htmlbut.PerformClick()
+                                     ElseIf u.PrintPanel.Visible Then
+                                         u.Exportbut.PerformClick()
+                                     End If
+                                 End Sub
+        clicker.Start()
+
+        Run(f, "PrnBut_Click", f.PrnBut)
+
+        clicker.Dispose()
+        f.Close()
+        Dim html = File.ReadAllText(NetPath & "documents\computer" & computer & "\page.HTM")
+        Dim texts = Text.RegularExpressions.Regex.Matches(html, "white-space:pre;[^>]*>([^<]*)</div>").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) Net.WebUtility.HtmlDecode(m.Groups(1).Value))
+        Assert.DoesNotContain(name, texts)
+        Assert.Contains(name, String.Concat(texts))
+    End Sub
+
 End Class
