@@ -168,7 +168,7 @@ Partial Public Class InvTopForm
                 Me.Width = wt
             Else
                 Me.Top = 5
-                If Hgt - 10 < Ht Then Me.Height = Ht Else Me.Height = Hgt - 20
+                If Hgt - 20 < Ht Then Me.Height = Ht Else Me.Height = Hgt - 20
                 Me.Width = wt
             End If
         End If
