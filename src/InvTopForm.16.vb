@@ -472,9 +472,9 @@ skip:   'makes no loading
         IvTopRec0.IMonth0 = datemonth0
         IvTopRec0.IYear0 = dateyear0
         ' crdate0 is built as year, month, day. The sent and printed flags are cleared so the copy
-        ' starts as an unsent quote.
+        ' starts as an unsent quote, with no part payment and not locked.
         IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0 : IvTopRec0.sentEmail0 = "0"
-        IvTopRec0.printStat0 = "0"
+        IvTopRec0.printStat0 = "0" : IvTopRec0.PartPaid0 = "0" : IvTopRec0.locktag0 = "0"
         Call saveInvoice(Pre, InvNumber)
         newinvtag = 1
         notaxCk.Checked = True
