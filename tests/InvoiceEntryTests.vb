@@ -320,6 +320,39 @@ Public Class InvoiceEntryTests
     End Sub
 
     <Fact>
+    Public Sub EmailScreenListsFiveContactsAndFiftyUsers()
+        Setup("N")
+        memoPath = NetPath
+        ReDim User0(50)
+        For i = 1 To 50
+            User0(i).userNum0 = Format(i, "00") : User0(i).username0 = "User" & i : User0(i).userEmail0 = "user" & i & "@example.com"
+            saveNoPath(memoPath & "UserName6.fil", 0, i, 4, Userln)
+        Next
+        ' Customer 2 with an e-mail address on each of its five contacts, and invoice A1 made out to it.
+        ClearcustRecord()
+        custrec0.custnum0 = "2" : custrec0.name0 = "Smith"
+        saveone("Anamedata.bw3", 0, 2, 10, custln)
+        For i = 0 To 4
+            contactaray0.cLine0(i).contactname0 = "Contact" & (i + 1) : contactaray0.cLine0(i).cemail0 = "contact" & (i + 1) & "@example.com"
+        Next
+        saveone("ANamecont.bw1", 0, 2, 13, 750)
+        IvTopRec0.Actnum0 = "2"
+        Dim f As New InvTopForm()
+        f.Show()
+        Application.DoEvents()
+        Dim mail = Global.Invoice.My.MyProject.Forms.EmailForm
+        Dim listed As String = ""
+        WhenShown(mail, Sub()
+                            listed = String.Join("|", mail.toBoxcombo.Items.Cast(Of Object)())
+                            mail.Cancelbut.PerformClick()
+                        End Sub)
+        Run(f, "CEmailBut_Click", f.CEmailBut)
+        f.Close()
+        Assert.Contains("CONTACT5 - contact5@example.com", listed)
+        Assert.Contains("USER50 - user50@example.com", listed)
+    End Sub
+
+    <Fact>
     Public Sub PartAddedWithSoundOnPlaysTheInstalledSound()
         Setup("N")
         CompSetup0.Isoundoff0 = ""
