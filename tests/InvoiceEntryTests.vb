@@ -353,6 +353,27 @@ Public Class InvoiceEntryTests
     End Sub
 
     <Fact>
+    Public Sub EmailThroughTheDefaultMailProgramSaysWhenNoneIsSetUp()
+        Setup("N")
+        memoPath = NetPath
+        Dim f As New InvTopForm()
+        f.Show()
+        Application.DoEvents()
+        Dim mail = Global.Invoice.My.MyProject.Forms.EmailForm
+        WhenShown(mail, Sub() mail.defaultbut.PerformClick())
+        ' No program for mail links: an empty search path leaves none to open them.
+        Dim searchPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", DataDir)
+        Try
+            Run(f, "CEmailBut_Click", f.CEmailBut)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        f.Close()
+        Assert.Contains(Messages, Function(m) m.StartsWith("PROGRAM FILE COULD NOT LOAD mailto:") AndAlso m.Contains("?subject=Mail From&body="))
+    End Sub
+
+    <Fact>
     Public Sub PartAddedWithSoundOnPlaysTheInstalledSound()
         Setup("N")
         CompSetup0.Isoundoff0 = ""
