@@ -291,7 +291,7 @@ Partial Public Class invform
     End Sub
 
     Private Sub monBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles monBox.Leave
-        If Val(monBox.Text) < 1 Or Val(monBox.Text) > 31 Then monBox.Text = datemonth0
+        If Val(monBox.Text) < 1 Or Val(monBox.Text) > 12 Then monBox.Text = datemonth0
         monBox.Text = Format(Val(monBox.Text), "00")
     End Sub
 
