@@ -114,10 +114,10 @@ Partial Public Class jobForm
         ' handler here uses the same +1 and -1 offset.
         e.Item = New ListViewItem(jobAray0(e.ItemIndex + 1).ArayRecNum0)
         Try
-            ' crdate0 holds the date as yyyymmdd text and is rebuilt as day/month/year for CDate.
+            ' crdate0 holds the date as yyyymmdd text and is rebuilt from those parts.
             ' If it cannot be parsed, today is used, so the job shows 0 days and the "due today"
             ' colour.
-            dt1 = CDate(Mid(jobAray0(e.ItemIndex + 1).crdate0, 7, 2) & "/" & Mid(jobAray0(e.ItemIndex + 1).crdate0, 5, 2) & "/" & Mid(jobAray0(e.ItemIndex + 1).crdate0, 1, 4))
+            dt1 = New Date(CInt(Mid(jobAray0(e.ItemIndex + 1).crdate0, 1, 4)), CInt(Mid(jobAray0(e.ItemIndex + 1).crdate0, 5, 2)), CInt(Mid(jobAray0(e.ItemIndex + 1).crdate0, 7, 2)))
         Catch ex As Exception
             dt1 = Today
         End Try
