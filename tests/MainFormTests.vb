@@ -213,6 +213,18 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub TotalsMonthAboveTwelveFallsBackToThisMonth()
+        TestEnv.Fresh()
+        loaddate()
+        Using main As New invform()
+            ClickOn(main.totalBut)
+            main.monBox.Text = "20"
+            Run(main, "monBox_Leave", main.monBox)
+            Assert.Equal(Format(Month(Now), "00"), main.monBox.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InvoiceOpenedByNumberIsEmailedToItsAccountsContactThroughSmtp()
         ListsTests.TwoCustomersInvoiced()
         Dim listener As Net.Sockets.TcpListener = Nothing
