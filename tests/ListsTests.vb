@@ -273,6 +273,31 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub SaveAndNextOfAPartChangedMeanwhileStaysOnThePart()
+        TestEnv.Fresh()
+        Dim f = OpenNewPart()
+        f.PartBox.Text = "W1"
+        f.Stockbox.Text = "5"
+        Run(f, "okbut_Click", f.okbut)
+        ' The part opened again for a change, then another till sells one of it.
+        loadone("Stock.Pbr", 0, 1, 1, 448)
+        partnew = 0 : partrecnum = 1 : plistnum = 1
+        f.Show()
+        Dim mine = partrec0
+        partrec0.Stock0 = "4"
+        saveone("Stock.Pbr", 0, 1, 1, 448)
+        partrec0 = mine
+        f.Desbox.Text = "widget"
+
+        Run(f, "OkNextBut_Click", f.OkNextBut)
+
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("changed by someone else"))
+        Assert.Equal(0, partnew)
+        Assert.Equal("W1", Trim(partrec0.partnum0))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CategoryListReturnsTheCategoryPicked()
         TestEnv.Fresh()
         Dim names As New Dictionary(Of Integer, String) From {{101, "Tools"}, {102, "Paint"}, {103, "Garden"}}
