@@ -298,6 +298,22 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub SellPriceTypedWithTheDateStampOffKeepsThePartsDate()
+        TestEnv.Fresh()
+        Dim was = AllSetup0.chDatePrice0
+        AllSetup0.chDatePrice0 = "1"
+        Try
+            Dim f = OpenNewPart()
+            f.dateBox.Text = "01-20"
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.WSalebox, New Object() {New KeyEventArgs(Keys.D5)})
+            Assert.Equal("01-20", f.dateBox.Text)
+            f.Close()
+        Finally
+            AllSetup0.chDatePrice0 = was
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CategoryListReturnsTheCategoryPicked()
         TestEnv.Fresh()
         Dim names As New Dictionary(Of Integer, String) From {{101, "Tools"}, {102, "Paint"}, {103, "Garden"}}
