@@ -442,6 +442,12 @@ cont:
             End If
         Loop
 
+        If doctype <> 2 And printCond = 1 And readline > bottom - 148 Then
+            PrintText(e, "Page" & Str(pageNum), 765, 185, False)
+            bottom = 0
+            Exit Sub
+        End If
+
         ' A single-page document carries no page number.
         If pageNum > 1 Then
             PFontSize = 10
