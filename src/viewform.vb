@@ -79,11 +79,11 @@ Partial Public Class viewform
         If I = 4 Then exportX.SelectedFormat = DocumentFormats.IMAGE
         If I = 5 Then exportX.SelectedFormat = DocumentFormats.EXCEL
         exportX.SilentMode = False : exportX.ShowPropertiesDialog = True
-        ' From here on any runtime error, including Kill finding no files, moves on to the next
-        ' statement instead of stopping the export.
+        ' An error while old files are cleared, such as Kill finding no files, is skipped.
         On Error Resume Next
         If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCrLf & vbCr & _
                "Press Yes to Clear Files", vbCritical + vbYesNo + vbDefaultButton1, "Export") = vbYes Then Kill(NetPath & "documents\computer" & computer & "\*.*")
+        On Error GoTo ExportError
         exportX.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
         exportX.DOCProperties.Save.ViewCreatedFile = False : exportX.DOCProperties.Save.OpenFolder = True : exportX.DOCProperties.Save.CreateNewFolder = False
         exportX.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
@@ -132,6 +132,10 @@ Partial Public Class viewform
             If pageNum > 0 Then exportX.EndPage() : exportX.BeginPage()
         End While
         Me.Focus() : exportX.EndPage() : exportX.EndDoc() : exportboxs = 0 : proformaTag = 0 : Me.Cursor = Cursors.Default
+        Exit Sub
+ExportError:
+        exportboxs = 0 : Me.Cursor = Cursors.Default
+        MsgBox("Error in export " & Str(Err.Number) & " " & Err.Description)
     End Sub
 
     Private Sub PrintReportBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printreportbut.Click
