@@ -105,6 +105,31 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub ListWithABlankListPrefixOpensOnTheInvoiceBook()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 100D, 0D)
+
+        Dim f = OpenList("")
+
+        Assert.Equal("A", f.bookBox.Text)
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Assert.Equal(1, IvArayEndi)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NumberTypedIntoAnEmptyListFindsNothing()
+        TestEnv.Fresh()
+        Dim f = OpenList("A")
+        Assert.Equal(0, f.Listall.Items.Count)
+
+        f.GetType().GetMethod("listall_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.Listall, New KeyPressEventArgs("1"c)})
+
+        Assert.Equal("", keysfind)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub SalesReportOfTwoListedInvoicesTotalsTheirLines()
         TestEnv.Fresh()
         MakeInvoice("A", 1, "N", 25.5D, 0D, Line("P1", 2, 10D), Line("P2", 1, 5.5D))
