@@ -579,6 +579,36 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceWithoutSignatureMadeIntoAPdfAfterOneWithItCarriesNoSignature()
+        TestEnv.Fresh()
+        MakeInvoice("A", 1, "N", 10D, 0D)
+        MakeInvoice("A", 2, "N", 20D, 0D)
+        CompSetup0.Sign40 = "1"          ' signatures on the documents
+        HEAD0(14).boldtype0 = "1"        ' payment option 14 in the signature's place
+        IO.Directory.CreateDirectory(DataDir & Today.Year)
+        ' A1 was signed. libgdiplus opens the program's backslash path as written (MONO_IOMAP maps
+        ' only managed file calls), so the folder ends in "/" here and the file is saved under
+        ' that name as well.
+        NetPath = DataDir
+        Using sign As New Drawing.Bitmap(40, 20)
+            sign.Save(DataDir & Today.Year & "/A0001.gif", Drawing.Imaging.ImageFormat.Gif)
+            sign.Save(DataDir & Today.Year & "\A0001.gif", Drawing.Imaging.ImageFormat.Gif)
+        End Using
+        doctype = 0
+        ' Each invoice opened on the invoice screen (Pre, InvNumber) and made into its e-mail PDF.
+        For Each n In {1, 2}
+            Pre = "A" : InvNumber = n
+            loadInvoice("A", n)
+            Global.Invoice.My.MyProject.Forms.listForm.exportToEmail()
+        Next
+        CompSetup0.Sign40 = "0" : HEAD0(14).boldtype0 = "0"
+
+        Dim latin = Text.Encoding.GetEncoding(28591)
+        Assert.Contains("/Subtype/Image", IO.File.ReadAllText(ExportFile("Invoice-A1.PDF"), latin))
+        Assert.DoesNotContain("/Subtype/Image", IO.File.ReadAllText(ExportFile("Invoice-A2.PDF"), latin))
+    End Sub
+
+    <Fact>
     Public Sub JobEmailedFromTheJobListGoesToItsAccountsContact()
         TwoCustomersInvoiced()
         IvTopRec0.Stat0 = "J"
