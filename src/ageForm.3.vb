@@ -96,10 +96,12 @@ Partial Public Class ageForm
         sender.text = "*" & Trim(sender.text)
         ' An empty list has no FocusedItem, so the code stops here before reading it.
         If agelist.Items.Count < 1 Then Beep() : Exit Sub
-        agelistindex = agelist.FocusedItem.Index
-        agelistnum = agelistindex + 1
-        ' The customer is captured before re-sorting so ResetAgeList can find the same row again.
-        custrecnum = CInt(Val(agetemp0(agelistnum).actrecnum0))
+        If agelist.FocusedItem IsNot Nothing Then
+            agelistindex = agelist.FocusedItem.Index
+            agelistnum = agelistindex + 1
+            ' The customer is captured before re-sorting so ResetAgeList can find the same row again.
+            custrecnum = CInt(Val(agetemp0(agelistnum).actrecnum0))
+        End If
         ResetAgeList()
     End Sub
 
@@ -169,10 +171,10 @@ SL:     If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then keysfind = "" : Exit
         ' A find text of just "1" is not searched.
         If keysfind = "1" Then Exit Sub
         For I = 1 To ageEndi
-            ' The find text is zero-padded to five characters and compared exactly with actnam0.
-            ' For example, "42" matches "00042". Text longer than five characters keeps only its
-            ' last five.
-            If Strings.Right("00000" & keysfind, 5) = agetemp0(I).actnam0 Then
+            ' The find text is zero-padded to five characters and compared exactly with the record
+            ' number. For example, "42" matches "00042". Text longer than five characters keeps only
+            ' its last five.
+            If Strings.Right("00000" & keysfind, 5) = Format(Val(agetemp0(I).actrecnum0), "00000") Then
                 agelistnum = I
                 repeat = 0
                 Exit For
