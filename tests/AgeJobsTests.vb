@@ -93,6 +93,39 @@ Public Class AgeJobsTests
     End Sub
 
     <Fact>
+    Public Sub AgedListSortsByACaptionWhileNoRowHasFocus()
+        Dim fs = Start()
+        TwoInvoicesOwing()
+        Dim f = OpenAged(fs)
+        f.agelist.FocusedItem.Focused = False
+
+        Run(f, "agelist_ColumnClick", f.Label4)
+
+        Assert.Equal("*Act.", f.Label4.Text)
+        Assert.Equal(ageEndi, f.agelist.VirtualListSize)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AgedListFindsTheCustomerWhoseAccountNumberIsTyped()
+        Dim fs = Start()
+        TwoInvoicesOwing()
+        PutCustomer(3, "Jones", "30", "0", Today)
+        PutInvoice(3, 3, "N", Today.AddDays(-90), "80.00", "30")
+        custrecnum = 2
+        Dim f = OpenAged(fs)
+        Dim jones = Enumerable.Range(1, ageEndi).First(Function(i) Trim(agetemp0(i).actnam0) = "Jones") - 1
+        Assert.False(f.agelist.Items(jones).Selected)
+        keysfind = ""
+
+        Dim press = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        press.Invoke(f.agelist, New Object() {New KeyPressEventArgs("3"c)})
+
+        Assert.True(f.agelist.Items(jones).Selected)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub StatementExportedToPdfLeavesTheFile()
         Dim fs = Start()
         TwoInvoicesOwing()
