@@ -154,6 +154,23 @@ Public Class AgeJobsTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub EmailedStatementCarriesEachConditionsLineOnce()
+        Dim fs = Start()
+        TwoInvoicesOwing()
+        Dim conditions = "Pay within 30 days." & vbCrLf & "Interest is charged after 60 days."
+        loadfiletext("condition.fil", conditions, 1)
+        custrecnum = 2 : stateEndi = 0
+        Dim f = fs.ageForm
+
+        emailType = 3
+        Assert.Contains("Interest is charged after 60 days.", f.GetHTMLStatMessage())
+        emailType = 4
+        Dim note = f.GetPdfStatMessage()
+        Assert.Equal(1, note.Split({"Pay within 30 days."}, StringSplitOptions.None).Length - 1)
+        Assert.Contains("Interest is charged after 60 days.", note)
+    End Sub
+
     ''' <summary>Part 1 of Stock.Pbr with this many in stock.</summary>
     Private Shared Sub PutPart(stock As String)
         partrec0 = New Partrec
