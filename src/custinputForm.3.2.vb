@@ -126,12 +126,14 @@ Partial Public Class custInputForm
         ' The OK handler runs before the form closes, so the entry is processed before control
         ' passes to the customer form.
         okbut_Click(sender, e)
+        If Trim(namebox.Text) = "" Then Exit Sub
         exitsub()
         custForm.LastInvBut_Click(sender, e)
     End Sub
 
     Private Sub memoMailBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles memoMailBut.Click
         okbut_Click(sender, e)
+        If Trim(namebox.Text) = "" Then Exit Sub
         exitsub()
         ' A combo with nothing selected defaults to its first item.
         If MemoNewForm.typeCombo.SelectedIndex = -1 Then
@@ -163,6 +165,8 @@ Partial Public Class custInputForm
     ''' entering any contact field.
     ''' </summary>
     Private Sub Contactlabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Contactlabel.Click, Contactbox.Enter, Faxbox.Enter, phbox.Enter, mobBox.Enter, EmailBox.Enter, contactsBut.Click, contactNumbox.Enter
+        ' Clicking into the phone, fax or mobile box leaves it for the double-click dial handler.
+        If System.Windows.Forms.Control.MouseButtons <> System.Windows.Forms.MouseButtons.None AndAlso (sender Is phbox OrElse sender Is Faxbox OrElse sender Is mobBox) Then Exit Sub
         contactform.okbut.Visible = False
         contactform.exitbut.Visible = True
         helpbox.Text = sender.tag
@@ -264,27 +268,24 @@ Partial Public Class custInputForm
         If Due(0) + overDue(0) <> 0 And DeactivateCK.Checked Then
             DeactivateCK.Checked = False
             DeactivateCK.BackColor = Color.Transparent
-            MsgBox("Customers with amounts out standing can not be Deactivated", vbCritical + (vbQuestion + (vbMsgBoxSetForeground)), "Warning")
+            MsgBox("Customers with amounts out standing can not be Deactivated", vbCritical + vbMsgBoxSetForeground, "Warning")
         End If
     End Sub
 
     Private Sub MapBut2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MapBut2.Click
-        ' Address parts are joined with "+", and spaces inside each part are left as typed.
-        Rub = Trim(AddressBox2.Text) & "+" & Trim(cityBox2.Text) & "+" & Trim(PcodeBox2.Text)
+        ' Address parts are each encoded and joined with "+".
+        Rub = Uri.EscapeDataString(Trim(AddressBox2.Text)) & "+" & Uri.EscapeDataString(Trim(cityBox2.Text)) & "+" & Uri.EscapeDataString(Trim(PcodeBox2.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" & Rub)
     End Sub
 
     Private Sub MapBut1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MapBut1.Click
-        Rub = Trim(Addressbox1.Text) & "+" & Trim(citybox1.Text) & "+" & Trim(Pcodebox1.Text)
+        Rub = Uri.EscapeDataString(Trim(Addressbox1.Text)) & "+" & Uri.EscapeDataString(Trim(citybox1.Text)) & "+" & Uri.EscapeDataString(Trim(Pcodebox1.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" & Rub)
     End Sub
 
     Private Sub findBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles findBut.Click
-        Rub = Trim(namebox.Text) & "+" & Trim(Addressbox1.Text) & "+" & Trim(citybox1.Text) & "+" & Trim(Pcodebox1.Text)
-        ' Spaces and "&" become "+" because a bare "&" would start a new query parameter and cut
-        ' the search text short.
-        Rub = Replace(Rub, " ", "+")
-        Rub = Replace(Rub, "&", "+")
+        ' Each part is encoded, so a "&", "#" or "+" stays within the single q parameter.
+        Rub = Uri.EscapeDataString(Trim(namebox.Text)) & "+" & Uri.EscapeDataString(Trim(Addressbox1.Text)) & "+" & Uri.EscapeDataString(Trim(citybox1.Text)) & "+" & Uri.EscapeDataString(Trim(Pcodebox1.Text))
         loadprogramNoDir(("https://www.google.com/search?q=" & Rub))
     End Sub
 
