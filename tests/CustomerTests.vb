@@ -170,6 +170,30 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub EmailWithTheNameClearedAndAnsweredNoKeepsEditingAndSendsNothing()
+        Dim fs = Start()
+        pinSetup0.useOutlook0 = "1"
+        PutCustomer(1, "Cash Sales", "")
+        PutCustomer(2, "Smith", "3000")
+        fs.custForm.Show()
+        SelectCustomers(fs.custForm, 2)
+        Dim stillOpen = False
+        WhenShown(fs.custInputForm, Sub()
+                                        fs.custInputForm.namebox.Text = ""
+                                        TestEnv.Answer = DialogResult.No
+                                        fs.custInputForm.Emailbut.PerformClick()
+                                        stillOpen = fs.custInputForm.Visible
+                                        TestEnv.Answer = DialogResult.Yes
+                                        fs.custInputForm.exitbut.PerformClick()
+                                    End Sub)
+        fs.custForm.changebut.PerformClick()
+
+        Assert.True(stillOpen)
+        Assert.False(File.Exists(DataDir & "Outlook/message1.eml"))
+        Assert.Equal("Smith", NameInFile(2))
+    End Sub
+
+    <Fact>
     Public Sub StickersQueuedForCustomersWithPostcodes()
         Dim fs = Start()
         PutCustomer(1, "Cash Sales", "")
