@@ -29,16 +29,16 @@ Partial Public Class jobForm
         FindPanel.Top = 136
         ' A value that is blank or starts with a null character counts as unset. The books list
         ' falls back to the invoice prefix, and if that is also unset, both become "A".
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then CompSetup0.ivprelist0 = CompSetup0.ivprefix0
 
-        If Trim(CompSetup0.ivprelist0) = "" Or Asc(CompSetup0.ivprelist0) = 0 Then
+        If Trim(CompSetup0.ivprelist0) = "" OrElse Asc(CompSetup0.ivprelist0) = 0 Then
             CompSetup0.ivprelist0 = "A"
             CompSetup0.ivprefix0 = "A"
 
         End If
 
         ' The job books list falls back to the invoice books list.
-        If Trim(CompSetup0.Jobprefixlist0) = "" Or Asc(CompSetup0.Jobprefixlist0) = 0 Then CompSetup0.Jobprefixlist0 = CompSetup0.ivprelist0
+        If Trim(CompSetup0.Jobprefixlist0) = "" OrElse Asc(CompSetup0.Jobprefixlist0) = 0 Then CompSetup0.Jobprefixlist0 = CompSetup0.ivprelist0
         bookbox.Text = CompSetup0.Jobprefixlist0.Trim
 
         If (InStr(bookbox.Text, CompSetup0.ivprefix0)) < 1 Then
@@ -211,10 +211,12 @@ Partial Public Class jobForm
 
         ' The focused job's number and prefix are captured before the list is rebuilt in the new
         ' order.
-        listJobIndex = Listall.FocusedItem.Index
-        listJobNum = listJobIndex + 1
-        InvNumber = Val(jobAray0(listJobNum).recordnum0)
-        Pre = jobAray0(listJobNum).IPre0
+        If Listall.FocusedItem IsNot Nothing Then
+            listJobIndex = Listall.FocusedItem.Index
+            listJobNum = listJobIndex + 1
+            InvNumber = Val(jobAray0(listJobNum).recordnum0)
+            Pre = jobAray0(listJobNum).IPre0
+        End If
 
         resetlistall()
         Listall.Focus()
@@ -323,7 +325,7 @@ Partial Public Class jobForm
 
             ' Typing switches the sort to column 1, the prefix plus job number, so that matches
             ' are found in number order.
-            If jsort <> 21 Then
+            If jsort <> 21 AndAlso Listall.FocusedItem IsNot Nothing Then
                 Listall.Columns(jsort - 20).Text = Mid(Listall.Columns(jsort - 20).Text, 2, Len(Listall.Columns(jsort - 20).Text) - 1)
                 jsort = 21
                 Listall.Columns(jsort - 20).Text = "*" & Listall.Columns(jsort - 20).Text
