@@ -290,8 +290,8 @@ SL:     If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then keysfind = "" : Exit
         custrecnum = CInt(Val(agetemp0(agelistnum).actrecnum0))
         listreturn = 1
         Dim xname As String = ""
-        ' The invoice array is cleared and sized to 50000 for each listing. Hitting the limit only
-        ' shows a warning, and later books are still loaded.
+        ' The invoice array is cleared and sized to 50000 for each listing. Hitting the limit
+        ' shows a warning, and later books are not loaded.
         IvArayEndi = 0 : ReDim IvAray0(50000)
         Dim the_Book As Integer = 0 : Dim AIV As Integer = 0
         toptext = "Invoices For " & Trim(agetemp0(agelistnum).actnam0) & " Not Paid "
@@ -308,7 +308,7 @@ SL:     If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then keysfind = "" : Exit
             If File.Exists(NetPath & Bbook & "invtop.iv3") = False Then GoTo SLL
 
             LOADInvListFile(Bbook, IvArayEndi, "", the_Book, AIV, FS, xname, custrecnum, 0, 0, CInt(Val(CompSetup0.ShowPrintedOnly0)), 1)
-            If IvArayEndi > 49997 Then MsgBox("More then 50,000 invoices were found try redusing the number of books to search in!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "List Full")
+            If IvArayEndi > 49997 Then MsgBox("More then 50,000 invoices were found try redusing the number of books to search in!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "List Full") : Exit For
 SLL:
         Next
 
