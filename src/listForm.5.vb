@@ -255,9 +255,9 @@ L4:
         End If
         'calculate elapsed days
         Try
-            ' CDate reads the text with the current culture; if it cannot be parsed, today is
+            ' The date is built from the yyyymmdd parts; if they do not make a date, today is
             ' used, which gives 0 elapsed days.
-            todayDate = CDate(Mid(jobAray0(AC).crdate0, 7, 2) + "/" + Mid(jobAray0(AC).crdate0, 5, 2) + "/" + Mid(jobAray0(AC).crdate0, 1, 4))
+            todayDate = New Date(CInt(Mid(jobAray0(AC).crdate0, 1, 4)), CInt(Mid(jobAray0(AC).crdate0, 5, 2)), CInt(Mid(jobAray0(AC).crdate0, 7, 2)))
         Catch ex As Exception
             todayDate = Date.Today
         End Try
