@@ -35,11 +35,10 @@ Partial Public Class listForm
             PrintText(e, Val(jobAray0(AC).Actnum0).ToString, 120, T)
         End If
 
-        ' crdate0 is read as yyyymmdd and rebuilt as dd/mm/yyyy, so "yyyymmdd" characters 7-8 give
-        ' the day, 5-6 the month and 1-4 the year. If it does not parse, today is used and the age
-        ' prints as 0.
+        ' crdate0 is read as yyyymmdd: characters 7-8 give the day, 5-6 the month and 1-4 the
+        ' year. If they do not make a date, today is used and the age prints as 0.
         Try
-            dated = CDate(Mid(jobAray0(AC).crdate0, 7, 2) & "/" & Mid(jobAray0(AC).crdate0, 5, 2) & "/" & Mid(jobAray0(AC).crdate0, 1, 4))
+            dated = New Date(CInt(Mid(jobAray0(AC).crdate0, 1, 4)), CInt(Mid(jobAray0(AC).crdate0, 5, 2)), CInt(Mid(jobAray0(AC).crdate0, 7, 2)))
         Catch ex As Exception
             dated = Date.Today
         End Try
