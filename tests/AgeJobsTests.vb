@@ -329,6 +329,42 @@ Public Class AgeJobsTests
     End Sub
 
     <Fact>
+    Public Sub JobListOpensOnTheInvoiceBookWhenItsListPrefixesAreBlank()
+        Dim fs = Start()
+        CompSetup0.ivprelist0 = "" : CompSetup0.Jobprefixlist0 = ""
+        PutCustomer(1, "Cash Sales", "0", "0", Today)
+        PutInvoice(1, 1, "J", Today, "44.00", "0")
+        Dim f = fs.jobForm
+        f.Show()
+        Application.DoEvents()
+
+        Assert.Equal("A", f.bookbox.Text)
+        f.alljobsBut.PerformClick()
+        Assert.Equal(1, jobArayEndi)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub JobListSortsByAColumnWhileNoRowHasFocus()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "0", "0", Today)
+        PutInvoice(1, 1, "J", Today, "44.00", "0")
+        PutInvoice(2, 1, "J", Today, "44.00", "0")
+        Dim f = fs.jobForm
+        f.Show()
+        Application.DoEvents()
+        f.alljobsBut.PerformClick()
+        f.Listall.FocusedItem.Focused = False
+
+        Dim click = GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        click.Invoke(f.Listall, New Object() {New ColumnClickEventArgs(1)})
+
+        Assert.StartsWith("*", f.Listall.Columns(1).Text)
+        Assert.Equal(1, f.Listall.SelectedIndices.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CurrentOnlyListsJustTheCustomerWithACurrentAmount()
         Dim fs = Start()
         TwoInvoicesOwing()
