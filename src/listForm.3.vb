@@ -330,7 +330,7 @@ redoit:
             timedelay(2)      'wait 2 seconds
         Else
             EmailForm.attachLHeadFile = True
-            EmailForm.SendOutlookEmail(Trim(EmailForm.Message) + "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+            If EmailForm.SendOutlookEmail(Trim(EmailForm.Message) + "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments) = EmailForm.EmailModError.OtherError Then MsgBox("Outlook could not create the email") : eSentOkTag = 0
         End If
         ' Attachments are cleared so the next message cannot reuse them.
         EmailForm.Attachments = Nothing
