@@ -465,7 +465,7 @@ resend:
         Else
 
             EmailForm.attachLHeadFile = True
-            EmailForm.SendOutlookEmail(Trim(EmailForm.Message) + "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+            If EmailForm.SendOutlookEmail(Trim(EmailForm.Message) + "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments) = EmailForm.EmailModError.OtherError Then MsgBox("Outlook could not create the email") : eSentOkTag = 0
         End If
 
         ' Cleared after every send so the next invoice does not carry the previous attachments.
