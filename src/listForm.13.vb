@@ -120,7 +120,11 @@ RESends:
         ' unchanged.
         EmailForm.attachLHeadFile = True
 
-        EmailForm.SendOutlookEmail(Trim(EmailForm.Message) & "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+        Dim sendResult As EmailForm.EmailModError = EmailForm.SendOutlookEmail(Trim(EmailForm.Message) & "<BR>", EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+        If sendResult = EmailForm.EmailModError.OtherError Then MsgBox("Outlook could not create the email")
+        ' The caller marks the invoice emailed unless the email form's result is Cancel. Ignore, as
+        ' from the email form's Outlook button, tells it Outlook took the email.
+        If sendResult = EmailForm.EmailModError.None Then EmailForm.DialogResult = DialogResult.Ignore Else EmailForm.DialogResult = DialogResult.Cancel
 
 SendDone:
         EmailForm.Attachments = Nothing
