@@ -579,6 +579,28 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceThatOutlookCouldNotTakeIsNotMarkedEmailed()
+        TwoCustomersInvoiced()
+        pinSetup0.useOutlook0 = "1"
+        ' A company folder holds no letterhead picture, so Outlook cannot attach it to the mail.
+        IO.File.Delete(DataDir & "white.jpg")
+        Dim f = OpenList("A")
+        f.AllBut_Click(f.AllBut, EventArgs.Empty)
+        Dim row = Enumerable.Range(1, IvArayEndi).First(Function(i) Val(IvAray0(i).recordnum0) = 2) - 1
+        f.Listall.Items(row).Selected = True
+        f.Listall.Items(row).Focused = True
+        Dim u = Global.Invoice.My.MyProject.Forms.utilform
+        WhenShown(u, Sub() u.EmPdfBut.PerformClick())
+
+        Run(f, "emailSelBut_Click", f.emailSelBut)
+
+        f.Close()
+        loadInvoice("A", 2)
+        Assert.Equal("0", IvTopRec0.sentEmail0)
+        Assert.Contains("Outlook could not create the email", Messages)
+    End Sub
+
+    <Fact>
     Public Sub InvoiceWithoutSignatureMadeIntoAPdfAfterOneWithItCarriesNoSignature()
         TestEnv.Fresh()
         MakeInvoice("A", 1, "N", 10D, 0D)
