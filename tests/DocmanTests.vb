@@ -1,4 +1,4 @@
-' The document manager (issue 12): the picture picked for a part through partInputForm, and a
+' The document manager: the picture picked for a part through partInputForm, and a
 ' document added to a customer's folder.
 Public Class DocmanTests
 

@@ -1,4 +1,4 @@
-' What starts the program (issue 6): the main menu's last invoice, the PIN screen, the invoice
+' What starts the program: the main menu's last invoice, the PIN screen, the invoice
 ' setup file and sending an e-mail through SMTP. The main form is used without its Load, which
 ' runs the licence check.
 Public Class MainFormTests
