@@ -294,16 +294,9 @@ Public Class InvoiceEntryTests
         Assert.Equal("1", hotkey0(45).discount0)
     End Sub
 
-    <Fact>
-    Public Sub EmailScreenOpensFromTheInvoiceWithTwoUsersSaved()
-        Setup("N")
-        ' Two users saved one at a time, as the program saves them; none loaded yet, as at the start.
-        memoPath = NetPath
-        ReDim User0(50)
-        For i = 1 To 2
-            User0(i).userNum0 = Format(i, "00") : User0(i).username0 = {"Ann", "Bob"}(i - 1) : User0(i).userEmail0 = {"ann@example.com", "bob@example.com"}(i - 1)
-            saveNoPath(memoPath & "UserName6.fil", 0, i, 4, Userln)
-        Next
+    ''' <summary>The addresses that the e-mail screen lists when it is opened from the invoice
+    ''' screen and cancelled.</summary>
+    Private Shared Function AddressesOnTheEmailScreen() As String
         Dim f As New InvTopForm()
         f.Show()
         Application.DoEvents()
@@ -314,9 +307,23 @@ Public Class InvoiceEntryTests
                             mail.Cancelbut.PerformClick()
                         End Sub)
         Run(f, "CEmailBut_Click", f.CEmailBut)
+        f.Close()
+        Return listed
+    End Function
+
+    <Fact>
+    Public Sub EmailScreenOpensFromTheInvoiceWithTwoUsersSaved()
+        Setup("N")
+        ' Two users saved one at a time, as the program saves them; none loaded yet, as at the start.
+        memoPath = NetPath
+        ReDim User0(50)
+        For i = 1 To 2
+            User0(i).userNum0 = Format(i, "00") : User0(i).username0 = {"Ann", "Bob"}(i - 1) : User0(i).userEmail0 = {"ann@example.com", "bob@example.com"}(i - 1)
+            saveNoPath(memoPath & "UserName6.fil", 0, i, 4, Userln)
+        Next
+        Dim listed = AddressesOnTheEmailScreen()
         Assert.Contains("ANN - ann@example.com", listed)
         Assert.Contains("BOB - bob@example.com", listed)
-        f.Close()
     End Sub
 
     <Fact>
@@ -337,17 +344,7 @@ Public Class InvoiceEntryTests
         Next
         saveone("ANamecont.bw1", 0, 2, 13, 750)
         IvTopRec0.Actnum0 = "2"
-        Dim f As New InvTopForm()
-        f.Show()
-        Application.DoEvents()
-        Dim mail = Global.Invoice.My.MyProject.Forms.EmailForm
-        Dim listed As String = ""
-        WhenShown(mail, Sub()
-                            listed = String.Join("|", mail.toBoxcombo.Items.Cast(Of Object)())
-                            mail.Cancelbut.PerformClick()
-                        End Sub)
-        Run(f, "CEmailBut_Click", f.CEmailBut)
-        f.Close()
+        Dim listed = AddressesOnTheEmailScreen()
         Assert.Contains("CONTACT5 - contact5@example.com", listed)
         Assert.Contains("USER50 - user50@example.com", listed)
     End Sub

@@ -25,21 +25,13 @@ Public Class PrintingTests
         Return Nothing
     End Function
 
-    ' Invoice A1 of the cash account, opened on the invoice screen; its print button, then Print on
-    ' the print panel (utilform), prints the invoice layout to the default printer.
-    <Fact>
-    Public Sub InvoicePrintedLeavesAPdfFromTheDefaultPrinter()
-        TestEnv.Started()
-        Dim fs = Global.Invoice.My.MyProject.Forms
+    ''' <summary>Invoice A1 of the cash account, one line of the part name at 22.00, saved and
+    ''' left current, with the print setup of the invoice screen's plain layout.</summary>
+    Private Shared Sub SaveCashInvoiceA1(partname As String)
         CompSetup0.Isoundoff0 = "1" : CompSetup0.InvLayout0 = "0" : CompSetup0.IxTwo0 = "0"
         CompSetup0.IDockPrint0 = "0" : CompSetup0.Sign40 = "0" : CompSetup0.AskAmounts0 = "0"
         pinSetup0.pinChangeIv0 = "0"
         Pre = "A" : InvNumber = 1 : newinvtag = 0
-        custrec0 = New cust
-        ClearcustRecord()
-        custrec0.custnum0 = "00001" : custrec0.name0 = "Cash Sale" : custrec0.deActive0 = "0" : custrec0.locktag0 = "0"
-        saveone("Anamedata.bw3", 0, 1, 10, custln)
-        Loadcust("Anamedata.bw3", custendi, custln)
         IvTopRec0 = New InvTop
         cleanInvTop(IvTopRec0)
         IvTopRec0.IPre0 = "A" : IvTopRec0.recordnum0 = "1" : IvTopRec0.Actnum0 = "1"
@@ -49,9 +41,23 @@ Public Class PrintingTests
         For i As Integer = 1 To 80
             cleanInvline(ivlist0(i))
         Next
-        ivlist0(1).partnum0 = "P100" : ivlist0(1).partname0 = "Widget"
+        ivlist0(1).partnum0 = "P100" : ivlist0(1).partname0 = partname
         ivlist0(1).Qty0 = "1" : ivlist0(1).Sell0 = "22.00" : ivlist0(1).tax0 = "10"
         saveInvoice(Pre, InvNumber)
+    End Sub
+
+    ' Invoice A1 of the cash account, opened on the invoice screen; its print button, then Print on
+    ' the print panel (utilform), prints the invoice layout to the default printer.
+    <Fact>
+    Public Sub InvoicePrintedLeavesAPdfFromTheDefaultPrinter()
+        TestEnv.Started()
+        Dim fs = Global.Invoice.My.MyProject.Forms
+        custrec0 = New cust
+        ClearcustRecord()
+        custrec0.custnum0 = "00001" : custrec0.name0 = "Cash Sale" : custrec0.deActive0 = "0" : custrec0.locktag0 = "0"
+        saveone("Anamedata.bw3", 0, 1, 10, custln)
+        Loadcust("Anamedata.bw3", custendi, custln)
+        SaveCashInvoiceA1("Widget")
         Dim f = fs.InvTopForm
         f.Show()
         Application.DoEvents()
@@ -76,23 +82,10 @@ Public Class PrintingTests
     Public Sub InvoiceLineWithAWordWiderThanItsColumnIsExportedWhole()
         TestEnv.Started()
         Dim fs = Global.Invoice.My.MyProject.Forms
-        CompSetup0.Isoundoff0 = "1" : CompSetup0.InvLayout0 = "0" : CompSetup0.IxTwo0 = "0"
-        CompSetup0.IDockPrint0 = "0" : CompSetup0.Sign40 = "0" : CompSetup0.AskAmounts0 = "0"
         CompSetup0.ColumnPart0 = "1" : CompSetup0.PrtCatNum0 = "0" : CompSetup0.printNoPart0 = "0" : CompSetup0.PrintBin0 = "1"
-        pinSetup0.pinChangeIv0 = "0"
-        Pre = "A" : InvNumber = 1 : newinvtag = 0
         Dim name = "SS-HEXBOLT-M10X150-ZINC-PLATED-GRADE8-BOX-50"
-        IvTopRec0 = New InvTop
-        cleanInvTop(IvTopRec0)
-        IvTopRec0.IPre0 = "A" : IvTopRec0.recordnum0 = "1" : IvTopRec0.Actnum0 = "1"
-        IvTopRec0.name0 = "Cash Sale" : IvTopRec0.Stat0 = "N" : IvTopRec0.locktag0 = "0"
-        IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0
-        IvTopRec0.invTotal0 = "22.00" : IvTopRec0.PartPaid0 = "0.00"
-        For i As Integer = 1 To 80
-            cleanInvline(ivlist0(i))
-        Next
-        ivlist0(1).partnum0 = "P100" : ivlist0(1).partname0 = name : ivlist0(1).FileName0 = "Stock"
-        ivlist0(1).Qty0 = "1" : ivlist0(1).Sell0 = "22.00" : ivlist0(1).tax0 = "10"
+        SaveCashInvoiceA1(name)
+        ivlist0(1).FileName0 = "Stock"
         saveInvoice(Pre, InvNumber)
         Dim f = fs.InvTopForm
         f.Show()
