@@ -270,6 +270,9 @@ Partial Class custForm
                 If Val(CompSetup0.AskPdaSend0) = 1 Then PDACk.Checked = True Else PDACk.Checked = False
             End If
 
+            ' Ticking the totals or all-accounts box, or a new pick, while the last totals still
+            ' load waits for them, as the worker can't start twice and would write over these boxes.
+            Do While BackgroundWorker2.IsBusy : Application.DoEvents() : Loop
             If Val(CompSetup0.ShowDueTotals0) = 1 Or Val(custrec0.CredLimit0) > 0 Then
                 dueBox.BackColor = Color.Lime : odueBox.BackColor = Color.Lime : TotBox.BackColor = Color.Lime
                 dueBox.Text = "Loading" : odueBox.Text = "Loading" : TotBox.Text = "Loading"
