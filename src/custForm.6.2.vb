@@ -203,6 +203,11 @@ Partial Public Class custForm
                 End If
 
             End If
+            ' Ticking the totals or all-accounts box, or a new pick, while the last totals still
+            ' load waits for them, as the worker can't start twice and would write over these boxes.
+            Do While BackgroundWorker2.IsBusy
+                Application.DoEvents()
+            Loop
             ' Totals are loaded when the company setting asks for them or when the customer has a
             ' credit limit. Otherwise they show "Disabled".
             If Val(CompSetup0.ShowDueTotals0) = 1 Or Val(custrec0.CredLimit0) > 0 Then
