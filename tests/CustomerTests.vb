@@ -299,4 +299,22 @@ Public Class CustomerTests
         Assert.Equal({"Jones"}, ListedNames())
     End Sub
 
+    <Fact>
+    Public Sub AllAccountsTickedWhileTheTotalsLoadRedoesThem()
+        Dim fs = Start()
+        PutCustomer(1, "Cash Sales", "")
+        PutCustomer(2, "Smith", "3000")
+        CompSetup0.ShowDueTotals0 = "1" : custlisttype = 1
+        fs.custForm.Show()
+        SelectCustomers(fs.custForm, 2)
+        Run(fs.custForm, "Selectbut_Click", fs.custForm.Selectbut)
+
+        ' The worker hands its totals to this thread, which has not yet taken them, so they are
+        ' still loading when the box is ticked.
+        fs.custForm.allactCk.Checked = Not fs.custForm.allactCk.Checked
+        While fs.custForm.BackgroundWorker2.IsBusy : Application.DoEvents() : End While
+
+        Assert.Equal(Format(0D, "c") & " ", fs.custForm.TotBox.Text)
+    End Sub
+
 End Class
