@@ -165,6 +165,9 @@ sigerr:
              targetPtr, 0, 0, SRCCOPY)
             sourceGfx.ReleaseHdc(targetPtr)
             targetGfx.ReleaseHdc(sourcePtr)
+            ' A folder that cannot be made or an image that cannot be written is reported below,
+            ' and the form stays open.
+            On Error GoTo saveerr
             topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\"
             If Not Directory.Exists(topath) Then Directory.CreateDirectory(topath)
             signPanel.Refresh()
@@ -174,11 +177,15 @@ sigerr:
             targetBmp.Save(topath & Pre & Format(InvNumber, "0000") & ".gif", Imaging.ImageFormat.Gif)
             targetBmp.Dispose()
 
+            On Error Resume Next
             Me.Close()
             MyBase.Dispose()
 
 
         End If
+        Exit Sub
+saveerr:
+        MsgBox("Signature could not be saved" & vbCr & Err.Description)
     End Sub
 
     Private Sub HPPanel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HPPanel.MouseDown
