@@ -6,12 +6,12 @@ Imports System.Runtime.InteropServices
 Public Class penform
 
     Private Declare Auto Function BitBlt Lib "gdi32.dll" ( _
-    ByVal hdcDest As Integer, _
+    ByVal hdcDest As IntPtr, _
     ByVal nXDest As Integer, _
     ByVal nYDest As Integer, _
     ByVal nWidth As Integer, _
     ByVal nHeight As Integer, _
-    ByVal hdcSrc As Integer, _
+    ByVal hdcSrc As IntPtr, _
     ByVal nXSrc As Integer, _
     ByVal nYSrc As Integer, _
     ByVal dwRop As Integer) As Boolean
