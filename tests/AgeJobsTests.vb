@@ -1,6 +1,7 @@
 ' Aged statements (ageForm), the job schedule (jobForm), the service-due list (SerDueForm) and the
 ' signature pad (penform): an overdue invoice aged and totalled, a statement exported to PDF, today's
-' jobs listed and a job's invoice deleted, a customer due for service listed, a signature saved.
+' jobs listed and a job's invoice deleted, a customer due for service listed, a signature saved (or,
+' when it cannot be, the pad kept open and the user told).
 Public Class AgeJobsTests
 
     ''' <summary>A started program on a fresh data folder, book A, no PIN and no sounds.</summary>
@@ -304,6 +305,27 @@ Public Class AgeJobsTests
         f.saveBut.PerformClick()
 
         Assert.True(Saved(NetPath & "2026\A0007.gif"))
+    End Sub
+
+    <Fact>
+    Public Sub SignatureThatCannotBeSavedKeepsThePadOpenAndSaysSo()
+        Start()
+        IvTopRec0 = New InvTop
+        IvTopRec0.crdate0 = "20261215"
+        Pre = "A" : InvNumber = 7
+        ' A plain file where the year folder belongs: the folder cannot be made.
+        File.WriteAllText(NetPath & "2026", "")
+        Dim f As New penform()
+        f.Show()
+        Application.DoEvents()
+        Dim m = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        m.Invoke(f.signPanel, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0)})
+        f.saveBut.PerformClick()
+
+        Assert.False(f.IsDisposed)
+        Assert.True(f.Visible)
+        Assert.Contains(TestEnv.Messages, Function(s) s.Contains("not be saved"))
+        f.Close()
     End Sub
 
     ''' <summary>The file is there. Mono's native image save (libgdiplus) does not map the
