@@ -4,7 +4,8 @@ Partial Public Class invform
     ''' <summary>
     ''' Fills the setup screen from three record files: the PIN settings, the per-computer settings
     ''' and the shared AllSetup settings. It writes each one back after filling in defaults, so a
-    ''' later read finds the repaired values.
+    ''' later read finds the repaired values; a file that holds settings but could not be opened
+    ''' (locked or unreadable) is not written back, so its settings are kept.
     ''' </summary>
     Sub loadsetups()
         ' Any failing statement is skipped and the next one runs. A file that cannot be read
@@ -59,6 +60,9 @@ Partial Public Class invform
         recs(0) = 0
         fields(0) = 1
         rwmod.loadone(fpath, recs(0), fields(0), 7, compsetupln)
+        ' No record read from a file that is not empty: rwmod has said it could not be opened.
+        ' A missing file was made empty by the read above and still gets the defaults.
+        Dim compread As Boolean = recs(0) > 0 Or FileLen(NetPath & fpath) = 0
 
         ' Or does not short-circuit, so Asc is always evaluated. Trim removes spaces but not a
         ' leading NUL, so the Asc test catches a field starting with character 0.
@@ -187,12 +191,13 @@ Partial Public Class invform
         fpath = "InvSetup" & computer & ".fil"
         fields(0) = 0
         recs(0) = 1
-        rwmod.saveone(fpath, fields(0), recs(0), 7, compsetupln)
+        If compread Then rwmod.saveone(fpath, fields(0), recs(0), 7, compsetupln)
 
         fpath = "AllSetup.fil"
         recs(0) = 0
         fields(0) = 1
         rwmod.loadone(fpath, recs(0), fields(0), 6, SUln)
+        Dim allread As Boolean = recs(0) > 0 Or FileLen(NetPath & fpath) = 0
 
         defaultTaxBox.Text = Val(AllSetup0.taxdefault0).ToString
         ' Inverted mapping: GstCk is ticked when TaxBeforMarkup0 is 0. The taxL label below uses
@@ -220,7 +225,7 @@ Partial Public Class invform
         fields(0) = 0
         recs(0) = 1
         ' Saves the shared settings so the book size and caption defaults set above are stored.
-        rwmod.saveone(fpath, fields(0), recs(0), 6, SUln)
+        If allread Then rwmod.saveone(fpath, fields(0), recs(0), 6, SUln)
 
     End Sub
 
