@@ -119,6 +119,29 @@ Public Class MainFormTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SetupScreenLoadedWhileAllSetupIsHeldKeepsItsSettings()
+        TestEnv.Fresh()
+        Dim f As New invform()
+        f.TotInvBox.Text = "500"
+        f.savesetups()
+        ' Another user holds AllSetup.fil while the screen loads and lets it go before the save-back.
+        AllSetup0 = New AllSetup
+        Dim held As New FileStream(DataDir & "AllSetup.fil", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If TestEnv.Messages.Any(Function(m) m.Contains("could not be opened")) Then t.Stop() : held.Dispose()
+                           End Sub
+        t.Start()
+        f.loadsetups()
+        t.Stop()
+        held.Dispose()
+        f.Dispose()
+
+        loadone("AllSetup.fil", 0, 1, 6, SUln)
+        Assert.Equal("500", Trim(AllSetup0.InvPerBook0))
+    End Sub
+
     ''' <summary>Enough of an SMTP server to take one message: everything the client sends.</summary>
     Private Shared Function SmtpTake(listener As Net.Sockets.TcpListener) As String
         Dim got As New Text.StringBuilder
