@@ -345,9 +345,9 @@ Partial Public Class listForm
                 MyFile.Write(vbTab & vbTab & "</invoiceLineItem>" & vbCr)
             End If
         Next
-        ' Totals come from the invoice header, not from the lines written above. With TOTAL 100.00
-        ' and invtaxtot0 9.09, the totalInvoiceAmount is 90.91.
-        Dim tot As String = Format(TOTAL - Val(IvTopRec0.invtaxtot0), "0.00")
+        ' Totals come from the invoice header, not from the lines written above. With invTotal0
+        ' 100.00 and invtaxtot0 9.09, the totalInvoiceAmount is 90.91 whatever was part paid.
+        Dim tot As String = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.invtaxtot0), "0.00")
         Dim taxtot As String = Format(Val(IvTopRec0.invtaxtot0), "0.00")
         Dim ntotal As String = Format(TOTAL, "0.00")
         Dim ntot As Object = tot
