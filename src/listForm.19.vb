@@ -75,11 +75,12 @@ Partial Public Class listForm
             XMLFILE.Write(" Type=""CR""")
             XMLFILE.Write(" Description=""CREDIT NOTE""")
         End If
-        ' Tax is taken off the amount owing, e.g. 80 owing with 10 tax gives 70.00 excl GST.
-        XMLFILE.Write(" TotalValueExclGST=""" & Format((invover - Val(IvTopRec0.invtaxtot0)), "0.00") & """")
+        ' Tax is taken off the invoice total, e.g. 110 with 10 tax gives 100.00 excl GST whatever
+        ' was part paid.
+        XMLFILE.Write(" TotalValueExclGST=""" & Format((Val(IvTopRec0.invTotal0) - Val(IvTopRec0.invtaxtot0)), "0.00") & """")
         XMLFILE.Write(" TotalGSTValue=""" & Format(Val(IvTopRec0.invtaxtot0), "0.00") & """")
         XMLFILE.Write(" TotalRoundingValue=""0""")
-        XMLFILE.Write(" TotalValueInclGST=""" & Format(invover, "0.00") & """")
+        XMLFILE.Write(" TotalValueInclGST=""" & Format(Val(IvTopRec0.invTotal0), "0.00") & """")
 
 
         'line count
