@@ -468,10 +468,12 @@ Public Class ListsTests
     ''' <summary>
     ''' Invoice A1 with order number "P&amp;O 7", a line of 1 and a line of an explicit 0, exported to
     ''' XML from the list (Email/Print Selected, then XML); the XML files written are returned.
+    ''' Its total is 11.00 with 1.00 tax, and paid is what was part paid on it.
     ''' </summary>
-    Private Shared Function ExportedToXml() As String()
-        MakeInvoice("A", 1, "N", 11D, 0D, Line("P1", 1, 10D), Line("P2", 0, 5D))
+    Private Shared Function ExportedToXml(Optional paid As Decimal = 0D) As String()
+        MakeInvoice("A", 1, "N", 11D, paid, Line("P1", 1, 10D), Line("P2", 0, 5D))
         IvTopRec0.order0 = "P&O 7".PadRight(16)
+        IvTopRec0.invtaxtot0 = "1.00"
         saveInvoice("A", 1)
         Dim f = OpenList("A")
         f.AllBut_Click(f.AllBut, EventArgs.Empty)
@@ -516,6 +518,32 @@ Public Class ListsTests
         Next
         loadInvoice("A", 1)
         Assert.Equal("0", Trim(ivlist0(2).Qty0))
+    End Sub
+
+    <Fact>
+    Public Sub PartPaidInvoiceExportedAsXmlKeepsItsFullValue()
+        TestEnv.Fresh()
+        CompSetup0.useXML20 = "0"
+
+        Dim files = ExportedToXml(5D)
+
+        Dim doc As New System.Xml.XmlDocument()
+        doc.Load(files.Single())
+        Assert.Equal("10.00", doc.SelectSingleNode("/OutboundInvoice/Header/@TotalValueExclGST").Value)
+        Assert.Equal("11.00", doc.SelectSingleNode("/OutboundInvoice/Header/@TotalValueInclGST").Value)
+    End Sub
+
+    <Fact>
+    Public Sub PartPaidInvoiceExportedAsXml2KeepsItsFullValueAndOwesTheRest()
+        TestEnv.Fresh()
+        CompSetup0.useXML20 = "1"
+
+        Dim files = ExportedToXml(5D)
+
+        Dim doc As New System.Xml.XmlDocument()
+        doc.Load(files.Single(Function(n) IO.Path.GetFileName(n).StartsWith("INV-")))
+        Assert.Equal("10.00", doc.SelectSingleNode("//*[local-name()='totalInvoiceAmount']").InnerText)
+        Assert.Equal("6.00", doc.SelectSingleNode("//*[local-name()='totalInvoiceAmountPayable']").InnerText)
     End Sub
 
     ''' <summary>
